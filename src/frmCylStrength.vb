@@ -1,0 +1,6 @@
+''' <summary>
+''' Controls and layout are built in the designer part; cmdSave starts disabled.
+''' </summary>
+Friend Class frmCylStrength
+
+End Class

@@ -1,0 +1,3 @@
+Partial Class frmDat
+
+End Class

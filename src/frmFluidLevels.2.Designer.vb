@@ -1,0 +1,66 @@
+Partial Class frmFluidLevels
+	Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+	Friend WithEvents Panel1 As System.Windows.Forms.Panel
+	Friend WithEvents fraAlarmHi_0 As System.Windows.Forms.Panel
+	Friend WithEvents Label2 As System.Windows.Forms.Label
+	Friend WithEvents optHiArm_1 As System.Windows.Forms.RadioButton
+	Friend WithEvents optHiArm_0 As System.Windows.Forms.RadioButton
+	Friend WithEvents txtHiLvl_0 As System.Windows.Forms.TextBox
+	Friend WithEvents fraAlarmLo_0 As System.Windows.Forms.Panel
+	Friend WithEvents Label1 As System.Windows.Forms.Label
+	Friend WithEvents optLoArm_1 As System.Windows.Forms.RadioButton
+	Friend WithEvents optLoArm_0 As System.Windows.Forms.RadioButton
+	Friend WithEvents txtLoLvl_0 As System.Windows.Forms.TextBox
+	Friend WithEvents lblUnits_0 As System.Windows.Forms.Label
+	Friend WithEvents txtCapacity_0 As System.Windows.Forms.TextBox
+	Friend WithEvents lblCapacity_0 As System.Windows.Forms.Label
+	Friend WithEvents optType_1 As System.Windows.Forms.RadioButton
+	Friend WithEvents optType_0 As System.Windows.Forms.RadioButton
+	Friend WithEvents lblType_0 As System.Windows.Forms.Label
+	Friend WithEvents lblPct_0 As System.Windows.Forms.Label
+	Friend WithEvents Text1_0 As System.Windows.Forms.TextBox
+	Friend WithEvents lblActLvl_0 As System.Windows.Forms.Label
+	Friend WithEvents frmCal_0 As System.Windows.Forms.Panel
+	Friend WithEvents Panel5 As System.Windows.Forms.Panel
+	Friend WithEvents optCalPts_1 As System.Windows.Forms.RadioButton
+	Friend WithEvents optCalPts_3 As System.Windows.Forms.RadioButton
+	Friend WithEvents optCalPts_0 As System.Windows.Forms.RadioButton
+	Friend WithEvents optCalPts_2 As System.Windows.Forms.RadioButton
+	Friend WithEvents optCalPts_4 As System.Windows.Forms.RadioButton
+	Friend WithEvents cmdSetLevel_0 As System.Windows.Forms.Button
+	Friend WithEvents optNumPts_2 As System.Windows.Forms.RadioButton
+	Friend WithEvents optNumPts_1 As System.Windows.Forms.RadioButton
+	Friend WithEvents Label3 As System.Windows.Forms.Label
+	Friend WithEvents optNumPts_0 As System.Windows.Forms.RadioButton
+	Friend WithEvents cmdDefault_0 As System.Windows.Forms.Button
+	Friend WithEvents cmdSaveConfig_0 As System.Windows.Forms.Button
+	Friend WithEvents Panel2 As System.Windows.Forms.Panel
+	Friend WithEvents cmdDefault_1 As System.Windows.Forms.Button
+	Friend WithEvents cmdSaveConfig_1 As System.Windows.Forms.Button
+	Friend WithEvents frmCal_1 As System.Windows.Forms.Panel
+	Friend WithEvents Panel7 As System.Windows.Forms.Panel
+	Friend WithEvents optCalPts_6 As System.Windows.Forms.RadioButton
+	Friend WithEvents optCalPts_8 As System.Windows.Forms.RadioButton
+	Friend WithEvents optCalPts_5 As System.Windows.Forms.RadioButton
+	Friend WithEvents optCalPts_7 As System.Windows.Forms.RadioButton
+	Friend WithEvents optCalPts_9 As System.Windows.Forms.RadioButton
+	Friend WithEvents cmdSetLevel_1 As System.Windows.Forms.Button
+	Friend WithEvents optNumPts_5 As System.Windows.Forms.RadioButton
+	Friend WithEvents optNumPts_4 As System.Windows.Forms.RadioButton
+	Friend WithEvents Label4 As System.Windows.Forms.Label
+	Friend WithEvents optNumPts_3 As System.Windows.Forms.RadioButton
+	Friend WithEvents lblPct_1 As System.Windows.Forms.Label
+	Friend WithEvents Text1_1 As System.Windows.Forms.TextBox
+	Friend WithEvents lblActLvl_1 As System.Windows.Forms.Label
+	Friend WithEvents fraAlarmHi_1 As System.Windows.Forms.Panel
+	Friend WithEvents Label7 As System.Windows.Forms.Label
+	Friend WithEvents optHiArm_3 As System.Windows.Forms.RadioButton
+	Friend WithEvents optHiArm_2 As System.Windows.Forms.RadioButton
+	Friend WithEvents txtHiLvl_1 As System.Windows.Forms.TextBox
+	Friend WithEvents fraAlarmLo_1 As System.Windows.Forms.Panel
+	Friend WithEvents Label8 As System.Windows.Forms.Label
+	Friend WithEvents optLoArm_3 As System.Windows.Forms.RadioButton
+	Friend WithEvents optLoArm_2 As System.Windows.Forms.RadioButton
+#End Region 
+End Class

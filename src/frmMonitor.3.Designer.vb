@@ -1,0 +1,62 @@
+Partial Class frmMonitor
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtMon_16 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_16 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_15 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_15 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_14 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_14 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_13 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_13 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_17 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_17 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_49 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_49 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_61 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMon_62 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_62 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_18 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_18 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_48 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_48 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_47 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_47 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_32 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_32 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_28 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_28 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_19 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_19 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_24 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_24 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_43 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_43 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_33 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_33 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_44 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_44 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_23 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_23 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_50 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_50 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_20 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_20 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_45 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_45 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_51 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_51 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_22 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_22 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_53 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_53 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_27 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_27 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_35 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_35 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_34 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_34 As System.Windows.Forms.Label
+    Friend WithEvents txtMon_36 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMon_36 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,14 @@
+Public Class frmUpdate
+    ''' <summary>
+    ''' The designer adds no controls, so this form opens empty.
+    ''' </summary>
+    Public Sub New()
+
+        ' This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        ' Add any initialization after the InitializeComponent() call.
+
+    End Sub
+
+End Class
