@@ -22,11 +22,11 @@ Module Module1
 
     Private Function UpdateFilePath(ByVal filename As String) As String
         Try
-            Dim basePath As String = Path.GetFullPath(App_Path())
-            If Not basePath.EndsWith(Path.DirectorySeparatorChar.ToString()) Then
-                basePath &= Path.DirectorySeparatorChar
+            Dim basePath As String = IO.Path.GetFullPath(App_Path())
+            If Not basePath.EndsWith(IO.Path.DirectorySeparatorChar.ToString()) Then
+                basePath &= IO.Path.DirectorySeparatorChar
             End If
-            Dim fullPath As String = Path.GetFullPath(App_Path() & filename)
+            Dim fullPath As String = IO.Path.GetFullPath(App_Path() & filename)
             If Not fullPath.StartsWith(basePath, StringComparison.OrdinalIgnoreCase) Then
                 Return Nothing
             End If

@@ -202,8 +202,15 @@ Module Text2PDF
         ' The title and blank line advance lineNum through ByRef, so the image goes below them.
         writeLine(Title, 200, lineNum, pages, page, gfx, document, font)
         writeLine("", 200, lineNum, pages, page, gfx, document, font)
-        gfx.DrawImage(Image, 20 + xval, 12 * lineNum + 5, xscale, yscale)
+        gfx.DrawImage(ToXImage(Image), 20 + xval, 12 * lineNum + 5, xscale, yscale)
         Return lineNum + Math.Ceiling((yscale + 5) / 12) + 1
+    End Function
+    ' The PDF library takes BMP or JPEG data, not a GDI+ bitmap.
+    Private Function ToXImage(ByVal bmp As System.Drawing.Image) As PdfSharp.Drawing.XImage
+        Dim stream As New System.IO.MemoryStream
+        bmp.Save(stream, System.Drawing.Imaging.ImageFormat.Bmp)
+        stream.Position = 0
+        Return PdfSharp.Drawing.XImage.FromStream(stream)
     End Function
     Public Function writeBMPTitle(ByVal bmp As System.Drawing.Bitmap, ByVal xval As Integer, ByVal xscale As Integer, ByVal yscale As Integer, ByVal Title As String, ByRef lineNum As Integer, ByRef pages As Integer, ByRef page As PdfSharp.Pdf.PdfPage, ByRef gfx As PdfSharp.Drawing.XGraphics, ByRef document As PdfSharp.Pdf.PdfDocument, font As PdfSharp.Drawing.XFont) As Integer
         If (lineNum * 12 + yscale) >= 750 Then
@@ -211,7 +218,7 @@ Module Text2PDF
         End If
         writeLine(Title, 200, lineNum, pages, page, gfx, document, font)
         writeLine("", 200, lineNum, pages, page, gfx, document, font)
-        gfx.DrawImage(bmp, 20 + xval, 12 * lineNum + 5, xscale, yscale)
+        gfx.DrawImage(ToXImage(bmp), 20 + xval, 12 * lineNum + 5, xscale, yscale)
         Return lineNum + Math.Ceiling((yscale + 5) / 12) + 1
     End Function
 

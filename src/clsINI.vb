@@ -45,7 +45,7 @@ Public Class clsINI
         ' Reads into the 128-space buffer, which ends with a null; a missing key yields the empty
         ' default.
         temp = GetPrivateProfileString(Section, Key, "", rString, 128, filename)
-        x = InStr(rString, Chr$(0))
+        x = InStr(rString, Chr(0))
         ' InStr is 1-based, so x - 1 characters come before the null.
         ReadIni = Trim(Left$(rString, x - 1))
 

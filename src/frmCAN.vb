@@ -221,12 +221,12 @@ Public Class frmCAN
                         End If
                     Case 3
                         ' Clear Tilt Limit writes &HFFFF with index 2.
-                        Module1.ffrmConnect.oPARAMS.set_TRIM_CALS(2, &HFFFF)
+                        Module1.ffrmConnect.oPARAMS.TRIM_CALS(2) = &HFFFF
                     Case 4
                         ' Clear Trim Up/Down writes 0 with index 0 and &HFFFF with index 1. Both
                         ' writes happen in this one pass.
-                        Module1.ffrmConnect.oPARAMS.set_TRIM_CALS(0, &H0)
-                        Module1.ffrmConnect.oPARAMS.set_TRIM_CALS(1, &HFFFF)
+                        Module1.ffrmConnect.oPARAMS.TRIM_CALS(0) = &H0
+                        Module1.ffrmConnect.oPARAMS.TRIM_CALS(1) = &HFFFF
                 End Select
                 cmdTrim(Index).Tag = 0
                 cmdTrim(Index).Enabled = True

@@ -636,7 +636,7 @@ Exception:
             ffrmMain.mnuDisplay6.Visible = True
 
             ffrmMain.tbToolBar.Items("tests").Visible = True
-            ffrmMain.mnuDisplay(9).Visible = True
+            ffrmMain.mnuDisplay9.Visible = True
         End If
         ffrmMain.mnuReport.Text = "Create MCM Report"
         ffrmMain.mnuReport.Visible = True

@@ -4,7 +4,7 @@ Option Explicit On
 Partial Public Class frmFluidLevels
 	Inherits System.Windows.Forms.Form
 
-	Private Sub cmdDefault_Click(ByVal Index As Integer) Handles cmdDefault_0.Click, cmdDefault_1.Click, cmdDefault_2.Click, cmdDefault_3.Click
+	Private Sub cmdDefault_Click(ByVal Index As Integer)
 		
 		Dim RetVal As Boolean
 		Dim RetByte As Byte
@@ -134,7 +134,7 @@ Partial Public Class frmFluidLevels
 		
 	End Sub
 	
-	Private Sub cmdSaveConfig_Click(ByVal Index As Integer) Handles cmdSaveConfig_0.Click, cmdSaveConfig_1.Click, cmdSaveConfig_2.Click, cmdSaveConfig_3.Click
+	Private Sub cmdSaveConfig_Click(ByVal Index As Integer)
 		
 		Dim RetByte As Byte
 		Dim RetVal As Boolean
@@ -242,7 +242,7 @@ Partial Public Class frmFluidLevels
 		
 	End Sub
 	
-	Private Sub cmdSetLevel_Click(ByVal Index As Integer) Handles cmdSetLevel_0.Click, cmdSetLevel_1.Click, cmdSetLevel_2.Click, cmdSetLevel_3.Click
+	Private Sub cmdSetLevel_Click(ByVal Index As Integer)
 		
 		' this command executes in the ftp diagnostics menu (Fluid level calibration)
 		' and is used to calibrate the voltage output associated with the live level readings

@@ -50,7 +50,7 @@ reopenBurnProgramDialog:
 
                     strUpdateFileChoice = ffrmMain.dlgOpen.FileName
                     'Remember this location
-                    intUpdateHDR = InStr(ffrmMain.dlgOpen.FileName, Path.GetFileName(ffrmMain.dlgOpen.FileName))
+                    intUpdateHDR = InStr(ffrmMain.dlgOpen.FileName, IO.Path.GetFileName(ffrmMain.dlgOpen.FileName))
                     ' InStr gives the 1-based start of the file name within the full path, and
                     ' Left keeps everything before the separator. For "C:\fw\a.s19" the name
                     ' starts at 7, so Left keeps 5 characters: "C:\fw".
@@ -196,7 +196,7 @@ reopenBurnProgramDialog:
                     ' Errors from here on, the path save included, are ignored through to the end
                     ' of the method.
                     On Error Resume Next
-                    intUpdateHDR = InStr(ffrmMain.dlgOpen.FileName, Path.GetFileName(ffrmMain.dlgOpen.FileName))
+                    intUpdateHDR = InStr(ffrmMain.dlgOpen.FileName, IO.Path.GetFileName(ffrmMain.dlgOpen.FileName))
                     strTempCustFileName = Microsoft.VisualBasic.Left(ffrmMain.dlgOpen.FileName, intUpdateHDR - 2)
                     Call SaveSetting(My.Application.Info.Title, _
                        "Dialog", "BurnECT", strTempCustFileName)
@@ -230,7 +230,7 @@ reopenBurnProgramDialog:
                 End If
                 strUpdateFileChoice = ffrmMain.dlgOpen.FileName
                 'Remember this location
-                intUpdateHDR = InStr(ffrmMain.dlgOpen.FileName, Path.GetFileName(ffrmMain.dlgOpen.FileName))
+                intUpdateHDR = InStr(ffrmMain.dlgOpen.FileName, IO.Path.GetFileName(ffrmMain.dlgOpen.FileName))
                 strTempCustFileName = Microsoft.VisualBasic.Left(ffrmMain.dlgOpen.FileName, intUpdateHDR - 2)
                 Call SaveSetting(My.Application.Info.Title, "Dialog", "BurnCoProc", strTempCustFileName)
 
@@ -319,7 +319,7 @@ reopenCoProcBurnProgramDialog:
                 End If
                 strUpdateFileChoice = ffrmMain.dlgOpen.FileName
                 'Remember this location
-                intUpdateHDR = InStr(ffrmMain.dlgOpen.FileName, Path.GetFileName(ffrmMain.dlgOpen.FileName))
+                intUpdateHDR = InStr(ffrmMain.dlgOpen.FileName, IO.Path.GetFileName(ffrmMain.dlgOpen.FileName))
                 strTempCustFileName = Microsoft.VisualBasic.Left(ffrmMain.dlgOpen.FileName, intUpdateHDR - 2)
                 Call SaveSetting(My.Application.Info.Title, "Dialog", "BurnIPS", strTempCustFileName)
 
@@ -806,7 +806,7 @@ krnlcoef_load:
     Private Sub BtnPrepEMM_Click(sender As Object, e As EventArgs) Handles BtnPrepEMM.Click
         If OpenFile(ffrmMain.dlgOpen, 14, GetSetting(My.Application.Info.Title, "Dialog", "EDFLocation", App_Path() & "Calibration_files\EDFs"), "", "Select EDF File", "", 0, False) = False Then Exit Sub
         If Microsoft.VisualBasic.Right(ffrmMain.dlgOpen.FileName, 3) <> "edf" Then Exit Sub
-        Dim pos As Integer = InStr(ffrmMain.dlgOpen.FileName, Path.GetFileName(ffrmMain.dlgOpen.FileName))
+        Dim pos As Integer = InStr(ffrmMain.dlgOpen.FileName, IO.Path.GetFileName(ffrmMain.dlgOpen.FileName))
         Dim FilePath As String = Microsoft.VisualBasic.Left(ffrmMain.dlgOpen.FileName, pos - 2)
         SaveSetting(My.Application.Info.Title, "Dialog", "EDFLocation", FilePath)
         Dim ParidMap() As String

@@ -7,7 +7,7 @@ Partial Public Class frmMain
 
     Private strHelpPath As String = App_Path() & "CAN_Diag.chm"
 
-    Private Sub monitor_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub monitor_Click(sender As System.Object, e As System.EventArgs) Handles monitor.Click, mnuDisplay1.Click
         For Each s In Application.OpenForms
             ' All three monitor names are checked whatever the device type, so only one monitor of
             ' any kind is open at a time.
@@ -275,7 +275,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub code_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub code_Click(sender As System.Object, e As System.EventArgs) Handles code.Click, mnuDisplay6.Click
 
         For Each s As Object In Application.OpenForms
 

@@ -9,7 +9,7 @@ Partial Public Class frmMain
     ''' Each toolbar handler below keeps at most one instance of its child window: an open one,
     ''' found by form Name, is raised and focused instead of a second being created.
     ''' </summary>
-    Private Sub settings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub settings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles settings.Click, mnuDisplay3.Click
 
         For Each FRM In Application.OpenForms
             If FRM.Name = "frmSettings" Then
@@ -54,7 +54,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub offsets_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub offsets_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDisplay4.Click
         ' ETOS OFFSET LIST
         For Each FRM In Application.OpenForms
             If FRM.Name = "frmOffsets" Then
@@ -94,7 +94,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub Injectors_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Injectors_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDisplay2.Click
 
         ' The window depends on the module family's code type read from the connect form.
         Select Case ffrmConnect.varCodeType
@@ -144,7 +144,7 @@ Partial Public Class frmMain
         End Select
     End Sub
 
-    Private Sub info_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub info_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles info.Click, mnuDisplay7.Click
 
         For Each FRM In Application.OpenForms
             ' Only one of the two information forms is opened for a given device type, so either
@@ -204,7 +204,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub tests_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tests_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tests.Click, mnuDisplay9.Click
 
         For Each FRM In Application.OpenForms
             If FRM.Name = "frmTests" Then
@@ -260,8 +260,26 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ftrim_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub ftrim_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ftrim.Click, mnuDisplay5.Click
+        For Each F In Application.OpenForms
+            If F.Name = "frmFuelTrim" Then
+                F.BringToFront()
+                F.Focus()
+                Exit Sub
+            End If
+        Next
+        Dim myfrm As New frmFuelTrim
+        myfrm.TopLevel = False
+        myfrm.MdiParent = Me
+        myfrm.Show()
+        myfrm.Tag = 0
+        myfrm.BringToFront()
+        myfrm.Focus()
+        myfrm.Height = GetSetting(My.Application.Info.Title, "Settings", "ftrimHeight", myfrm.Height)
+        myfrm.Width = GetSetting(My.Application.Info.Title, "Settings", "ftrimWidth", myfrm.Width)
+        myfrm.Left = GetSetting(My.Application.Info.Title, "Settings", "ftrimLeft", 0)
+        myfrm.Top = GetSetting(My.Application.Info.Title, "Settings", "ftrimTop", 0)
+        If myfrm.Top > ffrmMain.Height Or myfrm.Left > ffrmMain.Width Then myfrm.Left = 0 : myfrm.Top = 0
     End Sub
 
 End Class

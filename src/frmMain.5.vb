@@ -10,7 +10,7 @@ Partial Public Class frmMain
     ''' open, it is brought forward, even when g_strDeviceType now names a different device, and no
     ''' new form is created.
     ''' </summary>
-    Private Sub can_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub can_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles can.Click, mnuDisplay10.Click
         ' Open forms are matched on their Name property, so these strings must equal the Name each
         ' form gives itself.
         For Each frmTemp In Application.OpenForms
@@ -88,9 +88,9 @@ Partial Public Class frmMain
     End Sub
     Private Sub Dess_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
-    Private Sub history_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub history_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles history.Click, mnuDisplay13.Click
         For Each frmTemp In Application.OpenForms
-            If frmTemp.Name = "frmHistry" Then
+            If frmTemp.Name = "frmHistory" Then
                 frmTemp.BringToFront()
                 frmTemp.Focus()
                 Exit Sub
@@ -117,7 +117,7 @@ Partial Public Class frmMain
 
         End With
     End Sub
-    Private Sub knock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub knock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles knock.Click, mnuDisplay14.Click
         For Each frmTemp In Application.OpenForms
             If frmTemp.Name = "frmOBKnock" Then
                 frmTemp.BringToFront()
@@ -144,7 +144,7 @@ Partial Public Class frmMain
             .Top = GetSetting(My.Application.Info.Title, "Settings", "OBKnockTop", 0)
         End With
     End Sub
-    Private Sub SSR_SandT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SSR_SandT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SSR_SandT.Click, mnuDisplay20.Click
         For Each frmTemp In Application.OpenForms
             If frmTemp.Name = "frmShift_Throt" Then
                 frmTemp.BringToFront()
@@ -169,7 +169,7 @@ Partial Public Class frmMain
 
         End With
     End Sub
-    Private Sub Fluids_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Fluids_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fluids.Click, mnuDisplay23.Click
         For Each frmTemp In Application.OpenForms
             If frmTemp.Name = "frmFluidLevels" Then
                 frmTemp.BringToFront()

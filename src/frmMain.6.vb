@@ -181,6 +181,10 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub frmMain_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+        MDIForm_QueryUnload(0, e.CloseReason)
+    End Sub
+
+    Public Sub MDIForm_QueryUnload(ByRef Cancel As Integer, ByVal UnloadMode As Integer)
         ' stop polling for receipt of characters
         tmrPoll.Enabled = False
         ' Lets messages already queued be handled after polling has been switched off.

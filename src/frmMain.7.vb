@@ -78,7 +78,7 @@ Partial Public Class frmMain
     ''' already open view ends the sub at once. For example, if frmEMMProf is open, RPM opens if
     ''' needed and EMM is focused, but the engine and knock views are not opened.
     ''' </summary>
-    Private Sub profiles_ButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub profiles_ButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDisplay11.Click
 
         For Each ChildForm As Object In Application.OpenForms
             If ChildForm.Name = "frmRPMProf" Then
@@ -127,7 +127,7 @@ Partial Public Class frmMain
         emm_1.Top = GetSetting(My.Application.Info.Title, "Settings", "EMMProfTop", 0)
 
         For Each ChildForm As Object In Application.OpenForms
-            If ChildForm.Name = "frmENGProfile" Then
+            If ChildForm.Name = "frmEngProfile" Then
                 ChildForm.BringToFront()
                 ChildForm.Focus()
                 Exit Sub
@@ -181,7 +181,7 @@ Partial Public Class frmMain
     ''' Opens or focuses only the RPM profile. Only its saved size is restored; its location stays
     ''' wherever the MDI parent places it, unlike the Profiles button.
     ''' </summary>
-    Private Sub rpm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rpm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rpm.Click
 
         For Each ChildForm As Object In Application.OpenForms
             If ChildForm.Name = "frmRPMProf" Then
@@ -208,7 +208,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Same pattern as rpm_Click for the EMM profile: size is restored, position is not.
     ''' </summary>
-    Private Sub emmtemp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub emmtemp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles emmtemp.Click
 
         For Each ChildForm As Object In Application.OpenForms
             If ChildForm.Name = "frmEMMProf" Then
@@ -234,13 +234,12 @@ Partial Public Class frmMain
 
 
     ''' <summary>
-    ''' Same pattern for the engine profile. The lookup compares the form's Name with
-    ''' "frmENGProfile", so the check depends on the Name the form actually carries.
+    ''' Same pattern for the engine profile.
     ''' </summary>
-    Private Sub engtemp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub engtemp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles engtemp.Click
 
         For Each ChildForm As Object In Application.OpenForms
-            If ChildForm.Name = "frmENGProfile" Then
+            If ChildForm.Name = "frmEngProfile" Then
                 ChildForm.BringToFront()
                 ChildForm.Focus()
                 Exit Sub
@@ -258,6 +257,30 @@ Partial Public Class frmMain
         eng_1.Width = GetSetting(My.Application.Info.Title, "Settings", "ENGProfWidth", eng_1.Width)
         eng_1.Height = GetSetting(My.Application.Info.Title, "Settings", "ENGProfHeight", eng_1.Height)
         eng_1.Width = GetSetting(My.Application.Info.Title, "Settings", "ENGProfWidth", eng_1.Width)
+
+    End Sub
+
+    Private Sub profileKnock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles profileKnock.Click
+
+        For Each ChildForm As Object In Application.OpenForms
+            If ChildForm.Name = "frmKnockProfile" Then
+                ChildForm.BringToFront()
+                ChildForm.Focus()
+                Exit Sub
+            End If
+        Next
+
+        If ffrmConnect.varKnock Then
+            Dim knock_1 As New frmKnockProfile
+            knock_1.TopLevel = False
+            knock_1.MdiParent = Me
+            knock_1.Show()
+            knock_1.Tag = 0
+            knock_1.BringToFront()
+            knock_1.Focus()
+            knock_1.Height = GetSetting(My.Application.Info.Title, "Settings", "KnockProfHeight", knock_1.Height)
+            knock_1.Width = GetSetting(My.Application.Info.Title, "Settings", "KnockProfWidth", knock_1.Width)
+        End If
 
     End Sub
 

@@ -10,7 +10,7 @@ Partial Public Class frmMain
 
 #Region "FAULT CODES"
 
-    Private Sub faults_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub faults_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles faults.Click, hard.Click, mnuDisplay8.Click
         ' The device type picks the fault view. EMM and MCM share frmHrdFlt, and only MCM may also
         ' open frmStorFlt2.
         Select Case g_strDeviceType
@@ -170,7 +170,7 @@ Partial Public Class frmMain
     ''' The first click only arms the button by setting Tag to 1 and exits; the screenshot is taken
     ''' on the next click. Every path after that resets Tag to 0, so each shot takes two clicks.
     ''' </summary>
-    Private Sub btnScreenShot_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnScreenShot_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnScreenShot.Click
         ' Errors are skipped rather than raised, so the Tag reset at the end still runs if the
         ' sound, naming or saving fails.
         On Error Resume Next
@@ -231,14 +231,14 @@ Partial Public Class frmMain
     ''' Opens the four profile views one after another through their own handlers, each of which
     ''' follows that handler's own rules.
     ''' </summary>
-    Private Sub ShowAllProfilesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowAllProfilesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowAllProfilesToolStripMenuItem.Click
         rpm_Click(sender, e)
         profileKnock_Click(sender, e)
         emmtemp_Click(sender, e)
         engtemp_Click(sender, e)
     End Sub
 
-    Private Sub DataLogging_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DataLogging_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataLogging.Click, mnuLog.Click
         For Each ofrmExisting In Application.OpenForms
             If ofrmExisting.Name = "frmLog" Then
                 ofrmExisting.BringToFront()
@@ -273,5 +273,188 @@ Partial Public Class frmMain
     Private Sub mnuViewMaps_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewMaps.Click
         Process.Start("explorer.exe", App_Path() & "Calibration_files\MAPS")
     End Sub
+
+    Private Sub IPS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IPS.Click, mnudisplay_24.Click
+        For Each frmTemp In Application.OpenForms
+            If frmTemp.Name = "frmIPS" Then
+                frmTemp.BringToFront()
+                frmTemp.Focus()
+                Exit Sub
+            End If
+        Next frmTemp
+        With New frmIPS
+            .TopLevel = False
+            .MdiParent = Me
+            .Show()
+            .Tag = 0
+            .BringToFront()
+            .Focus()
+            .Height = GetSetting(My.Application.Info.Title, "Settings", "IPSHeight", .Height)
+            .Width = GetSetting(My.Application.Info.Title, "Settings", "IPSWidth", .Width)
+            .Left = GetSetting(My.Application.Info.Title, "Settings", "IPSLeft", 0)
+            .Top = GetSetting(My.Application.Info.Title, "Settings", "IPSTop", 0)
+        End With
+    End Sub
+
+    ' The toolbar flows its buttons onto as many rows as the new width needs.
+    Private Sub frmMain_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+        tbToolBar.PerformLayout()
+        Dim bottom As Integer = 0
+        For Each item As ToolStripItem In tbToolBar.Items
+            If item.Available Then bottom = Math.Max(bottom, item.Bounds.Bottom)
+        Next
+        tbToolBar.Height = bottom + tbToolBar.Padding.Bottom
+    End Sub
+
+#Region "Menus"
+
+    Private Sub mnuFilePageSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFilePageSetup.Click
+        If PrintForm1.PrinterSettings Is Nothing Then PrintForm1.PrinterSettings = New Printing.PrinterSettings
+        Using dlgPageSetup As New PageSetupDialog
+            dlgPageSetup.PrinterSettings = PrintForm1.PrinterSettings
+            dlgPageSetup.PageSettings = PrintForm1.PrinterSettings.DefaultPageSettings
+            dlgPageSetup.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub mnuFilePrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFilePrint.Click
+        If PrintForm1.PrinterSettings Is Nothing Then PrintForm1.PrinterSettings = New Printing.PrinterSettings
+        dlgPrint.PrinterSettings = PrintForm1.PrinterSettings
+        If dlgPrint.ShowDialog(Me) = DialogResult.OK Then PrintForm1.Print()
+    End Sub
+
+    Private Sub mnuFileExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileExit.Click
+        Me.Close()
+    End Sub
+
+    Private Sub mnuEditCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEditCopy.Click
+        If ActiveMdiChild Is Nothing Then Exit Sub
+        Dim box = TryCast(ActiveMdiChild.ActiveControl, TextBoxBase)
+        If box IsNot Nothing Then box.Copy()
+    End Sub
+
+    Private Sub mnuEditPaste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEditPaste.Click
+        If ActiveMdiChild Is Nothing Then Exit Sub
+        Dim box = TryCast(ActiveMdiChild.ActiveControl, TextBoxBase)
+        If box IsNot Nothing Then box.Paste()
+    End Sub
+
+    Private Sub mnuEditOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEditOptions.Click
+        For Each frmTemp In Application.OpenForms
+            If frmTemp.Name = "frmOptions" Then
+                frmTemp.BringToFront()
+                frmTemp.Focus()
+                Exit Sub
+            End If
+        Next frmTemp
+        Dim ffrmOptions As New frmOptions
+        ffrmOptions.TopLevel = False
+        ffrmOptions.MdiParent = Me
+        ffrmOptions.Show()
+        ffrmOptions.BringToFront()
+    End Sub
+
+    Private Sub mnuEditDealerInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEditDealerInfo.Click
+        For Each frmTemp In Application.OpenForms
+            If frmTemp.Name = "frmDealerNumber" Then
+                frmTemp.BringToFront()
+                frmTemp.Focus()
+                Exit Sub
+            End If
+        Next frmTemp
+        Dim ffrmDealerNumber As New frmDealerNumber
+        ffrmDealerNumber.TopLevel = False
+        Me.Controls.Add(ffrmDealerNumber)
+        ffrmDealerNumber.Show()
+        ffrmDealerNumber.Top = Me.tbToolBar.Bottom
+        ffrmDealerNumber.MdiParent = Me
+        ffrmDealerNumber.BringToFront()
+    End Sub
+
+    ' The constructor runs the licence check and shows the window while no valid licence is found.
+    Private Sub mnuActivate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuActivate.Click
+        Dim ffrmActivate As New frmActivate
+    End Sub
+
+    Private Sub mnuTransfer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTransfer.Click
+        Dim ffrmActivate As New frmActivate
+        If Not ffrmActivate.IsDisposed Then ffrmActivate.cmdPrepare.Select()
+    End Sub
+
+    Private Sub ExportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportToolStripMenuItem.Click
+        License.Export()
+    End Sub
+
+    Private Sub mnuHelpContents_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelpContents.Click
+        If FileExists(strHelpPath) Then
+            Help.ShowHelp(Me, strHelpPath)
+        Else
+            MessageBox.Show("The help file " & strHelpPath & " was not found.", "Help", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
+    End Sub
+
+    Private Sub mnuHelpAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelpAbout.Click
+        With My.Application.Info
+            MessageBox.Show(.Title & vbCrLf & "Version " & .Version.ToString & vbCrLf & .Copyright & vbCrLf & .Description, "About " & .Title)
+        End With
+    End Sub
+
+    Private Sub mnuChangeLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuChangeLog.Click
+        MessageBox.Show(My.Computer.FileSystem.ReadAllText(App_Path() & "ChangeLog.txt"), "Change Log")
+    End Sub
+
+    Private Sub mnuTips_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTips.Click
+        Dim ffrmTips As New frmTip
+        If ffrmTips.Top < Me.tbToolBar.Bottom Then ffrmTips.Top = Me.tbToolBar.Bottom
+        ffrmTips.TopLevel = False
+        Me.Controls.Add(ffrmTips)
+        ffrmTips.Show()
+        ffrmTips.BringToFront()
+    End Sub
+
+    ' As at start-up, the program ends when the user chooses to install an update.
+    Private Sub mnuUpdater_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUpdater.Click
+        If UpdateCheck() Then End
+    End Sub
+
+    Private Sub mnuBatteryLife_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBatteryLife.Click
+        Dim strTime As String = GetBatteryTime(2)
+        If strTime = "-1" Then strTime = "unknown"
+        Dim strAC As String
+        Select Case GetACStatus()
+            Case 0 : strAC = "off line"
+            Case 1 : strAC = "on line"
+            Case Else : strAC = "unknown"
+        End Select
+        MessageBox.Show("Battery time remaining (h:mm): " & strTime & vbCrLf & "AC power: " & strAC, "Battery Life")
+    End Sub
+
+    ' Opens another copy of the active screen.
+    Private Sub mnuWindowNewWindow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWindowNewWindow.Click
+        If ActiveMdiChild Is Nothing Then Exit Sub
+        Dim child As Form = Activator.CreateInstance(ActiveMdiChild.GetType)
+        child.TopLevel = False
+        child.MdiParent = Me
+        child.Show()
+        child.Tag = 0
+    End Sub
+
+    Private Sub mnuWindowCascade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWindowCascade.Click
+        Me.LayoutMdi(MdiLayout.Cascade)
+    End Sub
+
+    Private Sub mnuWindowTileHorizontal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWindowTileHorizontal.Click
+        Me.LayoutMdi(MdiLayout.TileHorizontal)
+    End Sub
+
+    Private Sub mnuWindowTileVertical_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWindowTileVertical.Click
+        Me.LayoutMdi(MdiLayout.TileVertical)
+    End Sub
+
+    Private Sub mnuWindowArrangeIcons_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWindowArrangeIcons.Click
+        Me.LayoutMdi(MdiLayout.ArrangeIcons)
+    End Sub
+
+#End Region
 
 End Class

@@ -92,7 +92,7 @@ Public Class frmReport
         ' This finds where the file name starts in the full path. Taking the text up to two
         ' characters before it drops the name and its backslash. For example, "C:\Export\a.pdf"
         ' gives position 11 and then "C:\Export".
-        FileNum = InStr(ffrmMain.dlgSave.FileName, IO.Path.GetFileName(ffrmMain.dlgSave.FileName))
+        FileNum = InStr(ffrmMain.dlgSave.FileName, System.IO.Path.GetFileName(ffrmMain.dlgSave.FileName))
         RetStr = Strings.Left(ffrmMain.dlgSave.FileName, FileNum - 2)
 
         'Save Report directory as default

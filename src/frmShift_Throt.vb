@@ -65,20 +65,20 @@ Partial Public Class frmShift_Throt
             For Each cntl In Me.Controls        'find locking buttons locked during previous poll cycle
                 strControlType = TypeName(cntl)
                 If strControlType = "CommandButton" Then
-                    If cntl.Tag = vbChecked Then
+                    If cntl.Tag = CheckState.Checked Then
                         CType(cntl, Button).PerformClick()
                     End If
                 End If
             Next
 
             'check calibration progress
-            If cmdCalibrate.Tag = vbChecked Then              'perform polling button clicks
+            If cmdCalibrate.Tag = CheckState.Checked Then              'perform polling button clicks
                 cmdCalibrate.PerformClick()
             End If
-            If cmdClear_Faults.Tag = vbChecked Then
+            If cmdClear_Faults.Tag = CheckState.Checked Then
                 cmdClear_Faults.PerformClick()
             End If
-            If cmdSetRotation.Tag = vbChecked Then
+            If cmdSetRotation.Tag = CheckState.Checked Then
                 ' The first click disabled this button, and PerformClick raises Click only on an
                 ' enabled, visible button, so it must be enabled again before the poll-driven
                 ' click.
@@ -570,8 +570,8 @@ Partial Public Class frmShift_Throt
         ' The first click only arms Tag and returns. Poll sees the armed Tag and calls
         ' PerformClick, and only that second Click runs the calibration, so the device work always
         ' happens inside a poll cycle.
-        If Not cmdCalibrate.Tag = vbChecked Then
-            cmdCalibrate.Tag = vbChecked            'flag polling routine
+        If Not cmdCalibrate.Tag = CheckState.Checked Then
+            cmdCalibrate.Tag = CheckState.Checked            'flag polling routine
             Exit Sub
         End If
 
@@ -606,14 +606,14 @@ Partial Public Class frmShift_Throt
                 cleanup(0)
         End Select
         ' Disarmed after every outcome so the next Poll does not click again.
-        cmdCalibrate.Tag = vbUnchecked
+        cmdCalibrate.Tag = CheckState.Unchecked
     End Sub
 
     Private Sub cmdClear_Faults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClear_Faults.Click
         Dim FaultsCode As Byte
 
-        If Not cmdClear_Faults.Tag = vbChecked Then
-            cmdClear_Faults.Tag = vbChecked            'flag polling routine
+        If Not cmdClear_Faults.Tag = CheckState.Checked Then
+            cmdClear_Faults.Tag = CheckState.Checked            'flag polling routine
             Exit Sub
         End If
         cmdClear_Faults.Enabled = False         'disable button to prevent re-entry
@@ -622,15 +622,15 @@ Partial Public Class frmShift_Throt
         FaultsCode = InitActionCode(CLEAR_FREEZE, True, True, False)
 
         flxFaults.Visible = False
-        cmdClear_Faults.Tag = vbUnchecked           'clear button status
+        cmdClear_Faults.Tag = CheckState.Unchecked           'clear button status
         cmdClear_Faults.Enabled = True
     End Sub
 
     Private Sub cmdSetRotation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSetRotation.Click
         Dim FaultsCode As Byte
         Dim model As Object
-        If Not cmdSetRotation.Tag = vbChecked Then
-            cmdSetRotation.Tag = vbChecked            'flag polling routine
+        If Not cmdSetRotation.Tag = CheckState.Checked Then
+            cmdSetRotation.Tag = CheckState.Checked            'flag polling routine
             cmdSetRotation.Enabled = False
             Exit Sub
         End If
@@ -663,7 +663,7 @@ Partial Public Class frmShift_Throt
                 'do nothing
 There:
                 ' Disarms and re-enables the button without sending anything to the device.
-                cmdSetRotation.Tag = vbUnchecked            'flag polling routine
+                cmdSetRotation.Tag = CheckState.Unchecked            'flag polling routine
                 cmdSetRotation.Enabled = True
                 Exit Sub
         End Select

@@ -209,7 +209,7 @@ Public Class frmVCLU
                             Dim varPos As Object
                             Dim strPath As String
 
-                            varPos = InStr(ffrmMain.dlgOpen.FileName, Path.GetFileName(ffrmMain.dlgOpen.FileName))
+                            varPos = InStr(ffrmMain.dlgOpen.FileName, IO.Path.GetFileName(ffrmMain.dlgOpen.FileName))
                             strPath = Strings.Left(ffrmMain.dlgOpen.FileName, varPos - 2)
                             SaveSetting(My.Application.Info.Title, "Dialog", "InjReplace", strPath)
                             strNewFileName = ffrmMain.dlgOpen.FileName
