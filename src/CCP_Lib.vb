@@ -136,4 +136,27 @@ Module CCP_Lib
 
     End Function
 
+    ''' <summary>
+    ''' Seed/key access of the selected device to the resources in mask (CAL 1, DAQ 2, PGM &amp;H40).
+    ''' Byte 3 of the GET_SEED reply is the protection status: 0 means the resource is free, so
+    ''' access is granted without UN_LOCK. Otherwise a key would be needed, computed from the seed
+    ''' (blnKey_Reqd True) or received from the device (False); no key algorithm is held here, so
+    ''' access is refused.
+    ''' </summary>
+    Public Function Unlock_Device(ByVal mask As Byte) As Boolean
+        Dim bytSeed() As Byte
+
+        bytSeed = ffrmConnect.oComm.CCP_GET_SEED(mask, 2)
+        ' CCP_GET_SEED returns the reply unchecked; g_failure holds its verification result.
+        If Not IsArrayAllocated(bytSeed) OrElse g_failure <> 0 Then Return False
+        Unlock_Device = (bytSeed(3) = 0)
+    End Function
+
+    ''' <summary>
+    ''' The same access for a control head.
+    ''' </summary>
+    Public Function Unlock_CH(ByVal mask As Byte) As Boolean
+        Unlock_CH = Unlock_Device(mask)
+    End Function
+
 End Module

@@ -9,14 +9,14 @@ Module DESSupport
     Public Const ENCRYPT = 0
 
     Public Sub ProcessDES()
-        DESEncrypt(lKeySched(0, 0), bData(0))
+        DESEncrypt(lKeySched, bData)
     End Sub
 
     Public Sub SetKey(ByVal Mode As Integer)
         For n As Integer = 1 To 8
             bKey(n - 1) = Asc(Mid(sMainHead, n, 1)) - 1
         Next n
-        DESKey(lKeySched(0, 0), bKey(0), Mode)
+        DESKey(lKeySched, bKey, Mode)
     End Sub
 
 

@@ -47,25 +47,9 @@ Module License
     Public DealerNumber As String
 
     Public Declare Function Crypto Lib "cryp2007.dll" (ByVal re As Short, ByVal rn As Short, ByVal DA As Short, ByVal us As Short, ByVal NE As Short, ByVal pkey As Short, ByVal CF As String, ByVal CI As String, ByVal DF As Short) As Short
-    Public Declare Function ResetControlFile Lib "cryp2007.dll" () As Integer
-    Public Declare Function GetEncryptedInfo Lib "cryp2007.dll" (ByVal SCode As String) As Integer
-    Public Declare Function GetRuns Lib "cryp2007.dll" () As Integer
-    Public Declare Function SetActivationCode Lib "cryp2007.dll" (ByVal activa1 As String) As Integer
-    Public Declare Function SetTransferCode Lib "cryp2007.dll" (ByVal NE As Short) As Integer
-    Public Declare Function TransferHardwareID Lib "cryp2007.dll" () As Integer
-    Public Declare Function GetTransferCode Lib "cryp2007.dll" () As Integer
     Public Declare Function SetModuleMask Lib "cryp2007.dll" (ByVal x As Short) As Integer
     Public Declare Function CheckModuleMask Lib "cryp2007.dll" (ByVal x As Short) As Integer
-    Public Declare Function SetGlobals Lib "cryp2007.dll" (ByVal pkey As Integer, ByVal CF As String) As Integer
-    Public Declare Function InetSendCode Lib "cryp2007.dll" (ByVal URL As String, ByVal path As String, ByVal PORT As UInteger, ByVal SCode As String, ByVal PassWord As String) As Integer
-    Public Declare Function InetGetCode Lib "cryp2007.dll" (ByVal inetcode As String) As Integer
-    Public Declare Function GetDaysLeft Lib "cryp2007.dll" () As Short
-    Public Declare Function UsersUpdate Lib "cryp2007.dll" () As Integer
-    Public Declare Function SetTrialSettings Lib "cryp2007.dll" (ByVal rn As Short, ByVal DA As Short, ByVal us As Short, ByVal NE As Short) As Short
-    Public Declare Function LicenseCheck Lib "cryp2007.dll" (ByVal x As Short) As Integer
-    Public Declare Function IsLicensed Lib "cryp2007.dll" (ByVal x As Short) As Integer
     Public Declare Function UsersCheck Lib "cryp2007.dll" () As Integer
-    Public Declare Function CheckActivationCode Lib "cryp2007.dll" (ByVal NE As Short) As Integer
     Public Function blnAuthLevel(ByVal intReqLevl As Integer) As Boolean
         Dim blnAuth As Boolean
         blnAuth = False

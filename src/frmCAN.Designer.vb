@@ -652,7 +652,7 @@ Partial Class frmCAN
         'frmCAN
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(716, 402)
         Me.Controls.Add(Me.fraIPS)
         Me.Controls.Add(Me.fraTrmAssist)

@@ -320,7 +320,7 @@ Partial Class frmCH_Config
         'frmCH_Config
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(699, 253)
         Me.Controls.Add(Me.fraCal)
         Me.Controls.Add(Me.fraConfig)

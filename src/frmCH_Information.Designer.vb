@@ -260,7 +260,7 @@ Partial Class frmCH_Information
         'frmCH_Information
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(803, 196)
         Me.Controls.Add(Me.txtSequence)
         Me.Controls.Add(Me.txtDay)

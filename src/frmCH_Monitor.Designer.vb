@@ -1011,7 +1011,7 @@ Partial Class frmCH_Monitor
         Me.shp_Panel_0.Size = New System.Drawing.Size(23, 23)
         'frmCH_Monitor
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(728, 337)
         Me.Controls.Add(Me.fraPanelButtons)
         Me.Controls.Add(Me.fraGearPos)

@@ -83,7 +83,7 @@
         'frmConnect
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(685, 367)
         Me.ControlBox = False
         Me.Controls.Add(Me.cmdConnectBus)

@@ -1,4 +1,4 @@
-Option Strict Off
+﻿Option Strict Off
 Option Explicit On
 
 ''' <summary>
@@ -178,11 +178,10 @@ Public Class frmConnect
                     MePost_Messages("", "Network Interrogation Complete")
                     TreeDevices.Enabled = True
                     ' When only one device answers, its session is opened at once, without waiting
-                    ' for a click.
+                    ' for a click: selecting it raises TreeDevices_AfterSelect.
                     If TreeDevices.Nodes.Count = 1 Then
-                        TreeDevices.SelectedNode = TreeDevices.Nodes.Item(0)
                         g_blnRxBufferMT = False
-                        TreeDevices_NodeClick(TreeDevices.Nodes.Item(0))
+                        TreeDevices.SelectedNode = TreeDevices.Nodes.Item(0)
                     End If
                     ' Resizing away and back raises SizeChanged. That rescales the fonts of the
                     ' nodes just added so they match the current form size.
@@ -977,17 +976,17 @@ Exception:
     Sub Poll()
     End Sub
 
-    Private Sub oComm_BufferMT()
+    Private Sub oComm_BufferMT() Handles oComm.BufferMT
         g_blnRxBufferMT = True
     End Sub
 
-    Private Sub ofam_famwarning(ByVal message As String)
+    Private Sub ofam_famwarning(ByVal message As String) Handles oFam.FamWarning
         Dim intRetVal As Integer
 
         intRetVal = TimedMsgBox.MsgBoxEx(message, 2, MsgBoxStyle.Critical, "CAN Diagnostics")
     End Sub
 
-    Private Sub oFAM_FamError(ByVal message As String)
+    Private Sub oFAM_FamError(ByVal message As String) Handles oFam.FamError
         Dim lngRetVal As Integer
 
         lngRetVal = TimedMsgBox.MsgBoxEx(message, 2, MsgBoxStyle.Critical, "CAN Diagnostics")
@@ -998,7 +997,7 @@ Exception:
 
     End Sub
 
-    Private Sub oPARAMS_ParamError(ByVal message As String)
+    Private Sub oPARAMS_ParamError(ByVal message As String) Handles oPARAMS.ParamError
         cmdDisconnectDevice.PerformClick()
     End Sub
 

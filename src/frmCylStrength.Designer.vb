@@ -123,7 +123,7 @@ Partial Class frmCylStrength
         'frmCylStrength
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(390, 239)
         Me.Controls.Add(Me.cmdSave)
         Me.Controls.Add(Me.cmdIdleAI)

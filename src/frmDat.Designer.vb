@@ -1093,7 +1093,7 @@ Partial Class frmDat
         'frmDat
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(644, 482)
         Me.Controls.Add(Me.fraVC)
         Me.Controls.Add(Me.fraCommon)

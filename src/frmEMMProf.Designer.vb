@@ -183,7 +183,7 @@ Partial Class frmEMMProf
         'frmEMMProf
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(625, 340)
         Me.Controls.Add(Me.chtProfile)
         Me.Controls.Add(Me.Panel1)

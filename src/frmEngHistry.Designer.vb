@@ -113,7 +113,7 @@ Partial Class frmEngHistry
         'frmEngHistry
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(755, 298)
         Me.Controls.Add(Me.msgHistory)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)

@@ -224,7 +224,7 @@ Partial Class frmEngProfile
         'frmEngProfile
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(643, 308)
         Me.Controls.Add(Me.chtProf)
         Me.Controls.Add(Me.Label1)

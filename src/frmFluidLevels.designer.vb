@@ -1748,7 +1748,7 @@ Partial Class frmFluidLevels
         'frmFluidLevels
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(1236, 494)
         Me.Controls.Add(Me.Panel4)
         Me.Controls.Add(Me.Panel3)

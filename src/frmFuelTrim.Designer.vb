@@ -442,7 +442,7 @@ Partial Class frmFuelTrim
         'frmFuelTrim
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(484, 336)
         Me.Controls.Add(Me.lblFuelTrim_10)
         Me.Controls.Add(Me.cmdGovCntl)

@@ -610,7 +610,7 @@ Partial Class frmGen
         'frmGen
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(560, 455)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.Label4)

@@ -146,7 +146,7 @@ Partial Class frmHistory
         'frmHistory
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(836, 467)
         Me.Controls.Add(Me.CreateEDF)
         Me.Controls.Add(Me.Button2)

@@ -643,7 +643,7 @@ Partial Class frmHrdFlt
         'frmHrdFlt
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(2042, 496)
         Me.Controls.Add(Me.HistoricFaultPanel)
         Me.Controls.Add(Me.OccurredFaultPanel)

@@ -260,7 +260,7 @@ Partial Class frmIPS
         'frmIPS
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(389, 227)
         Me.Controls.Add(Me.txtParam_10)
         Me.Controls.Add(Me.txtParam_9)

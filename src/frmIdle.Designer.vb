@@ -1061,7 +1061,7 @@ Partial Class frmIdle
         'frmIdle
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(1071, 576)
         Me.Controls.Add(Me.Label28)
         Me.Controls.Add(Me.txtAvgAngleOutput)

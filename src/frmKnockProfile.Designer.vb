@@ -151,7 +151,7 @@ Partial Class frmKnockProfile
         'frmKnockProfile
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(647, 312)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.cmdClrProf)

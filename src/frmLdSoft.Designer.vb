@@ -150,7 +150,7 @@ Partial Class frmLdSoft
         'frmLdSoft
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(422, 547)
         Me.Controls.Add(Me.BtnPrepEMM)
         Me.Controls.Add(Me.CmdBurn_6)

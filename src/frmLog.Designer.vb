@@ -1131,7 +1131,7 @@ Partial Class frmLog
         'frmLog
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(985, 507)
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.Label1)

@@ -269,7 +269,7 @@ Partial Class frmMCMTests
         'frmMCMTests
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(346, 304)
         Me.Controls.Add(Me.fraTest)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)

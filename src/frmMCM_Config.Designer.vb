@@ -103,7 +103,7 @@ Partial Class frmMCM_Config
         'frmMCM_Config
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(394, 454)
         Me.Controls.Add(Me.fraCalibrate)
         Me.Name = "frmMCM_Config"

@@ -771,7 +771,7 @@ Partial Class frmMCM_Monitor
         'frmMCM_Monitor
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(772, 335)
         Me.Controls.Add(Me.txtParam_7)
         Me.Controls.Add(Me.Label25)

@@ -306,6 +306,17 @@ Partial Public Class frmMain
         tbToolBar.Height = bottom + tbToolBar.Padding.Bottom
     End Sub
 
+    ' A screen that is added to this window's Controls becomes one of its MDI children, as on
+    ' Windows; Mono cannot make a form in the container's Controls an MDI child afterwards.
+    Protected Overrides Sub OnControlAdded(ByVal e As ControlEventArgs)
+        MyBase.OnControlAdded(e)
+        Dim child = TryCast(e.Control, Form)
+        If child IsNot Nothing AndAlso Not child.TopLevel Then
+            Controls.Remove(child)
+            child.MdiParent = Me
+        End If
+    End Sub
+
 #Region "Menus"
 
     Private Sub mnuFilePageSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFilePageSetup.Click

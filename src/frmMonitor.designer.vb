@@ -1820,7 +1820,7 @@ Partial Class frmMonitor
         'frmMonitor
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(1229, 498)
         Me.Controls.Add(Me.KillBTN)
         Me.Controls.Add(Me.txtMon_64)

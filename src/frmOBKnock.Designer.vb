@@ -222,7 +222,7 @@ Partial Class frmOBKnock
         'frmOBKnock
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(709, 311)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.PictureBox1)

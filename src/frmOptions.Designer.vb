@@ -185,7 +185,7 @@ Partial Class frmOptions
         'frmOptions
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(276, 189)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.RadioButton3)

@@ -35,7 +35,7 @@ Partial Class frmPopUp
         'frmPopUp
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(142, 117)
         Me.ControlBox = False
         Me.Controls.Add(Me.lblText)

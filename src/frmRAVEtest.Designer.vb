@@ -170,7 +170,7 @@ Partial Class frmRAVEtest
         'frmRAVEtest
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(441, 262)
         Me.Controls.Add(Me.txtDn_Missed)
         Me.Controls.Add(Me.lblDnmissed)

@@ -221,7 +221,7 @@ Partial Class frmRPMProf
         'frmRPMProf
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(731, 432)
         Me.Controls.Add(Me.chtProfile)
         Me.Controls.Add(Me.txtEngineRevs)

@@ -54,7 +54,7 @@ Partial Class frmScan
         'frmScan
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(284, 170)
         Me.Controls.Add(Me.txtResponse)
         Me.Controls.Add(Me.txtEntry)

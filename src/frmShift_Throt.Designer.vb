@@ -661,7 +661,7 @@ Partial Class frmShift_Throt
         'frmShift_Throt
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(1056, 464)
         Me.Controls.Add(Me.Label25)
         Me.Controls.Add(Me.cmdSetRotation)

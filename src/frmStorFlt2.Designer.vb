@@ -203,7 +203,7 @@
         'frmStorFlt2
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(859, 217)
         Me.Controls.Add(Me.txtStoredFaults)
         Me.Controls.Add(Me.msgData)

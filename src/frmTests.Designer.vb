@@ -879,7 +879,7 @@ Partial Class frmTests
         'frmTests
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(665, 616)
         Me.Controls.Add(Me.ftrim)
         Me.Controls.Add(Me.KillBTN)

@@ -88,7 +88,7 @@ Partial Class frmTip
         'frmTip
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(442, 262)
         Me.Controls.Add(Me.chkLoadTipsAtStartup)
         Me.Controls.Add(Me.Panel1)

@@ -190,7 +190,7 @@ Partial Class frmTrimAssist
         'frmTrimAssist
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(639, 366)
         Me.Controls.Add(Me.lblArmed)
         Me.Controls.Add(Me.cmdLoadCal)

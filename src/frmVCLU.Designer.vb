@@ -731,7 +731,7 @@ Partial Class frmVCLU
         'frmVCLU
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(533, 473)
         Me.Controls.Add(Me.lblVCLU_11)
         Me.Controls.Add(Me.lblVCLU_1)

@@ -4,16 +4,11 @@ Option Explicit On
 Imports System.IO
 
 Module modCode
-    Public Declare Function GetInputState Lib "user32" () As Long
 
     Declare Function CloseHandle Lib "kernel32" (ByVal hObject As Integer) As Integer
 
     Public Declare Function ReleaseCapture Lib "user32" () As Long
-    Public Declare Function SetCapture Lib "user32" (ByVal hWnd As Long) As Long
     Public Declare Function GetCapture Lib "user32" () As Long
-    Public Declare Sub DESKey Lib "PDSEncryption" Alias "deskey" (ByRef lKeySchedule As Long, ByRef pcKey As Byte, ByVal nEncryptDecrypt As Integer)
-
-    Public Declare Sub DESEncrypt Lib "PDSEncryption" Alias "des" (ByRef lKeySchedule As Long, ByRef pcPlainText As Byte)
 
     Public g_lngInitTxHdl As Long
     Public g_lngInitRxHdl As Long
@@ -137,7 +132,6 @@ Module modCode
 
     Private Declare Sub CopyMemory Lib "kernel32" Alias "RtlMoveMemory" (ByVal dest As Object, ByVal Source As Object, ByVal numbytes As Long)
 
-    Private Declare Function InternetGetConnectedStateEx Lib "wininet.dll" (ByRef lpdwFlags As Long, ByVal lpszConnectionName As String, ByVal dwNameLen As Integer, ByVal dwReserved As Long) As Long
     Private Declare Function InternetGetConnectedState Lib "wininet" (ByRef dwflags As Long, ByVal dwReserved As Long) As Long
 
 

@@ -141,12 +141,12 @@ FileOpen_Exit:
         FileClose(filenumbert)
         filenumbert = FreeFile()
         FileOpen(filenumbert, DESSupport.strSoftwareFileName & ".dec", OpenMode.Binary, OpenAccess.Write)
-        DESKey(lKeySched(0, 0), bKey(0), 1)
+        DESKey(lKeySched, bKey, 1)
         For count = 1 To counter Step 8
             For countin = 0 To 7
                 bytE2(countin) = InbyteX(count + countin)
             Next countin
-            DESEncrypt(lKeySched(0, 0), bytE2(0))
+            DESEncrypt(lKeySched, bytE2)
             For countin = 0 To 7
                 bytE3 = bytE2(countin)
                 FilePut(filenumbert, bytE3)

@@ -85,7 +85,7 @@ Module kernel32
                 lines.Add("[" & lpSectionName & "]")
                 lines.Add(lpKeyName & "=" & lpValue)
             End If
-            File.WriteAllLines(lpFilename, lines.ToArray, Encoding.Default)
+            File.WriteAllBytes(lpFilename, Encoding.Default.GetBytes(String.Join(vbCrLf, lines) & vbCrLf))
             Return 1
         Catch ex As Exception
             Return 0
