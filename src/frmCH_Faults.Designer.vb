@@ -69,9 +69,7 @@ Partial Class frmCH_Faults
         '
         'colDescription
         '
-        Me.colDescription.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
         Me.colDescription.HeaderText = "Description"
-        Me.colDescription.MinimumWidth = 150
         Me.colDescription.Name = "colDescription"
         Me.colDescription.ReadOnly = True
         Me.colDescription.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable

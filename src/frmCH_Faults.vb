@@ -97,6 +97,8 @@ Public Class frmCH_Faults
             ' Lets other window messages be handled between records.
             Application.DoEvents()
         Next r
+        ' The columns are sized again to the rows just added.
+        flexFaults.AutoResizeColumns()
     End Sub
 
     Public Sub New()

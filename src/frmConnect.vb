@@ -1358,6 +1358,12 @@ RETURN_IT:
         Dim Trace As New cTracer()
         Trace.Enter("Treedevices_nodeclick")
 
+        ' A node selected by no user action (the tree selects its first node when it takes the
+        ' focus) opens no session while several devices are listed; the click goes on to select.
+        If e.Action = TreeViewAction.Unknown AndAlso TreeDevices.Nodes.Count > 1 Then
+            TreeDevices.SelectedNode = Nothing
+            Exit Sub
+        End If
         If TreeDevices.SelectedNode.Tag = "" Then Exit Sub    'top nodes have null tags
 
         TreeDevices.Enabled = False
@@ -1429,10 +1435,10 @@ RETURN_IT:
                 Dim ffrmReport As New frmReport
 
                 ffrmReport.Tag = "0"
+                ffrmReport.MdiParent = ffrmMain
                 ffrmReport.Show()
                 ffrmReport.BringToFront()
                 ffrmReport.Focus()
-                ffrmReport.MdiParent = ffrmMain
 
             Case 1   ' Control Head
                 g_strDeviceType = "CH"

@@ -132,7 +132,7 @@ Partial Public Class frmMain
         ffrmMain = Me
 
         ' note that the order you display them here is the order that they are displayed in the Windows menu
-        mnuStrip.Items.AddRange(New ToolStripItem() {mnuFile, mnuEdit, mnuLog, mnuHelp, ToolStripMenuItem1, mnuWindow, ToolStripMenuItem2, mnuDisplayDropdown})
+        mnuStrip.Items.AddRange(New ToolStripItem() {mnuFile, mnuEdit, mnuLicense, mnuLog, mnuHelp, ToolStripMenuItem1, mnuWindow, ToolStripMenuItem2, mnuDisplayDropdown})
         mnuDisplayDropdown.DropDownItems.AddRange(New ToolStripItem() {mnuDisplay1, mnuDisplay2, mnuDisplay3, mnuDisplay4, mnuDisplay5, mnuDisplay6, mnuDisplay7, mnuDisplay8, mnuDisplay9, mnuDisplay10, mnuDisplay11, mnuDisplay12, mnuDisplay13, mnuDisplay14, mnuDisplay19, mnuDisplay20, mnuDisplay23, mnudisplay_24})
         ' This array holds the toolbar buttons, not the menu items, and in its own order.
         ' DataLogging, IPS and btnScreenShot are not in it.

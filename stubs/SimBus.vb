@@ -48,6 +48,7 @@ Namespace VCIWRAPPERLib
         Private m_ObjLen As New Dictionary(Of Integer, Integer)
         Private m_TabAddr As New Dictionary(Of Integer, Long)
         Private m_IdLen As New Dictionary(Of Integer, Integer)
+        Private m_Actions As New Dictionary(Of Integer, List(Of KeyValuePair(Of Long, Byte())))
         Private m_MTA(1) As Long
 
         Public Function ReadByte(ByVal lngAddr As Long) As Byte
@@ -86,6 +87,14 @@ Namespace VCIWRAPPERLib
         Public Sub SetExchangeID(ByVal intPtr As Integer, ByVal bytData() As Byte)
             m_IdLen(intPtr) = Math.Min(bytData.Length, 255)
             WriteBytes(ID_SPACE + intPtr * &H100L, bytData)
+        End Sub
+
+        ''' <summary>
+        ''' What ACTION_SERVICE code intCode writes, besides completing at once.
+        ''' </summary>
+        Public Sub AddActionWrite(ByVal intCode As Integer, ByVal lngAddr As Long, ByVal bytData() As Byte)
+            If Not m_Actions.ContainsKey(intCode) Then m_Actions.Add(intCode, New List(Of KeyValuePair(Of Long, Byte())))
+            m_Actions(intCode).Add(New KeyValuePair(Of Long, Byte())(lngAddr, bytData))
         End Sub
 
         Public Function ObjectAddress(ByVal intIndex As Integer) As Long
@@ -216,6 +225,12 @@ Namespace VCIWRAPPERLib
                         r(3) = CByte(Math.Min(intLen, 255))
                     End If
                 Case &H21           'ACTION_SERVICE: done at once, so object 103 (Ready) keeps reading 0
+                    Dim writes As List(Of KeyValuePair(Of Long, Byte())) = Nothing
+                    If m_Actions.TryGetValue(d(2) * 256 + d(3), writes) Then
+                        For Each w As KeyValuePair(Of Long, Byte()) In writes
+                            WriteBytes(w.Key, w.Value)
+                        Next
+                    End If
                 Case Else
                     r(1) = &H30     'unknown command
             End Select
@@ -344,6 +359,14 @@ Namespace VCIWRAPPERLib
                             If strRight IsNot Nothing Then node.WriteBytes(node.TableAddress(intTable, 0), Values(strRight))
                         Case "mem"          'mem ADDR = value
                             node.WriteBytes(HexAddress(strWords(1)), Values(strRight))
+                        Case "action"       'action N obj M = value, action N mem ADDR = value
+                            Dim lngAddr As Long
+                            Select Case strWords(2).ToLowerInvariant()
+                                Case "obj" : lngAddr = node.ObjectAddress(CInt(Number(strWords(3))))
+                                Case "mem" : lngAddr = HexAddress(strWords(3))
+                                Case Else : Throw New InvalidDataException("action writes obj or mem")
+                            End Select
+                            node.AddActionWrite(CInt(Number(strWords(1))), lngAddr, Values(strRight))
                         Case Else
                             Throw New InvalidDataException("unknown entry '" & strWords(0) & "'")
                     End Select
