@@ -8,7 +8,7 @@ Imports PritaNia
 Public Module App
     ' The settings are kept under the title that the program's own My.Application reads.
     Public ReadOnly Title As String = Global.PritaNia.My.MyProject.Application.Info.Title
-    Public Const Dealer As String = "4711"
+    Public Const Dealer As String = "123456"
 
     Public ReadOnly Property Main As frmMain
         Get
@@ -32,6 +32,33 @@ Public Module App
             Return Module1.ffrmMain
         End Get
     End Property
+
+    ' Addresses of the simulated EMM, control head and MCM (stubs/devices.txt).
+    Public Const EMM As String = "10", ControlHead As String = "20", MCM As String = "30"
+
+    ''' <summary>
+    ''' Opens a session with the simulated device at the given address as a user does: Go On Bus
+    ''' (when off the bus), then a click on its entry in the device list. An open session with
+    ''' another device is disconnected first.
+    ''' </summary>
+    Public Sub OpenSession(address As String)
+        Dim window = Connect
+        Dim node As TreeNode = window.TreeDevices.SelectedNode
+        If window.cmdDisconnectDevice.Enabled AndAlso node IsNot Nothing AndAlso node.Tag = address Then Exit Sub
+        If window.cmdDisconnectDevice.Enabled Then window.cmdDisconnectDevice.PerformClick()
+        If window.TreeDevices.Nodes.Count = 0 Then window.cmdConnectBus.PerformClick()
+        For Each device As TreeNode In window.TreeDevices.Nodes
+            If device.Tag = address Then
+                ' A click with the mouse on the entry, as only a user's selection opens a session.
+                Dim click As New MouseEventArgs(MouseButtons.Left, 1, device.Bounds.X + 2, device.Bounds.Y + 2, 0)
+                For Each handler In {"OnMouseDown", "OnMouseUp"}
+                    GetType(Control).GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(window.TreeDevices, {click})
+                Next
+                Exit Sub
+            End If
+        Next
+        Throw New Exception("No device at address " & address & " on the bus")
+    End Sub
 
     Public ReadOnly Property Connect As frmConnect
         Get

@@ -7,7 +7,7 @@ Public Class StartTests
                    Dim main = App.Main
                    Assert.Equal(App.Dealer, GetSetting(App.Title, "Options", "Dealer Number", ""))
                    Assert.True(App.Connect.Visible)
-                   Assert.Equal("CAN interface ready to connect", App.Connect.lblResponse.Text)
+                   Assert.NotEmpty(App.Connect.strSerial_Number)
                    Assert.True(App.Connect.cmdConnectBus.Enabled)
                End Sub)
     End Sub
