@@ -8,7 +8,7 @@ Public Class SessionTests
                    Assert.Equal(3, App.Connect.TreeDevices.Nodes.Count)
                    Assert.Equal("EMM", modCode.g_strDeviceType)
                    Assert.True(App.Main.monitor.Available)
-                   Assert.True(App.Main.tmrPoll.Enabled)
+                   Assert.True(App.Connect.cmdDisconnectDevice.Enabled)
                End Sub)
     End Sub
 End Class
