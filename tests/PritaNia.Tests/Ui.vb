@@ -45,13 +45,22 @@ Public Module Ui
             End If
         End SyncLock
         Dim failure As Exception = Nothing
-        host.Invoke(Sub()
-                        Try
-                            action()
-                        Catch ex As Exception
-                            failure = ex
-                        End Try
-                    End Sub)
+        ' The action waits while the program is inside a message pump of its own (DoEvents, a
+        ' dialog), as a user's click is taken only once the program is back at rest.
+        Dim ran As Boolean = False
+        While Not ran
+            host.Invoke(Sub()
+                            Dim stack As String = Environment.StackTrace
+                            If stack.Contains("Application.DoEvents") OrElse stack.Contains("ShowDialog") Then Exit Sub
+                            ran = True
+                            Try
+                                action()
+                            Catch ex As Exception
+                                failure = ex
+                            End Try
+                        End Sub)
+            If Not ran Then Thread.Sleep(50)
+        End While
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
