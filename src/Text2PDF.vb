@@ -823,3 +823,29 @@ Err_Init:
 
 
 End Module
+
+''' <summary>
+''' Hands the PDF library the font files of this machine (Debian fonts-dejavu-core): where no
+''' Windows font interface exists, PDFsharp cannot read a font's data by itself. Courier New, the
+''' report's font, is drawn with DejaVu Sans Mono, every other family with DejaVu Sans.
+''' </summary>
+Public Class DejaVuFontResolver
+    Implements PdfSharp.Fonts.IFontResolver
+    Public Const FontFolder As String = "/usr/share/fonts/truetype/dejavu/"
+
+    Public Function ResolveTypeface(ByVal familyName As String, ByVal isBold As Boolean, ByVal isItalic As Boolean) As PdfSharp.Fonts.FontResolverInfo Implements PdfSharp.Fonts.IFontResolver.ResolveTypeface
+        Dim face As String = If(familyName.StartsWith("Courier", StringComparison.OrdinalIgnoreCase), "DejaVuSansMono", "DejaVuSans")
+        If isBold And isItalic Then
+            face &= "-BoldOblique"
+        ElseIf isBold Then
+            face &= "-Bold"
+        ElseIf isItalic Then
+            face &= "-Oblique"
+        End If
+        Return New PdfSharp.Fonts.FontResolverInfo(face)
+    End Function
+
+    Public Function GetFont(ByVal faceName As String) As Byte() Implements PdfSharp.Fonts.IFontResolver.GetFont
+        Return IO.File.ReadAllBytes(FontFolder & faceName & ".ttf")
+    End Function
+End Class

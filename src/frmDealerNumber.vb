@@ -20,10 +20,14 @@ Public Class frmDealerNumber
     End Sub
 
     ''' <summary>
-    ''' A blank entry saves nothing, so a waiting start-up keeps waiting.
+    ''' Only a six-digit number is saved: the EMM keeps the last servicing dealer as six digits
+    ''' (Update_Last_Serviced). Anything else saves nothing, so a waiting start-up keeps waiting.
     ''' </summary>
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
-        If Trim(txtDealerNumber.Text) = "" Then Exit Sub
+        If Not Trim(txtDealerNumber.Text) Like "######" Then
+            MessageBox.Show("The dealer number has six digits.", "Dealer Number")
+            Exit Sub
+        End If
 
         DealerNumber = Trim(txtDealerNumber.Text)
         SaveSetting(My.Application.Info.Title, "Options", "Dealer Number", DealerNumber)

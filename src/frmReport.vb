@@ -112,6 +112,9 @@ Public Class frmReport
             Exit Sub
         End Try
 
+        ' The PDF library finds its fonts through this resolver, which is set once per run.
+        If PdfSharp.Fonts.GlobalFontSettings.FontResolver Is Nothing Then PdfSharp.Fonts.GlobalFontSettings.FontResolver = New DejaVuFontResolver
+
         'Create new PDF
         mydoc = New PdfDocument()
         mydoc.Info.Title = _

@@ -11,7 +11,7 @@ Public Class FilesTests
                        If f.Name = "frmReport" Then f.Tag = "1" : f.Close()
                    Next
                    Dim r As New frmReport
-                   Dim target = Path.Combine(Path.GetTempPath, "files-emm.pdf")
+                   Dim target = IO.Path.Combine(IO.Path.GetTempPath, "files-emm.pdf")
                    If File.Exists(target) Then File.Delete(target)
                    Dim form = GetType(CommonDialog).GetField("form", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(App.Main.dlgSave)
                    Dim h As EventHandler = Sub(s, e)

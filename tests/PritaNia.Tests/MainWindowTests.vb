@@ -6,7 +6,7 @@ Public Class MainWindowTests
         Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = name)
     End Function
 
-    Private Shared Function Dialog(click As ToolStripItem) As String
+    Private Shared Function Dialog(click As Object) As String
         Ui.Dialogs.Clear()
         click.PerformClick()
         Ui.Wait(700)
@@ -57,6 +57,9 @@ Public Class MainWindowTests
                    dealerForm.txtDealerNumber.Text = ""
                    App.Main.mnuEditPaste.PerformClick()
                    Assert.Equal(App.Dealer, dealerForm.txtDealerNumber.Text)
+                   dealerForm.txtDealerNumber.Text = "12345"
+                   Assert.Contains("six digits", Dialog(dealerForm.cmdOK))
+                   Assert.Equal(App.Dealer, GetSetting(App.Title, "Options", "Dealer Number", ""))
                    dealerForm.Close()
                    App.Main.mnuEditOptions.PerformClick()
                    Assert.NotNull(OpenForm("frmOptions"))
