@@ -175,7 +175,7 @@ Public Class CInjector
         Select Case mvarInj_type
 
             Case "mult_LUVC"
-                With frmVCLU
+                With CType(Application.OpenForms("frmVCLU"), frmVCLU)
                     For i = 1 To 12
                         ' For mult_LUVC, F holds the raw word read from the module, so it is
                         ' divided by 250 here to match the form's scale. The LUVC branch below
@@ -250,7 +250,7 @@ Public Class CInjector
                     End If
                 End With
             Case "LUVC"
-                With frmVCLU
+                With CType(Application.OpenForms("frmVCLU"), frmVCLU)
                     For i = 1 To 8
                         If CDbl(.txtCubic(i - 1).Text) <> Val(F(i)) Then
                             .txtCubic(i - 1).BackColor = Color.Yellow

@@ -154,6 +154,8 @@ Public Class frmCAN
                 Exit Sub
             End If
             If fraH2OPressure.Enabled And Not optH2O(0).Checked Then
+                prgH2OPres.Visible = True
+                txtH2OPres.Visible = True
                 strTemp = ffrmConnect.oPARAMS.press_water
                 txtH2OPres.Text = strTemp & "%"
                 ' "ERR" has to be caught before CInt, which would throw on it. The label still
@@ -829,6 +831,12 @@ setdone:
     Private Sub optIPS_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optIPS_2.CheckedChanged
         If optIPS(2).Checked Then
             optIPS_Click(2)
+        End If
+    End Sub
+
+    Private Sub optIPS_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optIPS_3.CheckedChanged
+        If optIPS(3).Checked Then
+            optIPS_Click(3)
         End If
     End Sub
 

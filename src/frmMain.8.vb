@@ -301,7 +301,7 @@ Partial Public Class frmMain
         tbToolBar.PerformLayout()
         Dim bottom As Integer = 0
         For Each item As ToolStripItem In tbToolBar.Items
-            If item.Available Then bottom = Math.Max(bottom, item.Bounds.Bottom)
+            If item.Available Then bottom = Math.Max(bottom, item.Bounds.Bottom + item.Margin.Bottom)
         Next
         tbToolBar.Height = bottom + tbToolBar.Padding.Bottom
     End Sub

@@ -250,11 +250,20 @@ Partial Public Class frmMonitor
     ''' <summary>
     ''' Any parameter error stops monitoring. The message is not used.
     ''' </summary>
-    Private Sub PARAMS_ParamError(ByVal message As String)
+    Private Sub PARAMS_ParamError(ByVal message As String) Handles PARAMS.ParamError
         blnActive = False
     End Sub
-    Private Sub txtMon_MouseDown(ByVal Index As Integer, ByVal Button As Integer, ByVal Shift As Integer, ByVal x As Single, ByVal y As Single)
-        If Button = MouseButtons.Right Then
+    Private Sub txtMon_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles _
+        txtMon_0.MouseDown, txtMon_1.MouseDown, txtMon_2.MouseDown, txtMon_3.MouseDown, txtMon_4.MouseDown, txtMon_5.MouseDown, txtMon_6.MouseDown, txtMon_7.MouseDown, txtMon_8.MouseDown, _
+        txtMon_9.MouseDown, txtMon_10.MouseDown, txtMon_11.MouseDown, txtMon_12.MouseDown, txtMon_13.MouseDown, txtMon_14.MouseDown, txtMon_15.MouseDown, txtMon_16.MouseDown, txtMon_17.MouseDown, _
+        txtMon_18.MouseDown, txtMon_19.MouseDown, txtMon_20.MouseDown, txtMon_21.MouseDown, txtMon_22.MouseDown, txtMon_23.MouseDown, txtMon_24.MouseDown, txtMon_25.MouseDown, txtMon_26.MouseDown, _
+        txtMon_27.MouseDown, txtMon_28.MouseDown, txtMon_29.MouseDown, txtMon_30.MouseDown, txtMon_31.MouseDown, txtMon_32.MouseDown, txtMon_33.MouseDown, txtMon_34.MouseDown, txtMon_35.MouseDown, _
+        txtMon_36.MouseDown, txtMon_37.MouseDown, txtMon_38.MouseDown, txtMon_39.MouseDown, txtMon_40.MouseDown, txtMon_41.MouseDown, txtMon_42.MouseDown, txtMon_43.MouseDown, txtMon_44.MouseDown, _
+        txtMon_45.MouseDown, txtMon_46.MouseDown, txtMon_47.MouseDown, txtMon_48.MouseDown, txtMon_49.MouseDown, txtMon_50.MouseDown, txtMon_51.MouseDown, txtMon_52.MouseDown, txtMon_53.MouseDown, _
+        txtMon_54.MouseDown, txtMon_55.MouseDown, txtMon_56.MouseDown, txtMon_57.MouseDown, txtMon_58.MouseDown, txtMon_59.MouseDown, txtMon_60.MouseDown, txtMon_61.MouseDown, txtMon_62.MouseDown, _
+        txtMon_63.MouseDown, txtMon_64.MouseDown
+        Dim Index As Integer = getIndex(sender, txtMon)
+        If e.Button = MouseButtons.Right Then
             SetCapture(ffrmMain.Handle)
             ' Errors from here on are skipped, so an Index outside varMinMax, or varMinMax not yet
             ' sized, leaves the values unchanged with no exception.

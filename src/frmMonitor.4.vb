@@ -37,6 +37,7 @@ Partial Public Class frmMonitor
         txtCombMode = New TextBox() {txtCombMode_0, txtCombMode_1, txtCombMode_2, txtCombMode_3, txtCombMode_4, txtCombMode_5}
         lblCombMode = New Label() {lblCombMode_0, lblCombMode_1, lblCombMode_2, lblCombMode_3, lblCombMode_4, lblCombMode_5}
         IDENT = New cIdentity
+        PARAMS = ffrmConnect.oPARAMS
 
 
         ' initiates varMinMax

@@ -50,19 +50,6 @@ Partial Public Class frmMonitor
 
 #Region "monitoring window"
 
-    Private Sub txtMon_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles _
-    txtMon_0.MouseMove, txtMon_1.MouseMove, txtMon_2.MouseMove, txtMon_3.MouseMove, txtMon_4.MouseMove, txtMon_5.MouseMove, txtMon_6.MouseMove, _
-    txtMon_7.MouseMove, txtMon_8.MouseMove, txtMon_9.MouseMove, txtMon_10.MouseMove, txtMon_11.MouseMove, txtMon_12.MouseMove, txtMon_13.MouseMove, _
-    txtMon_14.MouseMove, txtMon_15.MouseMove, txtMon_16.MouseMove, txtMon_17.MouseMove, txtMon_18.MouseMove, txtMon_19.MouseMove, txtMon_20.MouseMove, _
-    txtMon_21.MouseMove, txtMon_22.MouseMove, txtMon_23.MouseMove, txtMon_24.MouseMove, txtMon_25.MouseMove, txtMon_26.MouseMove, txtMon_27.MouseMove, _
-    txtMon_28.MouseMove, txtMon_29.MouseMove, txtMon_30.MouseMove, txtMon_31.MouseMove, txtMon_32.MouseMove, txtMon_33.MouseMove, txtMon_34.MouseMove, _
-    txtMon_35.MouseMove, txtMon_36.MouseMove, txtMon_37.MouseMove, txtMon_38.MouseMove, txtMon_39.MouseMove, txtMon_40.MouseMove, txtMon_41.MouseMove, _
-    txtMon_42.MouseMove, txtMon_43.MouseMove, txtMon_44.MouseMove, txtMon_45.MouseMove, txtMon_46.MouseMove, txtMon_47.MouseMove, txtMon_48.MouseMove, _
-    txtMon_49.MouseMove, txtMon_50.MouseMove, txtMon_51.MouseMove, txtMon_52.MouseMove, txtMon_53.MouseMove, txtMon_54.MouseMove, txtMon_55.MouseMove, _
-    txtMon_56.MouseMove, txtMon_57.MouseMove, txtMon_58.MouseMove, txtMon_59.MouseMove, txtMon_60.MouseMove, txtMon_61.MouseMove, txtMon_62.MouseMove
-
-
-    End Sub
     '-----------------------------------------------------------
     Private Sub KillBTN_Click(sender As System.Object, e As System.EventArgs) Handles KillBTN.Click
 

@@ -20,6 +20,7 @@ Partial Public Class frmMonitor
     Private blnActive As Boolean
 
     Private IDENT As cIdentity
+    Private WithEvents PARAMS As cParameters
     ''' <summary>
     ''' A Microsoft.VisualBasic.Collection, whose items are indexed from 1, not 0.
     ''' </summary>

@@ -103,11 +103,11 @@ Public Class frmOptions
         End If
     End Sub
 
-    Private Sub unitOpt1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub unitOpt1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles unitOpt1.CheckedChanged
         SaveSetting(My.Application.Info.Title, "Settings", "Unit", CStr(1))
     End Sub
 
-    Private Sub unitOpt0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub unitOpt0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles unitOpt0.CheckedChanged
         SaveSetting(My.Application.Info.Title, "Settings", "Unit", CStr(0))
     End Sub
 End Class

@@ -60,6 +60,7 @@ Partial Class frmScan
         Me.Controls.Add(Me.txtEntry)
         Me.Controls.Add(Me.lblScan)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
         Me.Name = "frmScan"
         Me.Text = "Scanner"
         Me.ResumeLayout(False)

@@ -5,7 +5,7 @@ Public Class frmScan
     Const FIRST_SCAN_STATE As Integer = 1
     Const SECOND_SCAN_STATE As Integer = 2
 
-    Private Sub Form_QueryUnload(ByVal Cancel As Integer, ByVal UnloadMode As Integer)
+    Private Sub Form_QueryUnload(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         If (scanState <> 2) Then strSN = Nothing
     End Sub
 

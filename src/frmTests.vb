@@ -54,8 +54,7 @@ Public Class frmTests
             Next
             ' Runs the stop request queued by KillBTN_Click, which set Tag to 1.
             If KillBTN.Tag = 1 Then KillBTN_Click(KillBTN, New System.EventArgs)
-            ' Runs every click queued since the last pass. Slots 28 and 29 of cmdTest hold
-            ' Nothing, which is why each slot is checked first.
+            ' Runs every click queued since the last pass.
             For i = 0 To UBound(cmdTest)
                 If Not cmdTest(i) Is Nothing Then
                     If cmdTest(i).Tag = 1 Then
@@ -602,7 +601,7 @@ Public Class frmTests
     End Sub
     ''' <summary>
     ''' The arrays are built right after InitializeComponent. Everything else indexes them by
-    ''' position, so slot n must stay cmdTest_n. Slots 28 and 29 are left empty.
+    ''' position, so slot n must stay cmdTest_n.
     ''' </summary>
     Sub New()
         ' This call is required by the Windows Form Designer.
@@ -611,7 +610,7 @@ Public Class frmTests
         ' Add any initialization after the InitializeComponent() call.
         '  pass cmdTest array for main buttons
         Dim i As Integer
-        cmdTest = New Button() {cmdTest_0, cmdTest_1, cmdTest_2, cmdTest_3, cmdTest_4, cmdTest_5, cmdTest_6, cmdTest_7, cmdTest_8, cmdTest_9, cmdTest_10, cmdTest_11, cmdTest_12, cmdTest_13, cmdTest_14, cmdTest_15, cmdTest_16, cmdTest_17, cmdTest_18, cmdTest_19, cmdTest_20, cmdTest_21, cmdTest_22, cmdTest_23, cmdTest_24, cmdTest_25, cmdTest_26, cmdTest_27, Nothing, Nothing, cmdTest_30, cmdTest_31, cmdTest_32, cmdTest_33, cmdTest_34, cmdTest_35, cmdTest_36, cmdTest_37, cmdTest_38, cmdTest_39, cmdTest_40}
+        cmdTest = New Button() {cmdTest_0, cmdTest_1, cmdTest_2, cmdTest_3, cmdTest_4, cmdTest_5, cmdTest_6, cmdTest_7, cmdTest_8, cmdTest_9, cmdTest_10, cmdTest_11, cmdTest_12, cmdTest_13, cmdTest_14, cmdTest_15, cmdTest_16, cmdTest_17, cmdTest_18, cmdTest_19, cmdTest_20, cmdTest_21, cmdTest_22, cmdTest_23, cmdTest_24, cmdTest_25, cmdTest_26, cmdTest_27, cmdTest_28, cmdTest_29, cmdTest_30, cmdTest_31, cmdTest_32, cmdTest_33, cmdTest_34, cmdTest_35, cmdTest_36, cmdTest_37, cmdTest_38, cmdTest_39, cmdTest_40}
         'pass txtTest array for txtboxes
         txtTest = New TextBox() {txtTest_0, txtTest_1}
         'pass cmdTest_Ind array for data buttons
@@ -882,7 +881,6 @@ Public Class frmTests
                 cmdTest(i).Height = 30 * mfactor
             Next i
             For i = 28 To 29
-                ' These slots are Nothing in cmdTest, so this loop places no buttons.
                 If Not cmdTest(i) Is Nothing Then
                     cmdTest(i).Width = 76 * mfactor
                     cmdTest(i).Height = 47 * mfactor

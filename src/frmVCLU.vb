@@ -157,7 +157,7 @@ Public Class frmVCLU
                     Case vbCancel
                         ' Do nothing
                     Case vbYes
-                        frmScan.Show()
+                        frmScan.ShowDialog()
                         blnValid = False
                         Select Case ffrmConnect.oFam.varCodeType
                             Case 2
@@ -287,11 +287,11 @@ Public Class frmVCLU
         From_TXTBOX = True ' success
     End Function
     '====================================================================
-    Private Sub INJECTOR_Error(ByVal message As String)
+    Private Sub INJECTOR_Error(ByVal message As String) Handles INJECTOR.errorMsg
         MsgBoxEx(message, 2, vbCritical, "cInjector")
     End Sub
 
-    Private Sub INJECTOR_ProgressPercent(ByVal CurrPercent As Integer, ByVal CylNum As Integer)
+    Private Sub INJECTOR_ProgressPercent(ByVal CurrPercent As Integer, ByVal CylNum As Integer) Handles INJECTOR.ProgressPercent
         ffrmMain.sbStatusBar.Items(0).Text = My.Resources.Snipe_Diagnostics._2021 & CylNum
         ffrmMain.ToolStripProgressBar1.Value = CurrPercent
     End Sub
@@ -428,13 +428,13 @@ Public Class frmVCLU
             App_Path & "PDS_data\"), ".dat", _
             "Save old Injector data", OLDINJ.Serial & ".dat", 0, True) Then
             Dim varPos As Object
-            varPos = ffrmMain.dlgSave.FileName.LastIndexOf("\")
+            varPos = ffrmMain.dlgSave.FileName.LastIndexOf(IO.Path.DirectorySeparatorChar)
 
             strPath = Strings.Left(ffrmMain.dlgSave.FileName, varPos)
             SaveSetting(My.Application.Info.Title, "Dialog", "InjReplace", strPath)
-            filename = ffrmMain.dlgOpen.FileName ' to be killed later
+            filename = ffrmMain.dlgSave.FileName ' to be killed later
             intFileNr = FreeFile()
-            FileOpen(intFileNr, ffrmMain.dlgOpen.FileName, OpenMode.Binary)
+            FileOpen(intFileNr, ffrmMain.dlgSave.FileName, OpenMode.Binary)
             Y = 1
             While Y <= Len(ltmp)
                 For X = 0 To 7
