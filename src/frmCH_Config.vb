@@ -69,7 +69,8 @@ Public Class frmCH_Config
             ' Enable the textboxes that are allowed to be edited later
             For Index = LBound(txtParam) + 1 To UBound(txtParam)
                 ' Starting one past the lower bound keeps txtParam(0), the version, read-only.
-                txtParam(Index).Enabled = True
+                ' Neutral throttle scaling stays Engineering level only, as set in New.
+                txtParam(Index).Enabled = License.blnAuthLevel(SecurityLevel.Engineering)
             Next
             For Index = LBound(lstParam) To UBound(lstParam)
                 lstParam(Index).Enabled = True
@@ -303,6 +304,7 @@ ErrorExit:
         ' Check to see if the button should be latched or not
         If Not cmdSet.Tag = 1 Then
             cmdSet.Tag = 1
+            Exit Sub
         Else
             cmdSet.Tag = 0
             cmdSet.Enabled = False

@@ -10,23 +10,6 @@ Partial Public Class frmCH_Monitor
     ' following 2 arrays used for both single and dual lists (added 0's where necessary to match)
     ' following 2 arrays used for dual SYNC LEDs (Senna)
 
-	Private Sub Form_QueryUnload(ByVal Cancel As Integer, ByVal UnloadMode As Integer)
-        ' Marks the window as unloading so the next Poll closes it rather than uploading.
-        Me.Tag = CInt(1)
-        If blnActive = True Then
-            blnActive = False
-            Cancel = CInt(1)
-        End If
-		' A minimized window's bounds are not its normal position, so the position is saved only
-		' when it is not minimized.
-		If Me.WindowState <> System.Windows.Forms.FormWindowState.Minimized Then
-			SaveSetting(My.Application.Info.Title, "Settings", "CH_monitorLeft", CStr(Me.Left))
-			SaveSetting(My.Application.Info.Title, "Settings", "CH_monitorTop", CStr(Me.Top))
-			SaveSetting(My.Application.Info.Title, "Settings", "CH_monitorWidth", CStr(Me.Width))
-			SaveSetting(My.Application.Info.Title, "Settings", "CH_monitorHeight", CStr(Me.Height))
-		End If
-		Me.Close()
-	End Sub
 	Public Sub ConfigForm()
         'configure the form to display the appropriate labels for the CH monitor
         Dim vData() As Byte

@@ -314,6 +314,7 @@ Partial Public Class frmFluidLevels
 		' code used for live readings
 		Call ReadLiveData()
 		
+		blnActive = False
 	End Sub
 	
 	''' <summary>

@@ -129,11 +129,7 @@ Partial Public Class frmFluidLevels
         End If
     End Sub
 
-    ''' <summary>
-    ''' This handler is also attached to the low-alarm buttons, but it only searches optHiArm for
-    ''' the sender's name.
-    ''' </summary>
-    Private Sub optHiArm_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optHiArm_0.CheckedChanged, optHiArm_1.CheckedChanged, optHiArm_2.CheckedChanged, optHiArm_3.CheckedChanged, optHiArm_4.CheckedChanged, optHiArm_5.CheckedChanged, optHiArm_6.CheckedChanged, optHiArm_7.CheckedChanged, optLoArm_0.CheckedChanged, optLoArm_1.CheckedChanged, optLoArm_2.CheckedChanged, optLoArm_3.CheckedChanged, optLoArm_4.CheckedChanged, optLoArm_5.CheckedChanged, optLoArm_6.CheckedChanged, optLoArm_7.CheckedChanged
+    Private Sub optHiArm_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optHiArm_0.CheckedChanged, optHiArm_1.CheckedChanged, optHiArm_2.CheckedChanged, optHiArm_3.CheckedChanged, optHiArm_4.CheckedChanged, optHiArm_5.CheckedChanged, optHiArm_6.CheckedChanged, optHiArm_7.CheckedChanged
         Dim Index As Integer = -1
         Dim i As Integer
         For i = 0 To UBound(optHiArm)

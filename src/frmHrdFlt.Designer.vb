@@ -168,7 +168,6 @@ Partial Class frmHrdFlt
         '
         Me.lbHardFaults.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbHardFaults.FormattingEnabled = True
-        Me.lbHardFaults.ItemHeight = 19
         Me.lbHardFaults.Location = New System.Drawing.Point(3, 86)
         Me.lbHardFaults.Name = "lbHardFaults"
         Me.lbHardFaults.Size = New System.Drawing.Size(669, 118)
@@ -453,7 +452,6 @@ Partial Class frmHrdFlt
         '
         Me.lbOccurredFaults.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbOccurredFaults.FormattingEnabled = True
-        Me.lbOccurredFaults.ItemHeight = 19
         Me.lbOccurredFaults.Location = New System.Drawing.Point(4, 86)
         Me.lbOccurredFaults.Name = "lbOccurredFaults"
         Me.lbOccurredFaults.Size = New System.Drawing.Size(668, 118)
@@ -577,7 +575,6 @@ Partial Class frmHrdFlt
         '
         Me.lbHistoricFaults.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbHistoricFaults.FormattingEnabled = True
-        Me.lbHistoricFaults.ItemHeight = 19
         Me.lbHistoricFaults.Location = New System.Drawing.Point(4, 86)
         Me.lbHistoricFaults.Name = "lbHistoricFaults"
         Me.lbHistoricFaults.Size = New System.Drawing.Size(666, 118)

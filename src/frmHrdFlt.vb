@@ -213,10 +213,10 @@ Public Sub Poll(Optional ByVal screen As Integer = 0)
                     End If
 
                     ' Quarter units, so a raw 40 gives 10.
-                    varFreeze(8, bytCountA + bytCount) = bytRxData(9 + (bytCount * 16)) / 4 ' Exhaust pressure inches H2O
-                    varFreeze(9, bytCountA + bytCount) = bytRxData(10 + (bytCount * 16)) / 4 ' water pressure psi
+                    varFreeze(8, bytCountA + bytCount) = bytRxData(9 + (bytCount * 16)) / 4 ' water pressure
+                    varFreeze(9, bytCountA + bytCount) = bytRxData(10 + (bytCount * 16)) / 4 ' system voltage
                     ' Eighth units, so a raw 100 gives 12.5 V.
-                    varFreeze(10, bytCountA + bytCount) = bytRxData(11 + (bytCount * 16)) / 8 ' system voltage
+                    varFreeze(10, bytCountA + bytCount) = bytRxData(11 + (bytCount * 16)) / 8 ' battery voltage
                 Next
                 bytCountA += 4
                 bytCountB += 1
@@ -587,9 +587,9 @@ Private Sub lbHardFaults_SelectedIndexChanged(ByVal sender As System.Object, ByV
     ' The resource key is an underscore, then the code padded to three characters with spaces
     ' turned into zeros, then _0 for the display text, _1 for the time to activate or _2 for the
     ' information.
-    HrdFaultDisp.Text = My.Resources.Faults.ResourceManager.GetString("_" + padLeft(HrdFaultCodeVal.Text, 3).Replace(" ", "0") + "_0")
-    HrdFaultTime.Text = My.Resources.Faults.ResourceManager.GetString("_" + padLeft(HrdFaultCodeVal.Text, 3).Replace(" ", "0") + "_1")
-    ActiveInformationValue.Text = My.Resources.Faults.ResourceManager.GetString("_" + padLeft(HrdFaultCodeVal.Text, 3).Replace(" ", "0") + "_2")
+    HrdFaultDisp.Text = My.Resources.Faults.ResourceManager.GetString("_" + padRight(HrdFaultCodeVal.Text, 3).Replace(" ", "0") + "_0")
+    HrdFaultTime.Text = My.Resources.Faults.ResourceManager.GetString("_" + padRight(HrdFaultCodeVal.Text, 3).Replace(" ", "0") + "_1")
+    ActiveInformationValue.Text = My.Resources.Faults.ResourceManager.GetString("_" + padRight(HrdFaultCodeVal.Text, 3).Replace(" ", "0") + "_2")
 
 End Sub
 
@@ -643,9 +643,9 @@ End Sub
 Private Sub lbOccurredFaults_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbOccurredFaults.SelectedIndexChanged
     If lbOccurredFaults.SelectedItem Is Nothing Then Exit Sub
     OccurredFaultCodeVal.Text = lbOccurredFaults.SelectedItem.ToString.Substring(0, lbOccurredFaults.SelectedItem.ToString.IndexOf(" -"))
-    OccurredFaultDisp.Text = My.Resources.Faults.ResourceManager.GetString("_" + padLeft(OccurredFaultCodeVal.Text, 3).Replace(" ", "0") + "_0")
-    OccurredFaultTime.Text = My.Resources.Faults.ResourceManager.GetString("_" + padLeft(OccurredFaultCodeVal.Text, 3).Replace(" ", "0") + "_1")
-    OccurredInformationValue.Text = My.Resources.Faults.ResourceManager.GetString("_" + padLeft(OccurredFaultCodeVal.Text, 3).Replace(" ", "0") + "_2")
+    OccurredFaultDisp.Text = My.Resources.Faults.ResourceManager.GetString("_" + padRight(OccurredFaultCodeVal.Text, 3).Replace(" ", "0") + "_0")
+    OccurredFaultTime.Text = My.Resources.Faults.ResourceManager.GetString("_" + padRight(OccurredFaultCodeVal.Text, 3).Replace(" ", "0") + "_1")
+    OccurredInformationValue.Text = My.Resources.Faults.ResourceManager.GetString("_" + padRight(OccurredFaultCodeVal.Text, 3).Replace(" ", "0") + "_2")
 End Sub
 
 Private Sub lbHistoricFaults_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbHistoricFaults.SelectedIndexChanged

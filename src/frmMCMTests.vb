@@ -13,7 +13,7 @@ Public Class frmMCMTests
     Private FirstTime As Boolean
     Private sngTime As Single
 
-    Private Sub Form_Load()
+    Private Sub Form_Load() Handles MyBase.Load
         SetFormFonts(Me)
         Me.Left = GetSetting(My.Application.Info.Title, "Settings", "MCMtestsLeft", 1000)
         Me.Top = GetSetting(My.Application.Info.Title, "Settings", "MCMtestsTop", 1000)
@@ -59,6 +59,9 @@ Public Class frmMCMTests
         End Select
 
         blnActive = False
+    End Sub
+    Private Sub cmdTest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTest_0.Click, cmdTest_1.Click, cmdTest_2.Click, cmdTest_3.Click, cmdTest_4.Click, cmdTest_5.Click
+        cmdTest_Click(getIndex(sender, cmdTest))
     End Sub
     Private Sub cmdTest_Click(ByVal Index As Integer)
         Dim Status As Byte
@@ -211,15 +214,15 @@ Public Class frmMCMTests
                 Prev_Mode = 1
         End Select
     End Sub
-    Private Sub Form_QueryUnload(ByVal Cancel As Integer, ByVal UnloadMode As Integer)
+    Private Sub Form_QueryUnload(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ' Tag 1 makes Poll skip its checks during unload.
         Me.Tag = 1
         ' With a test still running, the Tag goes back to 0 so polling resumes.
-        If blnTestFinished = False Then Me.Tag = 0 : Cancel = 1 : Exit Sub
-        If blnActive = True Then Cancel = 1 : Exit Sub
+        If blnTestFinished = False Then Me.Tag = 0 : e.Cancel = True : Exit Sub
+        If blnActive = True Then e.Cancel = True : Exit Sub
     End Sub
 
-    Private Sub Form_Unload(ByVal Cancel As Integer)
+    Private Sub Form_Unload() Handles Me.FormClosed
         PARAMS = Nothing
         ' A minimized window reports an off-screen position, so it is not saved.
         If Me.WindowState <> System.Windows.Forms.FormWindowState.Minimized Then

@@ -86,7 +86,7 @@ lblException:
 
     End Function
 
-    Private Sub cmdClrCount_Click()
+    Private Sub cmdClrCount_Click() Handles cmdClrCount.Click
 
         ' The first call only arms the tag; the reset is sent on the next call.
         If cmdClrCount.Tag <> 1 Then
@@ -110,7 +110,7 @@ lblException:
 
     End Sub
 
-    Private Sub cmdClrTime_Click()
+    Private Sub cmdClrTime_Click() Handles cmdClrTime.Click
 
         ' The first call only arms the tag; the reset is sent on the next call.
         If cmdClrTime.Tag <> 1 Then
@@ -166,6 +166,8 @@ lblException:
             If cmdInitCal.Tag = 1 Then
                 cmdInitCal.PerformClick()
             End If
+            If cmdClrCount.Tag = 1 Then cmdClrCount.PerformClick()
+            If cmdClrTime.Tag = 1 Then cmdClrTime.PerformClick()
 
             Application.DoEvents()
 

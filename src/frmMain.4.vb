@@ -207,7 +207,7 @@ Partial Public Class frmMain
     Private Sub tests_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tests.Click, mnuDisplay9.Click
 
         For Each FRM In Application.OpenForms
-            If FRM.Name = "frmTests" Then
+            If FRM.Name = "frmTests" Or FRM.Name = "frmMCMTests" Then
                 FRM.BringToFront()
                 FRM.Focus()
                 Exit Sub

@@ -94,6 +94,7 @@ Partial Public Class frmMain
                 If frmItem.Name = "frmKnockProfile" Then DirectCast(frmItem, frmKnockProfile).Poll(False)
                 If frmItem.Name = "frmMCM_Config" Then DirectCast(frmItem, frmMCM_Config).Poll()
                 If frmItem.Name = "frmMCM_Monitor" Then DirectCast(frmItem, frmMCM_Monitor).Poll()
+                If frmItem.Name = "frmMCMTests" Then DirectCast(frmItem, frmMCMTests).Poll()
                 If frmItem.Name = "frmMonitor" Then DirectCast(frmItem, frmMonitor).Poll()
                 If frmItem.Name = "frmOBKnock" Then DirectCast(frmItem, frmOBKnock).Poll()
                 If frmItem.Name = "frmOffsets" Then DirectCast(frmItem, frmOffsets).Poll()

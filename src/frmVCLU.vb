@@ -107,6 +107,7 @@ Public Class frmVCLU
             Exit Sub
         End If
         blnActive = True ' do not allow Dlls to close
+        cntl = cmdExecute(Index)
         Select Case Index
             Case 0 ' save data
                 If Not Validate_Form() Then
@@ -196,7 +197,7 @@ Public Class frmVCLU
                                 & " for this application" & vbCrLf _
                                 & "Scan aborted", 2, vbCritical, "Scan Injector")
                         End If
-                        frmScan.Close()
+                        frmScan.Dispose()
 
                     Case vbNo
                         If Not OpenFile(ffrmMain.dlgOpen, 4, GetSetting( _
@@ -647,7 +648,6 @@ ErrExit:
     Private Sub frmVCLU_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         INJECTOR = Nothing
         OLDINJ = Nothing
-        CHK = Nothing
 
         If Me.Tag = 0 Then
             If WindowState <> FormWindowState.Minimized Then

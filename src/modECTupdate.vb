@@ -17,7 +17,8 @@ Module modECTupdate
         If g_blnBootloader = True Then
             strUpdateFileChoice = App_Path() & "coldtest.dll"
             g_strDevicePN = ffrmConnect.oIDENT.DEVICE_PN
-            frmLdSoft.CmdBurn(0).Enabled = True
+            ' Load Program runs on the window frmMain shows, with the file chosen above.
+            ffrmLdSoft.CmdBurn_Common(0)
             Exit Sub
         End If
 
@@ -94,7 +95,8 @@ Module modECTupdate
         Kill(DESSupport.strSoftwareFileName & ".dec")
         strUpdateFileChoice = App_Path() & "Calibration_files\Engine_Software\temp.tmp"
         g_strDevicePN = ffrmConnect.oIDENT.DEVICE_PN
-        frmLdSoft.CmdBurn(0).Enabled = True
+        ' Load Program runs on the window frmMain shows, with the file chosen above.
+        ffrmLdSoft.CmdBurn_Common(0)
         Kill(App_Path() & "Calibration_files\Engine_Software\temp.tmp")
         strUpdateFileChoice = Nothing
         Exit Sub
@@ -214,7 +216,7 @@ FileOpen_Exit:
             If aryHeaders(0) >= Asc("0") And aryHeaders(0) <= Asc("9") Then
                 'loop thru bytes to build part number
                 For i = 0 To 15
-                    varPartNumber = varPartNumber + Chr(aryHeaders(i))
+                    varPartNumber = varPartNumber & Chr(aryHeaders(i))
                 Next i
 
                 'finally, strip the excess 0xFF Chars off the end of the PN
