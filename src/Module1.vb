@@ -231,7 +231,7 @@ HandleErrorUpload:
             a = Val(colValues(t + 1))
             tstring(t) = a
         Next t
-        For t = 0 To colValues.Count - 1
+        For t = 0 To Val(bytes) - 1
             totalBytes(t) = tstring(t)
         Next t
 

@@ -195,19 +195,23 @@ Partial Public Class frmMain
                 Exit Sub
             End If
 
-            My.Computer.Audio.Play("camera-click-1.wav", AudioPlayMode.Background)
+            ' The click sound plays where its file is. Under Mono the player takes only a full
+            ' path and reports a failure on another thread, where Resume Next cannot catch it.
+            If FileExists("camera-click-1.wav") Then My.Computer.Audio.Play(IO.Path.GetFullPath("camera-click-1.wav"), AudioPlayMode.Background)
             Dim intCounter As Integer
             Dim filename As String = ""
             Dim startname As String = ""
 
             ' EMM devices name the file from the engine serial number; every other device type
             ' uses the charger identity's serial number.
+            ' The image is saved by GDI+, which takes the name as it stands (libgdiplus under Mono
+            ' too), so the folder is joined with the system's own separator.
             Select Case g_strDeviceType 'ensure PCM and others use serial number
                 Case "EMM"
                     Application.DoEvents()
-                    startname = "Export\" & ffrmConnect.oIDENT.Eng_SN
+                    startname = "Export" & IO.Path.DirectorySeparatorChar & ffrmConnect.oIDENT.Eng_SN
                 Case Else
-                    startname = "Export\" & ffrmConnect.oCH_IDENT.SN
+                    startname = "Export" & IO.Path.DirectorySeparatorChar & ffrmConnect.oCH_IDENT.SN
             End Select
 
             filename = startname & ".jpg"

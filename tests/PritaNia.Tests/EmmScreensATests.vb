@@ -94,9 +94,11 @@ Public Class EmmScreensATests
         Close(o)
     End Sub
 
-    ' Objects a replacement writes: serial, table, cubic block, cycle count of cylinder n.
-    Private Shared Function InjectorObjects(n As Integer) As Integer()
-        Return {160 + n, 170 + n, 250 + n, 240 + n}
+    ' Keeps the objects a replacement of cylinder n writes (serial, table, cubic block, cycle
+    ' count); the action returned puts them back.
+    Private Shared Function KeepInjector(n As Integer) As Action
+        Dim kept = {160, 170, 250, 240}.ToDictionary(Function(o) o + n, Function(o) Obj(o + n, 32))
+        Return Sub() kept.ToList.ForEach(Sub(k) SetObj(k.Key, k.Value))
     End Function
 
     <Fact>
@@ -202,7 +204,7 @@ Public Class EmmScreensATests
     <Fact>
     Public Sub Injectors_ShowACylinder_AndReplaceItFromADatFile_SavingTheOldOne()
         Ui.Run(Sub()
-                   Dim saved = InjectorObjects(1).Select(Function(n) Obj(n, 32)).ToList
+                   Dim restore = KeepInjector(1)
                    Dim folder = Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath, "emm-injectors")).FullName
                    Dim newFile = IO.Path.Combine(folder, "new.dat"), oldFile = IO.Path.Combine(folder, "old.dat")
                    File.Delete(oldFile)
@@ -228,9 +230,7 @@ Public Class EmmScreensATests
                    Assert.True(Until(Function() v.txtSN.Text.StartsWith("1203345")))
                    Ui.Wait(500)
                    Assert.True(v.cmdExecute_1.Enabled)
-                   For n = 0 To 3
-                       SetObj(InjectorObjects(1)(n), saved(n))
-                   Next
+                   restore()
                    Close(v)
                End Sub)
     End Sub
@@ -238,7 +238,7 @@ Public Class EmmScreensATests
     <Fact>
     Public Sub Injectors_ReplaceFromATagScannedTwice_WhenAScannerIsAssumed()
         Ui.Run(Sub()
-                   Dim saved = InjectorObjects(2).Select(Function(n) Obj(n, 32)).ToList
+                   Dim restore = KeepInjector(2)
                    Dim oldFile = IO.Path.Combine(IO.Path.GetTempPath, "emm-injector-2.dat")
                    File.Delete(oldFile)
                    AssumeScanner(True)
@@ -259,9 +259,7 @@ Public Class EmmScreensATests
                    now.From_EMM(2, True)
                    Assert.Equal({"12033504410717", "1510"}, {now.Serial, CStr(now.a(0))})
                    Assert.True(File.Exists(oldFile))
-                   For n = 0 To 3
-                       SetObj(InjectorObjects(2)(n), saved(n))
-                   Next
+                   restore()
                    Close(v)
                    AssumeScanner(False)
                End Sub)

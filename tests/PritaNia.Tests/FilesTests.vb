@@ -2,18 +2,24 @@ Imports System.IO
 Imports System.Windows.Forms
 Imports PritaNia
 
+''' <summary>
+''' The jobs that read and write files: software loading, EMM data transfer, EDF, reports, data
+''' logging, history and screenshots. Input files are made here in the formats the code reads.
+''' </summary>
 Public Class FilesTests
-    Private Shared Function Field(Of T)(owner As Object, name As String, Optional type As Type = Nothing) As T
-        Return CType((If(type, owner.GetType)).GetField(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(owner), T)
+    Private Shared ReadOnly Temp As String = IO.Path.GetTempPath()
+
+    Private Shared Function Field(Of T)(owner As Object, type As Type, name As String) As T
+        Return CType(type.GetField(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(owner), T)
     End Function
 
-    ' Runs action while the file dialog answers with path, as a user typing it and pressing the button.
-    Private Shared Sub Choosing(dialog As FileDialog, path As String, action As Action)
-        Dim form = Field(Of Form)(dialog, "form", GetType(CommonDialog))
+    ' Runs action while the file dialog is answered with file, as a user types it and confirms.
+    Private Shared Sub Choosing(dialog As FileDialog, file As String, action As Action)
+        Dim form = Field(Of Form)(dialog, GetType(CommonDialog), "form")
         Dim answer As EventHandler = Sub(s, e)
                                          If form.Visible Then form.BeginInvoke(Sub()
-                                                                                   Field(Of ComboBox)(dialog, "fileNameComboBox", GetType(FileDialog)).Text = path
-                                                                                   Field(Of Button)(dialog, "openSaveButton", GetType(FileDialog)).PerformClick()
+                                                                                   Field(Of ComboBox)(dialog, GetType(FileDialog), "fileNameComboBox").Text = file
+                                                                                   Field(Of Button)(dialog, GetType(FileDialog), "openSaveButton").PerformClick()
                                                                                End Sub)
                                      End Sub
         AddHandler form.VisibleChanged, answer
@@ -24,45 +30,13 @@ Public Class FilesTests
         End Try
     End Sub
 
-    ' An .ect file as modECTupdate reads it: 16-byte header records (horsepower, model suffix,
-    ' software part number, PCNs ending in 0), then the program as S-records, all DES-enciphered.
-    Private Shared Function MakeEct(path As String, hp As Integer, suffix As String, pn As String, pcn As Integer) As String
-        Dim plain As New List(Of Byte)
-        Dim record = Sub(b As IEnumerable(Of Byte)) plain.AddRange(b.Concat(Enumerable.Repeat(CByte(&HFF), 16)).Take(16))
-        record({CByte(hp \ 256), CByte(hp Mod 256)})
-        record(Text.Encoding.ASCII.GetBytes(suffix))
-        record(Text.Encoding.ASCII.GetBytes(pn))
-        record(BitConverter.GetBytes(pcn).Reverse().Concat(New Byte(11) {}))
-        Dim line = "S21478000001080F161D242B323940474E555C636A1B" & vbCrLf
-        While plain.Count < 52000
-            plain.AddRange(Text.Encoding.ASCII.GetBytes(line))
-        End While
-        While plain.Count Mod 8 <> 0
-            plain.Add(32)
-        End While
-        Dim key(7) As Byte, schedule(1, 15) As Long, block(7) As Byte
-        DESKey(schedule, key, DESSupport.ENCRYPT)
-        Using f = File.Create(path)
-            For i = 0 To plain.Count - 1 Step 8
-                plain.CopyTo(i, block, 0, 8)
-                DESEncrypt(schedule, block)
-                f.Write(block, 0, 8)
-            Next
-        End Using
-        Return path
-    End Function
-
-    ' Runs action while the message boxes it shows are answered in turn with answers, as a user
-    ' does; the texts of the boxes are returned.
-    Private Shared Function Answering(answers As DialogResult(), action As Action) As List(Of String)
-        Dim seen As New List(Of String)
+    ' Runs action while its message boxes are answered OK, as a user does; returns their texts.
+    Private Shared Function Confirming(action As Action) As String
+        Dim seen As String = ""
         Dim answer As EventHandler = Sub(s, e)
-                                         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                             If f.Modal AndAlso Not f.GetType.Name.Contains("FileDialog") AndAlso seen.Count < answers.Length Then
-                                                 Dim text = f.GetType.GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Where(Function(x) x.FieldType Is GetType(String) AndAlso x.Name.Contains("text")).Select(Function(x) CStr(x.GetValue(f))).FirstOrDefault
-                                                 seen.Add(text)
-                                                 f.DialogResult = answers(seen.Count - 1)
-                                             End If
+                                         For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.GetType.Name = "MessageBoxForm").ToList
+                                             seen &= Field(Of String)(f, f.GetType, "msgbox_text") & " // "
+                                             f.DialogResult = DialogResult.OK
                                          Next
                                      End Sub
         AddHandler Application.Idle, answer
@@ -74,89 +48,239 @@ Public Class FilesTests
         Return seen
     End Function
 
+    ' The messages shown (and closed by Ui) while action runs.
+    Private Shared Function Shown(action As Action) As String
+        Dim before = Ui.Dialogs.Count
+        action()
+        Return String.Join(" // ", Ui.Dialogs.Skip(before))
+    End Function
+
+    Private Shared Sub Until(done As Func(Of Boolean), seconds As Integer)
+        Dim limit = Now.AddSeconds(seconds)
+        While Not done() AndAlso Now < limit
+            Ui.Wait(100)
+        End While
+    End Sub
+
+    ' A control-head program as S2 records (count, address, data, ones' complement checksum) in
+    ' its flash window from &H780000.
+    Private Shared Function Program() As IEnumerable(Of String)
+        Return Enumerable.Range(0, 256).Select(Function(n)
+                                                    Dim a = &H780000 + n * 16
+                                                    Dim rec As New List(Of Byte) From {20, CByte(a >> 16), CByte((a >> 8) And 255), CByte(a And 255)}
+                                                    rec.AddRange(Enumerable.Range(0, 16).Select(Function(i) CByte(((a + i) * 7) And 255)))
+                                                    Return "S2" & String.Concat(rec.Select(Function(b) b.ToString("X2"))) & ((Not rec.Sum(Function(b) CInt(b))) And 255).ToString("X2")
+                                                End Function)
+    End Function
+
+    Private Shared Function MakeS19(file As String) As String
+        IO.File.WriteAllLines(file, Program())
+        Return file
+    End Function
+
+    ' An .ect file as modECTupdate reads it, enciphered with the program's own DES: 16-byte header
+    ' records (horsepower, model suffix, software part number, PCNs up to a 0), then S-records.
+    Private Shared Function MakeEct(file As String, hp As Integer, suffix As String, pn As String, pcn As Integer) As String
+        Dim plain As New List(Of Byte)
+        Dim record = Sub(b As IEnumerable(Of Byte)) plain.AddRange(b.Concat(Enumerable.Repeat(CByte(&HFF), 16)).Take(16))
+        record({CByte(hp \ 256), CByte(hp Mod 256)})
+        record(Text.Encoding.ASCII.GetBytes(suffix))
+        record(Text.Encoding.ASCII.GetBytes(pn))
+        record(BitConverter.GetBytes(pcn).Reverse().Concat(New Byte(11) {}))
+        While plain.Count < 52000
+            plain.AddRange(Text.Encoding.ASCII.GetBytes(String.Join(vbCrLf, Program()) & vbCrLf))
+        End While
+        Dim key(7) As Byte, schedule(1, 15) As Long, block(7) As Byte
+        DESKey(schedule, key, DESSupport.ENCRYPT)
+        Using f = IO.File.Create(file)
+            For i = 0 To plain.Count - 8 Step 8
+                plain.CopyTo(i, block, 0, 8)
+                DESEncrypt(schedule, block)
+                f.Write(block, 0, 8)
+            Next
+        End Using
+        Return file
+    End Function
+
     <Fact>
-    Public Sub Scratch_Transfer()
+    Public Sub LoadProgram_BurnsAControlHeadFile_AndItsChecksumMatchesTheHeadsMemory()
+        Ui.Run(Sub()
+                   ' The file's path must hold the head's firmware number (id 2 "500851 v2.14").
+                   Dim program = MakeS19(Temp & "500851 v2.15.s19")
+                   App.OpenSession(App.ControlHead)
+                   App.Main.code.PerformClick()
+                   Dim said = Shown(Sub() Choosing(App.Main.dlgOpen, program, Sub() Module1.ffrmLdSoft.CmdBurn_0.PerformClick()))
+                   Assert.Contains("Control head will now reboot.", said)
+                   Ui.Wait(500)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LoadProgram_RefusesAFileNotMadeForTheHead()
+        Ui.Run(Sub()
+                   Dim program = MakeS19(Temp & "other head.s19")
+                   App.OpenSession(App.ControlHead)
+                   App.Main.code.PerformClick()
+                   Assert.Contains("Chosen file is not compatible with this device", Shown(Sub() Choosing(App.Main.dlgOpen, program, Sub() Module1.ffrmLdSoft.CmdBurn_0.PerformClick())))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UpdateEmm_ChecksTheEctAgainstTheEmm_AndHandsItsProgramToLoadProgram()
+        Ui.Run(Sub()
+                   App.OpenSession(App.EMM)
+                   Dim id As New cIdentity
+                   Dim ect = MakeEct(Temp & "update.ect", App.Connect.oFam.HP, App.Connect.oFam.Mod_suffix, id.Soft_Ver, CInt(id.Soft_Rev))
+                   App.Main.code.PerformClick()
+                   Dim said = Shown(Sub() Choosing(App.Main.dlgOpen, ect, Sub() Module1.ffrmLdSoft.CmdBurn_2.PerformClick()))
+                   ' Load Program gets the deciphered program, and knows no EMM part number (587072).
+                   Assert.Contains("Device P/N reported as 587072", said)
+                   Assert.False(IO.File.Exists(ect & ".dec"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UpdateEmm_RefusesAnEctForAnotherHorsepower()
+        Ui.Run(Sub()
+                   App.OpenSession(App.EMM)
+                   Dim ect = MakeEct(Temp & "other.ect", 200, App.Connect.oFam.Mod_suffix, "0000000", 0)
+                   App.Main.code.PerformClick()
+                   Assert.Contains("Horsepower doesn't match!", Shown(Sub() Choosing(App.Main.dlgOpen, ect, Sub() Module1.ffrmLdSoft.CmdBurn_2.PerformClick())))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TransferEmmData_EmbedsTheDonorsDataIntoTheRecipient()
         Ui.Run(Sub()
                    App.OpenSession(App.EMM)
                    App.Main.code.PerformClick()
-                   Dim soft = Module1.ffrmLdSoft
+                   ' The recipient is the same simulated EMM, its engine clock changed before the
+                   ' data goes in; the donor's 287:41:17 (devices.txt object 90) must come back.
                    Dim pick As New Timer With {.Interval = 100}
                    AddHandler pick.Tick, Sub()
                                              If App.Connect.TreeDevices.SelectedNode Is Nothing AndAlso App.Connect.TreeDevices.Nodes.Count = 3 Then
                                                  pick.Stop()
                                                  App.OpenSession(App.EMM)
+                                                 App.Connect.oPARAMS.clock_eng = "1:02:03"
                                              End If
                                          End Sub
-                   Dim seen As List(Of String) = Nothing
                    pick.Start()
-                   Try
-                       seen = Answering({DialogResult.OK, DialogResult.OK, DialogResult.OK, DialogResult.OK}, Sub()
-                                                                                                                      soft.CmdBurn_3.PerformClick()
-                                                                                                                  End Sub)
-                   Catch ex As Exception
-                       Console.WriteLine("XFER EXC " & ex.ToString)
-                   End Try
-                   Console.WriteLine("XFER SEEN " & String.Join(" // ", seen))
-                   Console.WriteLine("XFER DIALOGS " & String.Join(" // ", Ui.Dialogs))
-                   Console.WriteLine("XFER status " & App.Main.sbStatusBar.Items(0).Text)
+                   Dim said = Confirming(Sub() Module1.ffrmLdSoft.CmdBurn_3.PerformClick())
+                   pick.Dispose()
+                   Assert.Contains("Replacement of data successful", said)
+                   Assert.Equal("287:41:17", App.Connect.oPARAMS.clock_eng)
                End Sub)
     End Sub
 
     <Fact>
-    Public Sub Scratch_UpdateEmm()
+    Public Sub CreateEdf_FromHistory_WritesTheEmmFile_ThatGetEdfMapReadsBack()
         Ui.Run(Sub()
                    App.OpenSession(App.EMM)
-                   Console.WriteLine("ECT rxMT " & modCode.g_blnRxBufferMT & " softver [" & New cIdentity().Soft_Ver & "] rev " & New cIdentity().Soft_Rev & " hp " & App.Connect.oFam.HP & " suf " & App.Connect.oFam.Mod_suffix & " cal " & New cIdentity().Cal_Map)
-                   App.Main.code.PerformClick()
-                   Dim soft = Module1.ffrmLdSoft
-                   Console.WriteLine("ECT visible buttons " & String.Join(",", soft.CmdBurn.Where(Function(b) b IsNot Nothing AndAlso b.Visible).Select(Function(b) b.Name)) & " prep " & soft.BtnPrepEMM.Visible)
-                   Dim ect = MakeEct("/tmp/files-fw/update.ect", 250, "INB", "5041200", 17)
-                   Try
-                       Choosing(App.Main.dlgOpen, ect, Sub() soft.CmdBurn_2.PerformClick())
-                   Catch ex As Exception
-                       Console.WriteLine("ECT EXC " & ex.ToString)
-                   End Try
-                   Console.WriteLine("ECT DIALOGS " & String.Join(" // ", Ui.Dialogs))
-                   Console.WriteLine("ECT status " & App.Main.sbStatusBar.Items(0).Text & " rxMT " & modCode.g_blnRxBufferMT & " files " & String.Join(",", Directory.GetFiles("/tmp/files-fw")))
+                   App.Main.history.PerformClick()
+                   Dim started = Now.AddSeconds(-1)
+                   Application.OpenForms.OfType(Of frmHistory).First.CreateEDF.PerformClick()
+                   Dim edf = Directory.GetFiles(".", "2210457 E250DPXINB *.edf").Single(Function(f) IO.File.GetLastWriteTime(f) >= started)
+                   Dim id As New cIdentity
+                   Assert.Equal({id.Soft_Ver, id.Soft_Rev}, Get_EDF_Map(edf))
                End Sub)
     End Sub
 
     <Fact>
-    Public Sub Scratch_ChLoad()
+    Public Sub EngineReport_WritesThePdf_AndHistoryListsItFromTheDatabase()
         Ui.Run(Sub()
-                   App.OpenSession(App.ControlHead)
-                   App.Main.code.PerformClick()
-                   Dim soft = Module1.ffrmLdSoft
-                   Console.WriteLine("LDSOFT visible buttons " & String.Join(",", soft.CmdBurn.Where(Function(b) b IsNot Nothing AndAlso b.Visible).Select(Function(b) b.Name)))
-                   Try
-                       Choosing(App.Main.dlgOpen, "/tmp/files-fw/500851 v2.15.s19", Sub() soft.CmdBurn_0.PerformClick())
-                   Catch ex As Exception
-                       Console.WriteLine("CHLOAD EXC " & ex.ToString)
-                   End Try
-                   Console.WriteLine("CHLOAD DIALOGS " & String.Join(" // ", Ui.Dialogs))
-                   Console.WriteLine("CHLOAD status " & App.Main.sbStatusBar.Items(0).Text & " rxMT " & modCode.g_blnRxBufferMT)
+                   App.OpenSession(App.EMM)
+                   Dim pdf = Temp & "report " & Now.Ticks & ".pdf"
+                   App.Main.mnuReport.PerformClick()
+                   Dim report = Application.OpenForms.OfType(Of frmReport).First
+                   Choosing(App.Main.dlgSave, pdf, Sub()
+                                                       report.Button1.PerformClick()
+                                                       Until(Function() IO.File.Exists(pdf), 30)
+                                                   End Sub)
+                   Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(pdf), 0, 4))
+                   App.Main.history.PerformClick()
+                   Dim history = Application.OpenForms.OfType(Of frmHistory).First
+                   Dim engine = history.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(2).Value) = "2210457")
+                   ' A click on the engine's row lists its reports.
+                   GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(history.DataGridView1, {New DataGridViewCellEventArgs(2, engine.Index)})
+                   Assert.Contains(history.DataGridView2.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(5).Value) = pdf)
+                   history.Close()
                End Sub)
     End Sub
 
     <Fact>
-    Public Sub Scratch_ReportsX()
+    Public Sub ControlHeadAndMcmReports_AreWritten()
         Ui.Run(Sub()
-                   For Each dev In {App.EMM, App.ControlHead, App.MCM}
-                       App.OpenSession(dev)
-                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                           If f.Name = "frmReport" Then f.Tag = "1" : f.Close()
-                       Next
-                       Dim r As New frmReport
-                       Dim target = "/tmp/files-" & dev & ".pdf"
-                       If File.Exists(target) Then File.Delete(target)
-                       Try
-                           Choosing(App.Main.dlgSave, target, Sub() r.CreateReport())
-                       Catch ex As Exception
-                           Console.WriteLine("REPORT EXC " & ex.ToString)
-                       End Try
-                       Console.WriteLine("DIALOGS " & String.Join(" // ", Ui.Dialogs))
-                       Console.WriteLine("PDF " & dev & " " & File.Exists(target))
+                   For Each device In {App.ControlHead, App.MCM}
+                       App.OpenSession(device)
+                       Dim pdf = Temp & "report " & device & " " & Now.Ticks & ".pdf"
+                       App.Main.mnuReport.PerformClick()
+                       Choosing(App.Main.dlgSave, pdf, Sub()
+                                                           Application.OpenForms.OfType(Of frmReport).First.Button1.PerformClick()
+                                                           Until(Function() IO.File.Exists(pdf), 30)
+                                                       End Sub)
+                       Assert.True(New FileInfo(pdf).Length > 1000, device)
                    Next
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DataLogging_WritesTheSampledValuesToExport()
+        Ui.Run(Sub()
+                   App.OpenSession(App.EMM)
+                   App.Main.DataLogging.PerformClick()
+                   Dim log = Application.OpenForms.OfType(Of frmLog).First
+                   log.cmdSelection_1.PerformClick()
+                   Assert.False(log.cmdSample.Enabled)
+                   log.chkParam_1.Checked = True
+                   log.chkParam_23.Checked = True
+                   Dim before = Directory.GetFiles(App_Path() & "Export", "2210457 *.csv")
+                   log.cmdSample.PerformClick()
+                   Ui.Wait(1200)
+                   log.cmdAbort.PerformClick()
+                   Until(Function() Directory.GetFiles(App_Path() & "Export", "2210457 *.csv").Length > before.Length, 5)
+                   log.Close()
+                   Dim lines = IO.File.ReadAllLines(Directory.GetFiles(App_Path() & "Export", "2210457 *.csv").Except(before).Single)
+                   Assert.Equal("""RPM"",""Main Battery Voltage"",""Interval""", lines(0))
+                   ' RPM 0 (object 42) and 645 / 51.2 volts (object 67), every half second.
+                   Assert.Equal("""0"",""12.6"",""0""", lines(1))
+                   Assert.Equal("""0"",""12.6"",""0.5""", lines(2))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EngineHistory_ShowsTheLast120Records_NewestFirst()
+        Ui.Run(Sub()
+                   App.OpenSession(App.EMM)
+                   App.Main.history.PerformClick()
+                   Application.OpenForms.OfType(Of frmHistory).First.EngHistory.PerformClick()
+                   Dim records As DataGridView = Nothing
+                   Until(Function()
+                             Dim f = Application.OpenForms.OfType(Of frmEngHistry).FirstOrDefault
+                             records = f?.msgHistory
+                             Return records IsNot Nothing AndAlso records.Rows.Count >= 120
+                         End Function, 10)
+                   Assert.Equal(120, records.Rows.Count)
+                   ' The newest record (at &H3002DC) is &H207AC400: RPM 8 x 100, TPS 15, temperature 44.
+                   Assert.Equal({"0", "800", "44", "15"}, {0, 1, 2, 3}.Select(Function(c) CStr(records.Rows(0).Cells(c).Value)))
+                   records.FindForm.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Screenshot_SavesTheActiveWindowAsJpegInExport()
+        Ui.Run(Sub()
+                   App.OpenSession(App.EMM)
+                   App.Main.history.PerformClick()
+                   Dim window = App.Main.ActiveMdiChild
+                   Dim before = Directory.GetFiles("Export", "2210457*.jpg")
+                   App.Main.btnScreenShot.PerformClick()
+                   Until(Function() Directory.GetFiles("Export", "2210457*.jpg").Length > before.Length, 5)
+                   Dim shot = Directory.GetFiles("Export", "2210457*.jpg").Except(before).Single
+                   Assert.Matches("^2210457(_\d+)?\.jpg$", IO.Path.GetFileName(shot))
+                   Using image = Drawing.Image.FromFile(shot)
+                       Assert.Equal(Drawing.Imaging.ImageFormat.Jpeg, image.RawFormat)
+                       Assert.Equal(window.Size, image.Size)
+                   End Using
                End Sub)
     End Sub
 End Class
