@@ -170,20 +170,32 @@ Public Class frmHistory
 
                 ' Cells(5) comes from the table's own column order under select *, and its value
                 ' is opened with its associated program.
-                System.Diagnostics.Process.Start(DataGridView2.Rows(DataGridView2.SelectedRows(0).Index).Cells(5).Value)
+                OpenWithSystem(DataGridView2.Rows(DataGridView2.SelectedRows(0).Index).Cells(5).Value)
             End If
         Else
             ' With no selection, the first row is opened, which is the newest report given the
             ' descending date order.
             If DataGridView2.Rows.Count > 0 Then
-                System.Diagnostics.Process.Start(DataGridView2.Rows(0).Cells(5).Value)
+                OpenWithSystem(DataGridView2.Rows(0).Cells(5).Value)
             End If
         End If
 
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Process.Start("explorer.exe", App_Path() & "Export")
+        OpenWithSystem(App_Path() & "Export")
+    End Sub
+
+    ''' <summary>
+    ''' Opens a file or folder with the program the system gives it: Explorer and the file
+    ''' associations on Windows, xdg-open elsewhere (Mono does not hand documents to it itself).
+    ''' </summary>
+    Private Sub OpenWithSystem(ByVal target As String)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+            Process.Start(target)
+        Else
+            Process.Start("xdg-open", """" & target & """")
+        End If
     End Sub
 
     Private Sub CreateEDF_Click(sender As System.Object, e As System.EventArgs) Handles CreateEDF.Click

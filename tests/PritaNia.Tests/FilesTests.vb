@@ -272,14 +272,18 @@ Public Class FilesTests
                    App.OpenSession(App.EMM)
                    App.Main.history.PerformClick()
                    Dim window = App.Main.ActiveMdiChild
+                   window.Location = New Drawing.Point(40, 30)
                    Dim before = Directory.GetFiles("Export", "2210457*.jpg")
                    App.Main.btnScreenShot.PerformClick()
                    Until(Function() Directory.GetFiles("Export", "2210457*.jpg").Length > before.Length, 5)
                    Dim shot = Directory.GetFiles("Export", "2210457*.jpg").Except(before).Single
                    Assert.Matches("^2210457(_\d+)?\.jpg$", IO.Path.GetFileName(shot))
-                   Using image = Drawing.Image.FromFile(shot)
+                   Using image As New Drawing.Bitmap(shot)
                        Assert.Equal(Drawing.Imaging.ImageFormat.Jpeg, image.RawFormat)
                        Assert.Equal(window.Size, image.Size)
+                       ' The window's controls are in the picture, not its bare background.
+                       Dim colours = From x In Enumerable.Range(0, 40), y In Enumerable.Range(0, 40) Select image.GetPixel(x * image.Width \ 40, y * image.Height \ 40)
+                       Assert.True(colours.Distinct.Count > 10)
                    End Using
                End Sub)
     End Sub
