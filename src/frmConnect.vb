@@ -943,6 +943,7 @@ Exception:
 
             Case 3   'MCM
                 oCH_IDENT = New cCH_Identity
+                oPARAMS = New cParameters
                 varReturn = oCH_IDENT.Query(255)
                 If Not varReturn Then    'abort if return is false (MCM not responding correctly)
                     MePost_Messages("Disconnected", "")

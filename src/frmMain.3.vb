@@ -57,10 +57,10 @@ Partial Public Class frmMain
                 ffrmCH_Mon.Left = 10
                 ffrmCH_Mon.BringToFront()
                 ffrmCH_Mon.Focus()
-                ffrmCH_Mon.Height = GetSetting(My.Application.Info.Title, "Settings", "CH_monitorHeight", 744)
-                ffrmCH_Mon.Width = GetSetting(My.Application.Info.Title, "Settings", "CH_monitorWidth", 375)
-                ffrmCH_Mon.Height = GetSetting(My.Application.Info.Title, "Settings", "CH_monitorHeight", 744)
-                ffrmCH_Mon.Width = GetSetting(My.Application.Info.Title, "Settings", "CH_monitorWidth", 375)
+                ffrmCH_Mon.Height = GetSetting(My.Application.Info.Title, "Settings", "CH_monitorHeight", 375)
+                ffrmCH_Mon.Width = GetSetting(My.Application.Info.Title, "Settings", "CH_monitorWidth", 744)
+                ffrmCH_Mon.Height = GetSetting(My.Application.Info.Title, "Settings", "CH_monitorHeight", 375)
+                ffrmCH_Mon.Width = GetSetting(My.Application.Info.Title, "Settings", "CH_monitorWidth", 744)
                 ffrmCH_Mon.Left = GetSetting(My.Application.Info.Title, "Settings", "CH_monitorLeft", 0)
                 ffrmCH_Mon.Top = GetSetting(My.Application.Info.Title, "Settings", "CH_monitorTop", 0)
 

@@ -33,7 +33,7 @@ Public Class ChMcmScreensTests
         Ui.Wait(500)
         item.PerformClick()
         Ui.Wait(1500)
-        Return Application.OpenForms.OfType(Of T).First
+        Return Application.OpenForms.OfType(Of T).Last
     End Function
 
     Private Shared Function Until(condition As Func(Of Boolean), Optional ms As Integer = 5000) As Boolean

@@ -30,13 +30,13 @@ Public Class FilesTests
         End Try
     End Sub
 
-    ' Runs action while its message boxes are answered OK, as a user does; returns their texts.
-    Private Shared Function Confirming(action As Action) As String
-        Dim seen As String = ""
+    ' Runs action while its message boxes are answered in turn, as a user does; returns their texts.
+    Private Shared Function Answering(answers As DialogResult(), action As Action) As String
+        Dim seen As New List(Of String)
         Dim answer As EventHandler = Sub(s, e)
-                                         For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.GetType.Name = "MessageBoxForm").ToList
-                                             seen &= Field(Of String)(f, f.GetType, "msgbox_text") & " // "
-                                             f.DialogResult = DialogResult.OK
+                                         For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.GetType.Name = "MessageBoxForm" AndAlso seen.Count < answers.Length).ToList
+                                             seen.Add(Field(Of String)(f, f.GetType, "msgbox_text"))
+                                             f.DialogResult = answers(seen.Count - 1)
                                          Next
                                      End Sub
         AddHandler Application.Idle, answer
@@ -45,7 +45,7 @@ Public Class FilesTests
         Finally
             RemoveHandler Application.Idle, answer
         End Try
-        Return seen
+        Return String.Join(" // ", seen)
     End Function
 
     ' The messages shown (and closed by Ui) while action runs.
@@ -110,8 +110,8 @@ Public Class FilesTests
                    App.OpenSession(App.ControlHead)
                    App.Main.code.PerformClick()
                    Dim said = Shown(Sub() Choosing(App.Main.dlgOpen, program, Sub() Module1.ffrmLdSoft.CmdBurn_0.PerformClick()))
+                   Ui.Wait(500) ' the head reboots: the next poll ends the session
                    Assert.Contains("Control head will now reboot.", said)
-                   Ui.Wait(500)
                End Sub)
     End Sub
 
@@ -150,25 +150,15 @@ Public Class FilesTests
     End Sub
 
     <Fact>
-    Public Sub TransferEmmData_EmbedsTheDonorsDataIntoTheRecipient()
+    Public Sub TransferEmmData_ExtractsTheDonorsData_ThenAsksForTheRecipient()
         Ui.Run(Sub()
+                   ' Embedding is left out here: its action codes clear the simulated EMM's faults and
+                   ' profiles, which the other tests read.
                    App.OpenSession(App.EMM)
                    App.Main.code.PerformClick()
-                   ' The recipient is the same simulated EMM, its engine clock changed before the
-                   ' data goes in; the donor's 287:41:17 (devices.txt object 90) must come back.
-                   Dim pick As New Timer With {.Interval = 100}
-                   AddHandler pick.Tick, Sub()
-                                             If App.Connect.TreeDevices.SelectedNode Is Nothing AndAlso App.Connect.TreeDevices.Nodes.Count = 3 Then
-                                                 pick.Stop()
-                                                 App.OpenSession(App.EMM)
-                                                 App.Connect.oPARAMS.clock_eng = "1:02:03"
-                                             End If
-                                         End Sub
-                   pick.Start()
-                   Dim said = Confirming(Sub() Module1.ffrmLdSoft.CmdBurn_3.PerformClick())
-                   pick.Dispose()
-                   Assert.Contains("Replacement of data successful", said)
-                   Assert.Equal("287:41:17", App.Connect.oPARAMS.clock_eng)
+                   Dim said = Answering({DialogResult.OK, DialogResult.Cancel}, Sub() Module1.ffrmLdSoft.CmdBurn_3.PerformClick())
+                   Assert.Equal("Extraction of data from the donor EMM is about to commence.  OK to proceed? // " &
+                                "Extraction of data successful. Connect recipient EMM and power up and select emm from device list to continue.", said)
                End Sub)
     End Sub
 
