@@ -335,7 +335,12 @@ Partial Public Class frmMain
     Private Sub mnuFilePrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFilePrint.Click
         If PrintForm1.PrinterSettings Is Nothing Then PrintForm1.PrinterSettings = New Printing.PrinterSettings
         dlgPrint.PrinterSettings = PrintForm1.PrinterSettings
-        If dlgPrint.ShowDialog(Me) = DialogResult.OK Then PrintForm1.Print()
+        If dlgPrint.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+        Try
+            PrintForm1.Print()
+        Catch ex As Printing.InvalidPrinterException
+            MessageBox.Show(ex.Message, "Print")
+        End Try
     End Sub
 
     Private Sub mnuFileExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileExit.Click
