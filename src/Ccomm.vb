@@ -906,7 +906,7 @@ CCP_DNLOAD_EXIT:
                 If intRetVal = 1 Then 'TX Success
                     bytData = NMEArecv(False, 2) 'New with J1939
                     intRetVal = Verify_CCPRxMsg(ffrmConnect.TreeDevices.SelectedNode.Tag, bSendData(1), bytData)
-                    If intRetVal = 1 Then 'Success - no errors
+                    If intRetVal = 0 Then 'Success - no errors
                         bTmp = bytData(3)
                         aTmp = bytData(4) * &H1000000& + bytData(5) * &H10000 + bytData(6) * &H100& + bytData(7)
                     Else
@@ -937,7 +937,7 @@ CCP_DNLOAD_EXIT:
             If intRetVal = 1 Then 'TX Success
                 bytData = NMEArecv(False, 2) 'New with J1939
                 intRetVal = Verify_CCPRxMsg(ffrmConnect.TreeDevices.SelectedNode.Tag, bSendData(1), bytData)
-                If intRetVal = 1 Then
+                If intRetVal = 0 Then
                     bTmp = bytData(3)
                     aTmp = bytData(4) * &H1000000& + bytData(5) * &H10000 + bytData(6) * &H100& + bytData(7)
                 Else

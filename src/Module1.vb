@@ -283,7 +283,7 @@ HandleDnLoadError:
     End Function
 
     Public Function Timer() As Single
-        Return DateDiff(DateInterval.Second, Now.Date, Now)
+        Return Microsoft.VisualBasic.DateAndTime.Timer
     End Function
 
     Public Function getIndex(ByVal sender As Object, ByVal objArray As Object) As Integer
@@ -349,9 +349,31 @@ HandleDnLoadError:
 
         ' Draw the control on the bitmap.
         control.DrawToBitmap(bm, control.DisplayRectangle)
+        ' Mono's DrawToBitmap clips to the control's place in its parent and draws the children
+        ' unmoved, so there each control is painted at its own place.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            Using g As Graphics = Graphics.FromImage(bm)
+                PaintTree(control, g, Point.Empty)
+            End Using
+        End If
 
         ' Save the bitmap to a file.
         bm.Save(file, Imaging.ImageFormat.Jpeg)
+    End Sub
+    Private Sub PaintTree(ByVal control As Control, ByVal g As Graphics, ByVal at As Point)
+        Dim state As Drawing2D.GraphicsState = g.Save()
+        g.TranslateTransform(at.X, at.Y)
+        g.SetClip(New Rectangle(0, 0, control.Width, control.Height))
+        Dim e As New PaintEventArgs(g, New Rectangle(0, 0, control.Width, control.Height))
+        For Each name As String In {"OnPaintBackground", "OnPaintBackgroundInternal", "OnPaintInternal", "OnPaint"}
+            Dim paint As Reflection.MethodInfo = GetType(Control).GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            If paint IsNot Nothing Then paint.Invoke(control, New Object() {e})
+        Next
+        g.Restore(state)
+        For i As Integer = control.Controls.Count - 1 To 0 Step -1
+            Dim child As Control = control.Controls(i)
+            If child.Visible Then PaintTree(child, g, New Point(at.X + child.Left, at.Y + child.Top))
+        Next
     End Sub
     Public Function ControlBmp(ByVal control As Control) As Bitmap
         ' Create the memory bitmap.

@@ -42,6 +42,7 @@ Namespace VCIWRAPPERLib
         Public PI_Serial As String = ""
         Public PI_CertLevel As Byte
         Public PI_LoadEq As Byte
+        Public ByteChecksum As Boolean      'BUILD_CHKSUM adds bytes instead of 16-bit words
 
         Private m_Pages As New Dictionary(Of Long, Byte())
         Private m_ObjAddr As New Dictionary(Of Integer, Long)
@@ -204,12 +205,16 @@ Namespace VCIWRAPPERLib
                     For n As Long = 0 To lngSize - 1
                         WriteByte(m_MTA(0) + n, &HFF)
                     Next
-                Case &HE            'BUILD_CHKSUM: sum of 16-bit big-endian words
+                Case &HE            'BUILD_CHKSUM: sum of 16-bit big-endian words (or of bytes, see ByteChecksum)
                     lngSize = (CLng(d(2)) << 24) Or (CLng(d(3)) << 16) Or (CLng(d(4)) << 8) Or d(5)
                     Dim lngSum As Long = 0
-                    For n As Long = 0 To lngSize - 1 Step 2
-                        lngSum += CLng(ReadByte(m_MTA(0) + n)) * 256
-                        If n + 1 < lngSize Then lngSum += ReadByte(m_MTA(0) + n + 1)
+                    For n As Long = 0 To lngSize - 1 Step If(ByteChecksum, 1, 2)
+                        If ByteChecksum Then
+                            lngSum += ReadByte(m_MTA(0) + n)
+                        Else
+                            lngSum += CLng(ReadByte(m_MTA(0) + n)) * 256
+                            If n + 1 < lngSize Then lngSum += ReadByte(m_MTA(0) + n + 1)
+                        End If
                         lngSum = lngSum And &HFFFF
                     Next
                     r(3) = 2
@@ -343,6 +348,7 @@ Namespace VCIWRAPPERLib
                         Case "pi.serial" : node.PI_Serial = Text(strRight)
                         Case "pi.cert_level" : node.PI_CertLevel = CByte(Number(strRight))
                         Case "pi.load_eq" : node.PI_LoadEq = CByte(Number(strRight))
+                        Case "checksum" : node.ByteChecksum = (strRight.ToLowerInvariant() = "bytes")
                         Case "id"           'id N = value: EXCHANGE_ID string N
                             node.SetExchangeID(CInt(Number(strWords(1))), Values(strRight))
                         Case "obj"          'obj N [@ADDR] [= value]

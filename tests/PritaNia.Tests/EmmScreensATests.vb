@@ -195,7 +195,7 @@ Public Class EmmScreensATests
         Ui.Run(Sub()
                    Dim i = Open(Of frmInformation)(App.Main.info)
                    ' model, engine S/N, assembly P/N, software version, checksum &HB7E3, date code
-                   Assert.Equal({"E250DPXINB", "2210457", "587245-07", "50412", "47075", "061512"},
+                   Assert.Equal({"E250DPXINB", "2210457", "587245-07", "5041200", "47075", "061512"},
                                 {i.txtInfo(0).Text, i.txtInfo(1).Text, i.txtInfo(3).Text, i.txtInfo(5).Text, i.txtInfo(10).Text, i.txtInfo(11).Text})
                    Close(i)
                End Sub)

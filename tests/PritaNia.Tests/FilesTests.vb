@@ -220,7 +220,9 @@ Public Class FilesTests
                    App.Main.DataLogging.PerformClick()
                    Dim log = Application.OpenForms.OfType(Of frmLog).First
                    log.cmdSelection_1.PerformClick()
-                   Assert.False(log.cmdSample.Enabled)
+                   log.chkParam_1.Checked = True
+                   log.cmdSelection_1.PerformClick()
+                   Assert.False(log.chkParam_1.Checked OrElse log.cmdSample.Enabled)
                    log.chkParam_1.Checked = True
                    log.chkParam_23.Checked = True
                    Dim before = Directory.GetFiles(App_Path() & "Export", "2210457 *.csv")
