@@ -187,6 +187,7 @@ Public Class FilesTests
                                                        Until(Function() IO.File.Exists(pdf), 30)
                                                    End Sub)
                    Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(pdf), 0, 4))
+                   Application.OpenForms.OfType(Of frmHistory).FirstOrDefault?.Close()
                    App.Main.history.PerformClick()
                    Dim history = Application.OpenForms.OfType(Of frmHistory).First
                    Dim engine = history.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(2).Value) = "2210457")

@@ -41,6 +41,9 @@ Public Class MainWindowTests
                    Assert.NotNull(OpenForm("frmMonitor"))
                    App.Main.IPS.PerformClick()
                    Assert.NotNull(OpenForm("frmIPS"))
+                   For Each name In {"frmHistory", "frmMonitor", "frmIPS"}
+                       OpenForm(name).Close()
+                   Next
                End Sub)
     End Sub
 
