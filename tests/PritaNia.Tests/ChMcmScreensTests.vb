@@ -36,14 +36,6 @@ Public Class ChMcmScreensTests
         Return Application.OpenForms.OfType(Of T).Last
     End Function
 
-    Private Shared Function Until(condition As Func(Of Boolean), Optional ms As Integer = 5000) As Boolean
-        Dim limit = Now.AddMilliseconds(ms)
-        While Not condition() AndAlso Now < limit
-            Ui.Wait(100)
-        End While
-        Return condition()
-    End Function
-
     ' Closes the windows, as the next poll does for a window that asks to close while polled.
     Private Shared Sub Done(ParamArray forms As Form())
         For Each f In forms

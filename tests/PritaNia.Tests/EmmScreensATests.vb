@@ -39,14 +39,6 @@ Public Class EmmScreensATests
         Return Application.OpenForms.OfType(Of T).First
     End Function
 
-    Private Shared Function Until(condition As Func(Of Boolean), Optional ms As Integer = 5000) As Boolean
-        Dim limit = Now.AddMilliseconds(ms)
-        While Not condition() AndAlso Now < limit
-            Ui.Wait(100)
-        End While
-        Return condition()
-    End Function
-
     Private Shared Sub Close(f As Form)
         f.Close()
         Ui.Wait(300)

@@ -15,15 +15,6 @@ Public Class EmmScreensBTests
         Return Application.OpenForms.OfType(Of T).First()
     End Function
 
-    ' Lets the program's poll timer fill the screens until the condition holds (at most 10 s).
-    Private Shared Function Until(condition As Func(Of Boolean)) As Boolean
-        Dim limit = Now.AddSeconds(10)
-        While Not condition() AndAlso Now < limit
-            Ui.Wait(100)
-        End While
-        Return condition()
-    End Function
-
     ' What the simulated EMM holds at object n, read or changed as the module itself would.
     Private Shared Function Emm() As SimNode
         Return SimBus.Nodes.First(Function(n) n.Title = "EMM")
@@ -49,17 +40,17 @@ Public Class EmmScreensBTests
                    App.Main.faults.PerformClick()
                    Dim f = Shown(Of frmHrdFlt)()
                    f.Button1.PerformClick()
-                   Assert.True(Until(Function() f.lbHardFaults.Items.Count = 1))
+                   Assert.True(Until(Function() f.lbHardFaults.Items.Count = 1, 10000))
                    Assert.Equal(" 44 - EMM fault code 44", f.lbHardFaults.Items(0))
                    f.Button2.PerformClick()
-                   Assert.True(Until(Function() f.lbOccurredFaults.Items.Count = 3))
+                   Assert.True(Until(Function() f.lbOccurredFaults.Items.Count = 3, 10000))
                    Assert.Equal({"44 - EMM fault code 44", "2 - Excessive knock detected", "61 - EMM fault code 61"}, f.lbOccurredFaults.Items.Cast(Of String))
                    f.lbOccurredFaults.SelectedIndex = 1
-                   Assert.True(Until(Function() f.firstInstanceOccurredValue.Text = "First Instance (HHH:mmm):  150:12"))
+                   Assert.True(Until(Function() f.firstInstanceOccurredValue.Text = "First Instance (HHH:mmm):  150:12", 10000))
                    Assert.Equal("Excessive knock detected.", f.OccurredInformationValue.Text)
                    Assert.Equal({5480, 98, 100.5, 27, 82, 81, 44, 18, 13, 49.5, 12.25}, f.msgDataOccurred.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) CDbl(c.Value)))
                    f.Button3.PerformClick()
-                   Assert.True(Until(Function() f.lbHistoricFaults.Items.Count = 2))
+                   Assert.True(Until(Function() f.lbHistoricFaults.Items.Count = 2, 10000))
                    Assert.Equal({"44 - EMM fault code 44", "26 - EMM fault code 26"}, f.lbHistoricFaults.Items.Cast(Of String))
                End Sub)
     End Sub
@@ -73,16 +64,16 @@ Public Class EmmScreensBTests
                    Dim occurred = Served(93, 54)
                    Try
                        f.Button2.PerformClick()
-                       Assert.True(Until(Function() f.lbOccurredFaults.Items.Count = 3))
+                       Assert.True(Until(Function() f.lbOccurredFaults.Items.Count = 3, 10000))
                        Serve(42, Running)
                        Ui.Dialogs.Clear()
                        f.btnClearFaults.PerformClick()
-                       Assert.True(Until(Function() String.Join(vbLf, Ui.Dialogs).Contains("The engine is running")))
+                       Assert.True(Until(Function() String.Join(vbLf, Ui.Dialogs).Contains("The engine is running"), 10000))
                        Ui.Wait(500)
                        Assert.Equal(3, f.lbOccurredFaults.Items.Count)
                        Serve(42, AtRest)
                        f.btnClearFaults.PerformClick()
-                       Assert.True(Until(Function() f.lbOccurredFaults.Items.Count = 0))
+                       Assert.True(Until(Function() f.lbOccurredFaults.Items.Count = 0, 10000))
                    Finally
                        Serve(42, AtRest) : Serve(93, occurred)
                    End Try
@@ -115,7 +106,7 @@ Public Class EmmScreensBTests
                    App.OpenSession(App.EMM)
                    App.Main.ShowAllProfilesToolStripMenuItem.PerformClick()
                    Dim rpm = Shown(Of frmRPMProf)(), eng = Shown(Of frmEngProfile)(), emmTemp = Shown(Of frmEMMProf)(), knock = Shown(Of frmKnockProfile)()
-                   Assert.True(Until(Function() {rpm.txtMax, eng.txtMaxStbd, emmTemp.txtMax, knock.txtTime}.All(Function(t) t.Text <> "")))
+                   Assert.True(Until(Function() {rpm.txtMax, eng.txtMaxStbd, emmTemp.txtMax, knock.txtTime}.All(Function(t) t.Text <> ""), 10000))
                    Assert.Equal({"259 : 30 : 00", "281 : 41 : 40", "287 : 06 : 40", "0 : 19 : 35"}, {rpm.txtTime.Text, eng.txtTime.Text, emmTemp.txtTime.Text, knock.txtTime.Text})
                    Assert.Equal({13.0, 30, 29, 35, 35}, {rpm.chtProfile.Series(0).Points(3).YValues(0), eng.chtProf.Series(0).Points(4).YValues(0), eng.chtProf.Series(1).Points(4).YValues(0), emmTemp.chtProfile.Series(0).Points(3).YValues(0), knock.chtProfile.Series(0).Points(3).YValues(0)})
                    Assert.Equal({"5900", "74.0", "72.0", "44.0"}, {rpm.txtMax.Text, eng.txtMaxPort.Text, eng.txtMaxStbd.Text, emmTemp.txtMax.Text})
@@ -132,11 +123,11 @@ Public Class EmmScreensBTests
                    Try
                        ' A change of display type redraws at once.
                        Serve(42, Running) : emmTemp.OptDisplayMode_1.PerformClick()
-                       Assert.True(Until(Function() Not emmTemp.cmdClrProf.Enabled))
+                       Assert.True(Until(Function() Not emmTemp.cmdClrProf.Enabled, 10000))
                        Serve(42, AtRest) : emmTemp.OptDisplayMode_0.PerformClick()
-                       Assert.True(Until(Function() emmTemp.cmdClrProf.Enabled))
+                       Assert.True(Until(Function() emmTemp.cmdClrProf.Enabled, 10000))
                        emmTemp.cmdClrProf.PerformClick()
-                       Assert.True(Until(Function() emmTemp.txtTime.Text = "0 : 00 : 00"))
+                       Assert.True(Until(Function() emmTemp.txtTime.Text = "0 : 00 : 00", 10000))
                    Finally
                        Serve(42, AtRest) : Serve(99, bins(0)) : Serve(100, bins(1))
                    End Try
@@ -149,7 +140,7 @@ Public Class EmmScreensBTests
                    App.OpenSession(App.EMM)
                    App.Main.knock.PerformClick()
                    Dim k = Shown(Of frmOBKnock)()
-                   Assert.True(Until(Function() k.txtRefLvl_5.Text <> ""))
+                   Assert.True(Until(Function() k.txtRefLvl_5.Text <> "", 10000))
                    Dim bars = {k.ARProgBar_0, k.ARProgBar_1, k.ARProgBar_2, k.ARProgBar_3, k.ARProgBar_4, k.ARProgBar_5}
                    Assert.Equal({24, 16, 36, 20, 12, 28}, bars.Select(Function(b) b.Value))
                    Assert.Equal({Color.Green, Color.Green, Color.Yellow, Color.Green, Color.Green, Color.OrangeRed}, bars.Select(Function(b) b.ForeColor))
@@ -164,12 +155,12 @@ Public Class EmmScreensBTests
                    Dim s = ShiftAndThrottle()
                    Dim records = {Served(291, 42), Served(292, 42)}
                    Try
-                       Assert.True(Until(Function() s.flxFaults.Visible AndAlso s.txtDriveCurrent.Text <> ""))
+                       Assert.True(Until(Function() s.flxFaults.Visible AndAlso s.txtDriveCurrent.Text <> "", 10000))
                        Assert.Equal({"NEUTRAL", "50.0", "3.5", "3.2", "2.5", "Standard Rotation"}, {s.txtReqShtPos.Text, s.txtShtPos.Text, s.txtSetpoint.Text, s.txtThrPos.Text, s.txtDriveCurrent.Text, s.cmdSetRotation.Text})
                        Assert.Equal(Color.Green, s.txtShtPos.BackColor)
                        Assert.Equal({"155", "286:12:40", "1850", "12.5"}, {0, 1, 5, 21}.Select(Function(r) CStr(s.flxFaults.Rows(r).Cells(1).Value)))
                        s.cmdClear_Faults.PerformClick()
-                       Assert.True(Until(Function() Not s.flxFaults.Visible))
+                       Assert.True(Until(Function() Not s.flxFaults.Visible, 10000))
                        Assert.Equal(&HFF, Served(291, 1)(0))
                    Finally
                        Serve(291, records(0)) : Serve(292, records(1))
@@ -184,10 +175,10 @@ Public Class EmmScreensBTests
                    Serve(190, {&H55, &HAA})      'counter rotation, on a standard-rotation model
                    Dim s = ShiftAndThrottle()
                    Try
-                       Assert.True(Until(Function() s.cmdSetRotation.Text = "MISMATCH"))
+                       Assert.True(Until(Function() s.cmdSetRotation.Text = "MISMATCH", 10000))
                        Assert.False(s.cmdCalibrate.Enabled)
                        s.cmdSetRotation.PerformClick()
-                       Assert.True(Until(Function() Served(190, 2).All(Function(b) b = &HFF)))
+                       Assert.True(Until(Function() Served(190, 2).All(Function(b) b = &HFF), 10000))
                    Finally
                        Serve(190, {&HFF, &HFF})
                        s.Close()
@@ -202,7 +193,7 @@ Public Class EmmScreensBTests
                    App.OpenSession(App.EMM)
                    App.Main.IPS.PerformClick()
                    Dim ips = Shown(Of frmIPS)()
-                   Assert.True(Until(Function() ips.txtParam_6.Text <> ""))
+                   Assert.True(Until(Function() ips.txtParam_6.Text <> "", 10000))
                    Assert.Equal({"125", "132", "4", "6", "30", "38", "0", "0.000", "1520", "2210"}, {ips.txtParam_0, ips.txtParam_1, ips.txtParam_7, ips.txtParam_2, ips.txtParam_3, ips.txtParam_4, ips.txtParam_5, ips.txtParam_6, ips.txtParam_9, ips.txtParam_10}.Select(Function(t) t.Text))
                End Sub)
     End Sub

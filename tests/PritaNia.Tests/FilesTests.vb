@@ -55,13 +55,6 @@ Public Class FilesTests
         Return String.Join(" // ", Ui.Dialogs.Skip(before))
     End Function
 
-    Private Shared Sub Until(done As Func(Of Boolean), seconds As Integer)
-        Dim limit = Now.AddSeconds(seconds)
-        While Not done() AndAlso Now < limit
-            Ui.Wait(100)
-        End While
-    End Sub
-
     ' A control-head program as S2 records (count, address, data, ones' complement checksum) in
     ' its flash window from &H780000.
     Private Shared Function Program() As IEnumerable(Of String)
@@ -184,7 +177,7 @@ Public Class FilesTests
                    Dim report = Application.OpenForms.OfType(Of frmReport).First
                    Choosing(App.Main.dlgSave, pdf, Sub()
                                                        report.Button1.PerformClick()
-                                                       Until(Function() IO.File.Exists(pdf), 30)
+                                                       Until(Function() IO.File.Exists(pdf), 30000)
                                                    End Sub)
                    Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(pdf), 0, 4))
                    Application.OpenForms.OfType(Of frmHistory).FirstOrDefault?.Close()
@@ -207,7 +200,7 @@ Public Class FilesTests
                        App.Main.mnuReport.PerformClick()
                        Choosing(App.Main.dlgSave, pdf, Sub()
                                                            Application.OpenForms.OfType(Of frmReport).First.Button1.PerformClick()
-                                                           Until(Function() IO.File.Exists(pdf), 30)
+                                                           Until(Function() IO.File.Exists(pdf), 30000)
                                                        End Sub)
                        Assert.True(New FileInfo(pdf).Length > 1000, device)
                    Next
@@ -230,7 +223,7 @@ Public Class FilesTests
                    log.cmdSample.PerformClick()
                    Ui.Wait(1200)
                    log.cmdAbort.PerformClick()
-                   Until(Function() Directory.GetFiles(App_Path() & "Export", "2210457 *.csv").Length > before.Length, 5)
+                   Until(Function() Directory.GetFiles(App_Path() & "Export", "2210457 *.csv").Length > before.Length, 5000)
                    log.Close()
                    Dim lines = IO.File.ReadAllLines(Directory.GetFiles(App_Path() & "Export", "2210457 *.csv").Except(before).Single)
                    Assert.Equal("""RPM"",""Main Battery Voltage"",""Interval""", lines(0))
@@ -251,7 +244,7 @@ Public Class FilesTests
                              Dim f = Application.OpenForms.OfType(Of frmEngHistry).FirstOrDefault
                              records = f?.msgHistory
                              Return records IsNot Nothing AndAlso records.Rows.Count >= 120
-                         End Function, 10)
+                         End Function, 10000)
                    Assert.Equal(120, records.Rows.Count)
                    ' The newest record (at &H3002DC) is &H207AC400: RPM 8 x 100, TPS 15, temperature 44.
                    Assert.Equal({"0", "800", "44", "15"}, {0, 1, 2, 3}.Select(Function(c) CStr(records.Rows(0).Cells(c).Value)))
@@ -268,7 +261,7 @@ Public Class FilesTests
                    window.Location = New Drawing.Point(40, 30)
                    Dim before = Directory.GetFiles("Export", "2210457*.jpg")
                    App.Main.btnScreenShot.PerformClick()
-                   Until(Function() Directory.GetFiles("Export", "2210457*.jpg").Length > before.Length, 5)
+                   Until(Function() Directory.GetFiles("Export", "2210457*.jpg").Length > before.Length, 5000)
                    Dim shot = Directory.GetFiles("Export", "2210457*.jpg").Except(before).Single
                    Assert.Matches("^2210457(_\d+)?\.jpg$", IO.Path.GetFileName(shot))
                    Using image As New Drawing.Bitmap(shot)

@@ -64,6 +64,15 @@ Public Module Ui
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
+    ''' <summary>Lets the program run until the condition holds or the time is up; tells whether it holds.</summary>
+    Public Function Until(condition As Func(Of Boolean), Optional milliseconds As Integer = 5000) As Boolean
+        Dim limit = Now.AddMilliseconds(milliseconds)
+        While Not condition() AndAlso Now < limit
+            Wait(100)
+        End While
+        Return condition()
+    End Function
+
     ''' <summary>Lets the program's timers and messages run for the given time.</summary>
     Public Sub Wait(milliseconds As Integer)
         Dim until = Now.AddMilliseconds(milliseconds)
