@@ -329,12 +329,29 @@ HandleDnLoadError:
             End Try
         End Try
     End Function
+    ''' <summary>
+    ''' Opens a file or folder with the program the system gives it: Explorer and the file
+    ''' associations on Windows, xdg-open elsewhere (Mono does not hand documents to it itself), with
+    ''' the system's path separator.
+    ''' </summary>
+    Public Sub OpenWithSystem(ByVal target As String)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+            Process.Start(target)
+        Else
+            Process.Start("xdg-open", """" & target.Replace("\"c, IO.Path.DirectorySeparatorChar) & """")
+        End If
+    End Sub
+
     Public Function PrevInstance() As Boolean
         Dim isRunning As Boolean = False
         For Each p As Process In Process.GetProcesses()
-            If p.ProcessName.StartsWith("CAN Diag") Then
-                isRunning = True
-            End If
+            Try
+                If p.ProcessName.StartsWith("CAN Diag") Then
+                    isRunning = True
+                End If
+            Catch ex As InvalidOperationException
+                ' The process ended while the list was read.
+            End Try
         Next
         If UBound(Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName)) > 0 Or isRunning = True Then
             Return True

@@ -334,7 +334,7 @@ L0:
                     MsgBox(Application.ProductName + " has Been successfully activated!")
                     Me.Visible = False
                     'all we have left to do is call the facelift
-                    ffrmMain.finishLoad()
+                    If ffrmConnect Is Nothing Then ffrmMain.finishLoad()
                 Else
                     MsgBox(Application.ProductName + " has encountered an unexpected error." + vbCrLf + "Please contact your software provider for assistance", , "Activation Code Registration")
                 End If
@@ -384,7 +384,7 @@ L0:
         If CheckActivationCode(NE) = 1 Or intTries = 0 Then
             'it's a match
             Me.Close()
-            ffrmMain.finishLoad()
+            If ffrmConnect Is Nothing Then ffrmMain.finishLoad()
         Else
             MsgBox("The Activation code is not valid. " & intTries & " more attempts.", MsgBoxStyle.OkOnly, "Program Activation")
         End If

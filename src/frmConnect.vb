@@ -643,7 +643,7 @@ Exception:
     End Sub
     ''' <summary>
     ''' Control heads get every menu entry and dropdown item hidden. Only the info, live-data,
-    ''' fault, code and history entries are then shown.
+    ''' fault, code, history and fluid-level entries are then shown.
     ''' </summary>
     Private Sub ConfigProg_CH()
         ' Configure for Control Head
@@ -683,6 +683,8 @@ Exception:
         ffrmMain.mnuDisplay6.Visible = True
         ffrmMain.history.Visible = True
         ffrmMain.mnuDisplay13.Visible = True
+        ffrmMain.Fluids.Visible = True
+        ffrmMain.mnuDisplay23.Visible = True
         ffrmMain.btnScreenShot.Visible = True
 
         ffrmMain.tbToolBar.Visible = True
@@ -1296,6 +1298,10 @@ RETURN_IT:
                 For i = LBound(.mnuDisplay) To UBound(.mnuDisplay)
                     .mnuDisplay(i).Visible = False
                 Next i
+
+                For Each ctlMenuDisplay As ToolStripItem In .mnuDisplayDropdown.DropDownItems
+                    ctlMenuDisplay.Visible = False
+                Next ctlMenuDisplay
             Else
                 .mnuReport.Visible = True
                 .mnuLog.Visible = True

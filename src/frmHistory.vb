@@ -186,18 +186,6 @@ Public Class frmHistory
         OpenWithSystem(App_Path() & "Export")
     End Sub
 
-    ''' <summary>
-    ''' Opens a file or folder with the program the system gives it: Explorer and the file
-    ''' associations on Windows, xdg-open elsewhere (Mono does not hand documents to it itself).
-    ''' </summary>
-    Private Sub OpenWithSystem(ByVal target As String)
-        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
-            Process.Start(target)
-        Else
-            Process.Start("xdg-open", """" & target & """")
-        End If
-    End Sub
-
     Private Sub CreateEDF_Click(sender As System.Object, e As System.EventArgs) Handles CreateEDF.Click
         Call Create_EDF()
     End Sub

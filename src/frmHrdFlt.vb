@@ -29,7 +29,8 @@ Public Sub Poll(Optional ByVal screen As Integer = 0)
     ' clear itself runs here on the next poll, through a second click.
     If btnClearFaults.Tag = 1 Then btnClearFaults.PerformClick()
 
-    If ActiveFaultPnl.Visible = True Then
+    ' screen = 1 lets the caller force the active-fault read even when that panel is hidden.
+    If ActiveFaultPnl.Visible = True Or screen = 1 Then
         ' Device Type
         If Me.Tag <> "1" And Me.WindowState <> FormWindowState.Minimized Then
             ' Bail out while a fault is selected, so the list is never cleared under a selection.
@@ -636,7 +637,7 @@ End Sub
 
 Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
     ' Opens the chart with whatever program the shell associates with PDF files.
-    Process.Start(App_Path() & "Code_Chart.pdf")
+    OpenWithSystem(App_Path() & "Code_Chart.pdf")
 
 End Sub
 

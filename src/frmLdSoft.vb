@@ -142,6 +142,8 @@ reopenBurnProgramDialog:
                         End If
 
                         intBurnResult = BurnCheadProg(filenum%)
+                    Case "587072", "587248", "587237" 'S12X EMM and MCM
+                        intBurnResult = BurnXgateProg(filenum%)
                     Case Else
                         MessageBox.Show("Device not supported. Unable to program." & vbNewLine & "Device P/N reported as " & g_strDevicePN, "Load Program", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         FileClose(filenum%)

@@ -86,7 +86,7 @@ Partial Public Class frmMain
         End Select
 
     End Sub
-    Private Sub Dess_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Dess_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Dess.Click, mnuDisplay12.Click
     End Sub
     Private Sub history_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles history.Click, mnuDisplay13.Click
         For Each frmTemp In Application.OpenForms

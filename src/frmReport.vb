@@ -445,7 +445,7 @@ Public Class frmReport
                 'save general data to the database and return the data number
                 ReportID = saveEngToDB(SN, comments.Text, s, ffrmConnect.oFam.model, hullTypeCB.Text, boatLengthCB.Text, boatMaterialCB.Text, EngHours, _
                                        TempMaxEng, EngminPort, CoreMaxPort, CStr(ShiftCyc), CStr(RaveCyc), CStr(StartCyc), IPS, PartNo, EMMPartNo, EMMSN, CStr(EMMHrs), _
-                                       EMMTempMax, SoftRev, ffrmConnect.oIDENT.Cal_Map, MaxOil, TimeNoOil, Ign_Mapping, ffrmConnect.oIDENT.Mfg_Data, ffrmConnect.oFam.DiagFamily, ffrmConnect.strSerial_Number, cId.Soft_Ver, cId.Soft_Rev, cId.Coproc_Soft_Rev, cId.Coproc_Soft_Rev)
+                                       EMMTempMax, SoftRev, ffrmConnect.oIDENT.Cal_Map, MaxOil, TimeNoOil, Ign_Mapping, ffrmConnect.oIDENT.Mfg_Data, ffrmConnect.oFam.DiagFamily, ffrmConnect.strSerial_Number, cId.Soft_Ver, cId.Soft_Rev, cId.Coproc_Soft_Rev, cId.Boot_Ver)
 
                 ffrmMain.sbStatusBar.Items(0).Text = ("Writing Faults")
                 ffrmMain.ToolStripProgressBar1.Value = 25
@@ -1054,7 +1054,7 @@ Public Class frmReport
                 Text2PDF.writeLine("", 0, rowNum, pageNum, mypage, gfx, mydoc, fontLargeN)
                 Dim Faults As New frmHrdFlt
                 Faults.Tag = 0
-                Faults.Poll(0)
+                Faults.Poll(1)
                 Text2PDF.writeLine("Hard Faults", 0, rowNum, pageNum, mypage, gfx, mydoc, fontLargeN)
                 Text2PDF.writeLine("", 0, rowNum, pageNum, mypage, gfx, mydoc, fontLargeN)
                 Text2PDF.writeLine(Faults.txtHardFaultHeader.Text, 0, rowNum, pageNum, mypage, gfx, mydoc, fontLargeN)

@@ -43,6 +43,7 @@ Namespace VCIWRAPPERLib
         Public PI_CertLevel As Byte
         Public PI_LoadEq As Byte
         Public ByteChecksum As Boolean      'BUILD_CHKSUM adds bytes instead of 16-bit words
+        Public PagedFlash As Boolean        'SET_MTA reads S12X paged addresses as global ones
 
         Private m_Pages As New Dictionary(Of Long, Byte())
         Private m_ObjAddr As New Dictionary(Of Integer, Long)
@@ -51,6 +52,24 @@ Namespace VCIWRAPPERLib
         Private m_IdLen As New Dictionary(Of Integer, Integer)
         Private m_Actions As New Dictionary(Of Integer, List(Of KeyValuePair(Of Long, Byte())))
         Private m_MTA(1) As Long
+        Private m_Steps As New List(Of Stepper)
+        Private m_Downloads As New Dictionary(Of Integer, Integer)
+        Private m_DownloadTable As Integer = -1
+        Private m_Received As New Dictionary(Of Integer, Byte())
+
+        ''' <summary>
+        ''' Values that an action starts handing out one after another: into memory or byte 3 of
+        ''' the replies, one more at each action After, or (After -1) one more at each read of the
+        ''' object at Address. The sequence ends with its last value.
+        ''' </summary>
+        Private Class Stepper
+            Public Start As Integer
+            Public After As Integer = -1
+            Public Reply As Boolean
+            Public Address As Long
+            Public Values As New List(Of Byte())
+            Public NextValue As Integer = -1       'index of the value to hand out next; -1 before the start
+        End Class
 
         Public Function ReadByte(ByVal lngAddr As Long) As Byte
             Dim pg() As Byte = Nothing
@@ -96,6 +115,20 @@ Namespace VCIWRAPPERLib
         Public Sub AddActionWrite(ByVal intCode As Integer, ByVal lngAddr As Long, ByVal bytData() As Byte)
             If Not m_Actions.ContainsKey(intCode) Then m_Actions.Add(intCode, New List(Of KeyValuePair(Of Long, Byte())))
             m_Actions(intCode).Add(New KeyValuePair(Of Long, Byte())(lngAddr, bytData))
+        End Sub
+
+        ''' <summary>
+        ''' Values that action intStart hands out in turn (see Stepper); lngAddr is unused for replies.
+        ''' </summary>
+        Public Sub AddStep(ByVal intStart As Integer, ByVal intAfter As Integer, ByVal blnReply As Boolean, ByVal lngAddr As Long, ByVal values As List(Of Byte()))
+            m_Steps.Add(New Stepper With {.Start = intStart, .After = intAfter, .Reply = blnReply, .Address = lngAddr, .Values = values})
+        End Sub
+
+        ''' <summary>
+        ''' Action intCode starts a firmware download to a co-processor through table intTable.
+        ''' </summary>
+        Public Sub AddDownload(ByVal intCode As Integer, ByVal intTable As Integer)
+            m_Downloads(intCode) = intTable
         End Sub
 
         Public Function ObjectAddress(ByVal intIndex As Integer) As Long
@@ -183,12 +216,30 @@ Namespace VCIWRAPPERLib
                     r(3) = &H43
                 Case 2              'SET_MTA
                     m_MTA(d(2) And 1) = (CLng(d(3)) << 32) Or (CLng(d(4)) << 24) Or (CLng(d(5)) << 16) Or (CLng(d(6)) << 8) Or d(7)
+                    lngSize = m_MTA(d(2) And 1) And &HFFFF
+                    If PagedFlash AndAlso m_MTA(d(2) And 1) < &H1000000L AndAlso lngSize >= &H8000 AndAlso lngSize < &HC000 Then
+                        'PPAGE and an address in the &H8000-&HBFFF window: flash is linear across pages
+                        m_MTA(d(2) And 1) = &H400000L + (m_MTA(d(2) And 1) >> 16) * &H4000L + lngSize - &H8000
+                    End If
                 Case 4              'UPLOAD
                     For i = 0 To Math.Min(CInt(d(2)), 5) - 1
                         r(3 + i) = ReadByte(m_MTA(0) + i)
                     Next
+                    For Each s As Stepper In m_Steps
+                        If s.After = -1 AndAlso s.NextValue >= 0 AndAlso s.Address = m_MTA(0) Then PutStep(s, r)
+                    Next
                     m_MTA(0) += d(2)
                 Case 3, &H18        'DNLOAD, PROGRAM: size in byte 2, data from byte 3
+                    If d(0) = &H18 And d(2) = 0 And m_DownloadTable >= 0 Then
+                        'the co-processor takes the block at the start of the table: memory,
+                        'address high and low, length, data
+                        Dim lngBlock As Long = TableAddress(m_DownloadTable, 0)
+                        Dim bytData(ReadByte(lngBlock + 3) - 1) As Byte
+                        For i = 0 To bytData.Length - 1
+                            bytData(i) = ReadByte(lngBlock + 4 + i)
+                        Next
+                        m_Received(CInt(ReadByte(lngBlock)) << 16 Or CInt(ReadByte(lngBlock + 1)) << 8 Or ReadByte(lngBlock + 2)) = bytData
+                    End If
                     For i = 0 To Math.Min(CInt(d(2)), 5) - 1
                         WriteByte(m_MTA(0) + i, d(3 + i))
                     Next
@@ -208,6 +259,17 @@ Namespace VCIWRAPPERLib
                 Case &HE            'BUILD_CHKSUM: sum of 16-bit big-endian words (or of bytes, see ByteChecksum)
                     lngSize = (CLng(d(2)) << 24) Or (CLng(d(3)) << 16) Or (CLng(d(4)) << 8) Or d(5)
                     Dim lngSum As Long = 0
+                    If m_DownloadTable >= 0 AndAlso m_MTA(0) = TableAddress(m_DownloadTable, 0) Then
+                        'the co-processor checks the image it received, and the download ends
+                        For Each bytData() As Byte In m_Received.Values
+                            For n As Integer = 0 To bytData.Length - 2 Step 2
+                                lngSum = (lngSum + CLng(bytData(n)) * 256 + bytData(n + 1)) And &HFFFF
+                            Next
+                        Next
+                        m_DownloadTable = -1
+                        WriteByte(ObjectAddress(103), 0)
+                        lngSize = 0
+                    End If
                     For n As Long = 0 To lngSize - 1 Step If(ByteChecksum, 1, 2)
                         If ByteChecksum Then
                             lngSum += ReadByte(m_MTA(0) + n)
@@ -229,18 +291,39 @@ Namespace VCIWRAPPERLib
                         If d(4) = 0 Then m_ObjLen.TryGetValue(intIndex, intLen)
                         r(3) = CByte(Math.Min(intLen, 255))
                     End If
-                Case &H21           'ACTION_SERVICE: done at once, so object 103 (Ready) keeps reading 0
+                Case &H21           'ACTION_SERVICE: done at once (object 103, Ready, keeps reading 0) but for a download
+                    Dim intCode As Integer = d(2) * 256 + d(3)
                     Dim writes As List(Of KeyValuePair(Of Long, Byte())) = Nothing
-                    If m_Actions.TryGetValue(d(2) * 256 + d(3), writes) Then
+                    If m_Actions.TryGetValue(intCode, writes) Then
                         For Each w As KeyValuePair(Of Long, Byte()) In writes
                             WriteBytes(w.Key, w.Value)
                         Next
+                    End If
+                    For Each s As Stepper In m_Steps
+                        If s.NextValue >= 0 AndAlso s.After = intCode Then PutStep(s, r)
+                        If s.Start = intCode Then
+                            s.NextValue = 0
+                            If s.After = -1 Then PutStep(s, r)
+                        End If
+                    Next
+                    Dim intTable As Integer
+                    If m_Downloads.TryGetValue(intCode, intTable) Then
+                        m_DownloadTable = intTable
+                        m_Received.Clear()
+                        WriteByte(ObjectAddress(103), 2)    'busy until the image is checked
                     End If
                 Case Else
                     r(1) = &H30     'unknown command
             End Select
             Return r
         End Function
+
+        ' Hands out the next value of a sequence.
+        Private Sub PutStep(ByVal s As Stepper, ByVal r() As Byte)
+            If s.Reply Then r(3) = s.Values(s.NextValue)(0) Else WriteBytes(s.Address, s.Values(s.NextValue))
+            s.NextValue += 1
+            If s.NextValue = s.Values.Count Then s.NextValue = -1
+        End Sub
 
         Private Sub PutMTA(ByVal r() As Byte)
             r(3) = CByte((m_MTA(0) >> 32) And &HFF)
@@ -349,6 +432,30 @@ Namespace VCIWRAPPERLib
                         Case "pi.cert_level" : node.PI_CertLevel = CByte(Number(strRight))
                         Case "pi.load_eq" : node.PI_LoadEq = CByte(Number(strRight))
                         Case "checksum" : node.ByteChecksum = (strRight.ToLowerInvariant() = "bytes")
+                        Case "flash" : node.PagedFlash = (strRight.ToLowerInvariant() = "paged")
+                        Case "download"     'download N table T
+                            If strWords(2).ToLowerInvariant() <> "table" Then Throw New InvalidDataException("download goes through a table")
+                            node.AddDownload(CInt(Number(strWords(1))), CInt(Number(strWords(3))))
+                        Case "step"         'step N [after M] obj K | mem ADDR | reply = value / value ...
+                            Dim intAfter As Integer = -1
+                            Dim intAt As Integer = 2
+                            If strWords(2).ToLowerInvariant() = "after" Then
+                                intAfter = CInt(Number(strWords(3)))
+                                intAt = 4
+                            End If
+                            Dim lngAddr As Long
+                            Select Case strWords(intAt).ToLowerInvariant()
+                                Case "obj" : lngAddr = node.ObjectAddress(CInt(Number(strWords(intAt + 1))))
+                                Case "mem" : lngAddr = HexAddress(strWords(intAt + 1))
+                                Case "reply"
+                                Case Else : Throw New InvalidDataException("step writes obj, mem or reply")
+                            End Select
+                            If intAfter = -1 And strWords(intAt).ToLowerInvariant() <> "obj" Then Throw New InvalidDataException("step without after needs an obj")
+                            Dim lstValues As New List(Of Byte())
+                            For Each strValue As String In strRight.Split("/"c)
+                                lstValues.Add(Values(strValue))
+                            Next
+                            node.AddStep(CInt(Number(strWords(1))), intAfter, strWords(intAt).ToLowerInvariant() = "reply", lngAddr, lstValues)
                         Case "id"           'id N = value: EXCHANGE_ID string N
                             node.SetExchangeID(CInt(Number(strWords(1))), Values(strRight))
                         Case "obj"          'obj N [@ADDR] [= value]

@@ -178,7 +178,7 @@ Public Class ChMcmScreensTests
     End Sub
 
     <Fact>
-    Public Sub ChConfig_LeverCalibration_InitAndSetFollowTheHeadsLeds()
+    Public Sub ChConfig_LeverCalibration_StepsThroughTheHeadsLedsToTheEnd()
         Ui.Run(Sub()
                    Dim c = Open(Of frmCH_Config)(App.ControlHead, App.Main.can)
                    c.cmdInitCal.PerformClick()
@@ -186,30 +186,37 @@ Public Class ChMcmScreensTests
                    Assert.True(Until(Function() c.txtInstruct.Text.StartsWith("NEUTRAL LED")))
                    Assert.Equal({SystemColors.Control, Color.Green, SystemColors.Control}, c.shpLED.Select(Function(s) s.FillColor))
                    Ui.Dialogs.Clear()
-                   c.cmdSet.PerformClick()
-                   ' the steps write the cal override (table 2) and pulse (table 1) at index 7; action 33 lights Fwd and Neutral
-                   Assert.True(Until(Function() c.txtInstruct.Text.StartsWith("FWD/NEUTRAL LED")))
+                   ' each Set Position (action 33) takes the position and lights the next one
+                   For Each position In {"FWD/NEUTRAL LED", "FWD LED", "REV/NEUTRAL LED", "REV LED"}
+                       c.cmdSet.PerformClick()
+                       Assert.True(Until(Function() c.txtInstruct.Text.StartsWith(position)), position)
+                       Assert.True(Until(Function() c.cmdSet.Enabled))
+                   Next
+                   ' the steps write the cal override (table 2) and pulse (table 1) at index 7
                    Assert.Equal({1, 0}, {Ch.ReadByte(Ch.TableAddress(2, 7)), Ch.ReadByte(Ch.TableAddress(1, 7))})
+                   c.cmdSet.PerformClick()
+                   Assert.True(Until(Function() c.txtInstruct.Text.EndsWith("Calibration procedure complete")))
+                   ' the override is removed, and the head shows its gear position again
+                   Assert.Equal(0, Ch.ReadByte(Ch.TableAddress(2, 7)))
+                   Assert.Equal(New Byte() {1, 2, 1}, Bytes(Ch, Ch.TableAddress(3, 23), 3))
                    Assert.Empty(Ui.Dialogs)
-                   Assert.True(c.cmdSet.Enabled)
-                   Ch.WriteBytes(Ch.TableAddress(3, 23), {1, 2, 1})
-                   Ch.WriteByte(Ch.TableAddress(2, 7), 0)
                    Done(c)
                End Sub)
     End Sub
 
     <Fact>
-    Public Sub McmConfig_InitCal_ShowsTheLeverPositionOfTheStatus()
+    Public Sub McmConfig_Calibration_ShowsEachLeverPosition_ThenSuccess()
         Ui.Run(Sub()
                    Dim c = Open(Of frmMCM_Config)(App.MCM, App.Main.can)
                    ' object 72: 1 = successful
                    Assert.Equal("Calibration successful", c.lblCalStatus.Text)
+                   Dim shown As New List(Of String)
+                   AddHandler c.lblCalStatus.TextChanged, Sub() shown.Add(c.lblCalStatus.Text & If(c.imgCalPos.Visible, " (picture)", ""))
                    c.cmdInitCal.PerformClick()
-                   ' action 130 sets status 10: first lever position
-                   Assert.True(Until(Function() c.imgCalPos.Visible))
-                   Assert.Equal({"Move throttle lever to indicated position and press trim button", "False"}, {c.lblCalStatus.Text, CStr(c.cmdInitCal.Enabled)})
-                   Mcm.WriteByte(Mcm.ObjectAddress(72), 1)
-                   Assert.True(Until(Function() c.cmdInitCal.Enabled And Not c.imgCalPos.Visible))
+                   ' action 130 starts the status at 10 (first lever position); each poll finds the next
+                   Assert.True(Until(Function() shown.Count = 2, 15000))
+                   Assert.Equal({"Move throttle lever to indicated position and press trim button (picture)", "Calibration successful"}, shown)
+                   Assert.True(c.cmdInitCal.Enabled)
                    Done(c)
                End Sub)
     End Sub
@@ -218,7 +225,9 @@ Public Class ChMcmScreensTests
     Public Sub FluidLevels_ShowTheTanks_AndSaveDefaultAndCalibrationReachTheHead()
         Ui.Run(Sub()
                    Dim saved = Bytes(Ch, Ch.TableAddress(16, 0), 121)
-                   Dim f = Open(Of frmFluidLevels)(App.ControlHead, App.Main.Fluids)
+                   App.OpenSession(App.ControlHead)
+                   Assert.True(App.Main.mnuDisplay23.Available)
+                   Dim f = Open(Of frmFluidLevels)(App.ControlHead, App.Main.mnuDisplay23)
                    ' tank 0: fuel, 1890 / 10 l = 49.9 gal, low alarm armed at 15 %, high off at 90 %, 3 points; level 12928 / 256
                    Assert.Equal({"49.9", "15", "90", "50.5"}, {f.txtCapacity_0.Text, f.txtLoLvl_0.Text, f.txtHiLvl_0.Text, f.Text1_0.Text})
                    Assert.True(f.optType_0.Checked And f.optLoArm_1.Checked And f.optHiArm_0.Checked And f.optNumPts_1.Checked)

@@ -328,6 +328,26 @@ Public Class EmmScreensATests
     End Sub
 
     <Fact>
+    Public Sub Configuration_TrimAssistAndDpsAssist_AreShownAsSetAfterReopening()
+        Ui.Run(Sub()
+                   Dim saved = {Obj(169, 2), Obj(170, 3)}
+                   Dim c = Open(Of frmCAN)(App.Main.can)
+                   Assert.True(c.optTrim_0.Checked)
+                   c.optTrim_1.Checked = True
+                   Assert.True(Until(Function() Obj(169, 1)(0) = 1))
+                   c.optIPS_2.Checked = True
+                   Assert.True(Until(Function() c.fraIPS.Enabled))
+                   Close(c)
+                   c = Open(Of frmCAN)(App.Main.can)
+                   ' on; DPS assist active at medium
+                   Assert.True(c.optTrim_1.Checked And c.optIPS_2.Checked)
+                   Close(c)
+                   SetObj(169, saved(0))
+                   SetObj(170, saved(1))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Configuration_DpsAssistMax_IsSentLikeTheOtherLevels_AndClearTiltLimitKeepsTheTrimCalibration()
         Ui.Run(Sub()
                    Dim c = Open(Of frmCAN)(App.Main.can)

@@ -55,20 +55,93 @@ Public Class FilesTests
         Return String.Join(" // ", Ui.Dialogs.Skip(before))
     End Function
 
-    ' A control-head program as S2 records (count, address, data, ones' complement checksum) in
-    ' its flash window from &H780000.
-    Private Shared Function Program() As IEnumerable(Of String)
-        Return Enumerable.Range(0, 256).Select(Function(n)
-                                                    Dim a = &H780000 + n * 16
-                                                    Dim rec As New List(Of Byte) From {20, CByte(a >> 16), CByte((a >> 8) And 255), CByte(a And 255)}
-                                                    rec.AddRange(Enumerable.Range(0, 16).Select(Function(i) CByte(((a + i) * 7) And 255)))
-                                                    Return "S2" & String.Concat(rec.Select(Function(b) b.ToString("X2"))) & ((Not rec.Sum(Function(b) CInt(b))) And 255).ToString("X2")
-                                                End Function)
+    ' S2 records (count, address, data, ones' complement checksum) of 16 bytes from address.
+    Private Shared Function Records(address As Integer, data As Byte()) As IEnumerable(Of String)
+        Return Enumerable.Range(0, data.Length \ 16).Select(Function(n)
+                                                                Dim a = address + n * 16
+                                                                Dim rec As New List(Of Byte) From {20, CByte(a >> 16), CByte((a >> 8) And 255), CByte(a And 255)}
+                                                                rec.AddRange(data.Skip(n * 16).Take(16))
+                                                                Return "S2" & String.Concat(rec.Select(Function(b) b.ToString("X2"))) & ((Not rec.Sum(Function(b) CInt(b))) And 255).ToString("X2")
+                                                            End Function)
     End Function
 
-    Private Shared Function MakeS19(file As String) As String
-        IO.File.WriteAllLines(file, Program())
+    ' 4 KB of program from address: the control head's flash window starts at &H780000, the S12X
+    ' paged flash of the EMM and MCM at &HE08000 (page E0).
+    Private Shared Function ProgramData(address As Integer) As Byte()
+        Return Enumerable.Range(0, 4096).Select(Function(i) CByte(((address + i) * 7) And 255)).ToArray
+    End Function
+
+    Private Shared Function MakeS19(file As String, Optional address As Integer = &H780000) As String
+        IO.File.WriteAllLines(file, Records(address, ProgramData(address)))
         Return file
+    End Function
+
+    ' Co-processor firmware: one 64-byte page at &H088000 whose 16-bit words sum to wordSum.
+    Private Shared Function MakeFirmware(file As String, wordSum As Integer) As String
+        Dim data = Enumerable.Range(0, 64).Select(Function(i) CByte((i * 37 + 11) And 255)).ToArray
+        Dim last = (wordSum - Enumerable.Range(0, 31).Sum(Function(w) data(2 * w) * 256 + data(2 * w + 1))) And &HFFFF
+        data(62) = CByte(last >> 8)
+        data(63) = CByte(last And 255)
+        IO.File.WriteAllLines(file, Records(&H88000, data))
+        Return file
+    End Function
+
+    ' Runs action with a viewer in place of the system's xdg-open; returns the files it was handed
+    ' that exist (a shell, unlike the program under Mono, reads no backslash as a separator).
+    Private Shared Function Viewed(action As Action) As String()
+        Dim bin = Temp & "viewer" & Now.Ticks
+        IO.Directory.CreateDirectory(bin)
+        Dim log = bin & "/opened"
+        IO.File.WriteAllText(bin & "/xdg-open", "#!/bin/sh" & vbLf & "[ -f ""$1"" ] && echo ""$1"" >> '" & log & "'" & vbLf & "touch '" & log & "'" & vbLf)
+        Process.Start("chmod", "+x """ & bin & "/xdg-open""").WaitForExit()
+        Dim path = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & path)
+        Try
+            action()
+            Until(Function() IO.File.Exists(log))
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path)
+        End Try
+        Return IO.File.ReadAllLines(log)
+    End Function
+
+    ' The text of a report's pages: its content streams inflated, the glyphs read back through the
+    ' fonts' ToUnicode maps.
+    Private Shared Function PdfText(file As String) As String
+        Dim latin = Text.Encoding.GetEncoding(28591)
+        Dim raw = latin.GetString(IO.File.ReadAllBytes(file))
+        Dim streams As New List(Of String)
+        For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(raw, "(?<!end)stream\r?\n")
+            Dim data = latin.GetBytes(raw.Substring(m.Index + m.Length, raw.IndexOf("endstream", m.Index) - m.Index - m.Length))
+            Try
+                Using inflated As New IO.StreamReader(New IO.Compression.DeflateStream(New MemoryStream(data, 2, data.Length - 2), IO.Compression.CompressionMode.Decompress), latin)
+                    streams.Add(inflated.ReadToEnd())
+                End Using
+            Catch ex As InvalidDataException ' a stream that is not compressed
+            End Try
+        Next
+        Dim glyphs As New Dictionary(Of String, Char)
+        For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(String.Concat(streams), "<(\w{4})><\1><(\w{4})>")
+            glyphs(m.Groups(1).Value) = ChrW(Convert.ToInt32(m.Groups(2).Value, 16))
+        Next
+        Return String.Join(vbLf, From m In Text.RegularExpressions.Regex.Matches(String.Concat(streams), "<([0-9A-F\s]+)>\s*Tj").Cast(Of Text.RegularExpressions.Match)
+                                 Let hex = Text.RegularExpressions.Regex.Replace(m.Groups(1).Value, "\s", "")
+                                 Select String.Concat(Enumerable.Range(0, hex.Length \ 4).Select(Function(i) glyphs(hex.Substring(4 * i, 4)))))
+    End Function
+
+    ' The status bar's texts while action runs, and until the polls that follow a burn have run.
+    Private Shared Function Statuses(action As Action) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim status = App.Main.sbStatusBar.Items(0)
+        Dim record As EventHandler = Sub() seen.Add(status.Text)
+        AddHandler status.TextChanged, record
+        Try
+            action()
+            Ui.Wait(500)
+        Finally
+            RemoveHandler status.TextChanged, record
+        End Try
+        Return seen
     End Function
 
     ' An .ect file as modECTupdate reads it, enciphered with the program's own DES: 16-byte header
@@ -81,7 +154,7 @@ Public Class FilesTests
         record(Text.Encoding.ASCII.GetBytes(pn))
         record(BitConverter.GetBytes(pcn).Reverse().Concat(New Byte(11) {}))
         While plain.Count < 52000
-            plain.AddRange(Text.Encoding.ASCII.GetBytes(String.Join(vbCrLf, Program()) & vbCrLf))
+            plain.AddRange(Text.Encoding.ASCII.GetBytes(String.Join(vbCrLf, Records(&HE08000, ProgramData(&HE08000))) & vbCrLf))
         End While
         Dim key(7) As Byte, schedule(1, 15) As Long, block(7) As Byte
         DESKey(schedule, key, DESSupport.ENCRYPT)
@@ -119,16 +192,59 @@ Public Class FilesTests
     End Sub
 
     <Fact>
-    Public Sub UpdateEmm_ChecksTheEctAgainstTheEmm_AndHandsItsProgramToLoadProgram()
+    Public Sub UpdateEmm_ChecksTheEctAgainstTheEmm_AndLoadProgramBurnsItsProgram()
         Ui.Run(Sub()
                    App.OpenSession(App.EMM)
                    Dim id As New cIdentity
                    Dim ect = MakeEct(Temp & "update.ect", App.Connect.oFam.HP, App.Connect.oFam.Mod_suffix, id.Soft_Ver, CInt(id.Soft_Rev))
                    App.Main.code.PerformClick()
-                   Dim said = Shown(Sub() Choosing(App.Main.dlgOpen, ect, Sub() Module1.ffrmLdSoft.CmdBurn_2.PerformClick()))
-                   ' Load Program gets the deciphered program, and knows no EMM part number (587072).
-                   Assert.Contains("Device P/N reported as 587072", said)
+                   Dim said As String = Nothing
+                   Dim seen = Statuses(Sub() said = Shown(Sub() Choosing(App.Main.dlgOpen, ect, Sub() Module1.ffrmLdSoft.CmdBurn_2.PerformClick())))
+                   ' Load Program erased and wrote the flash, and its checksum matched the file's.
+                   Assert.Equal("", said)
+                   Assert.Contains("Complete", seen)
+                   Dim emm = VCIWRAPPERLib.SimBus.Nodes.First(Function(n) n.Address = &H10)
+                   Assert.Equal(ProgramData(&HE08000), Enumerable.Range(0, 4096).Select(Function(i) emm.ReadByte(&H780000 + i)))
                    Assert.False(IO.File.Exists(ect & ".dec"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LoadProgram_ReportsAnMcmProgramWhoseFlashChecksumDoesNotMatch()
+        Ui.Run(Sub()
+                   ' Page E8 is written, but the MCM's checksum covers pages E0-E7 and F8-FF only.
+                   Dim program = MakeS19(Temp & "mcm.s19", &HE88000)
+                   App.OpenSession(App.MCM)
+                   App.Main.code.PerformClick()
+                   Dim said As String = Nothing
+                   Statuses(Sub() said = Shown(Sub() Choosing(App.Main.dlgOpen, program, Sub() Module1.ffrmLdSoft.CmdBurn_0.PerformClick())))
+                   Assert.Contains("Checksums do not match", said)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CoProcessorFirmware_LoadsAnImageThatChecks_AndRefusesOneThatDoesNot()
+        Ui.Run(Sub()
+                   App.OpenSession(App.EMM)
+                   App.Main.code.PerformClick()
+                   Dim seen = Statuses(Sub() Choosing(App.Main.dlgOpen, MakeFirmware(Temp & "coproc.s19", 0), Sub() Module1.ffrmLdSoft.CmdBurn_5.PerformClick()))
+                   Assert.Contains("Programming Complete", seen)
+                   ' A burn ends the session (the module restarts): the user connects again.
+                   App.OpenSession(App.EMM)
+                   App.Main.code.PerformClick()
+                   Dim said As String = Nothing
+                   Statuses(Sub() said = Shown(Sub() Choosing(App.Main.dlgOpen, MakeFirmware(Temp & "bad coproc.s19", 1), Sub() Module1.ffrmLdSoft.CmdBurn_5.PerformClick())))
+                   Assert.Contains("Wrong checksum of co-processor after update", said)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PowerSteeringFirmware_LoadsAnImageThatChecks()
+        Ui.Run(Sub()
+                   App.OpenSession(App.EMM)
+                   App.Main.code.PerformClick()
+                   Dim seen = Statuses(Sub() Choosing(App.Main.dlgOpen, MakeFirmware(Temp & "steering.s19", 0), Sub() Module1.ffrmLdSoft.CmdBurn_6.PerformClick()))
+                   Assert.Contains("Programming Complete", seen)
                End Sub)
     End Sub
 
@@ -162,7 +278,9 @@ Public Class FilesTests
                    App.Main.history.PerformClick()
                    Dim started = Now.AddSeconds(-1)
                    Application.OpenForms.OfType(Of frmHistory).First.CreateEDF.PerformClick()
-                   Dim edf = Directory.GetFiles(".", "2210457 E250DPXINB *.edf").Single(Function(f) IO.File.GetLastWriteTime(f) >= started)
+                   ' The newest file: a session that has just started has written one too.
+                   Dim edf = Directory.GetFiles(".", "2210457 E250DPXINB *.edf").OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last
+                   Assert.True(IO.File.GetLastWriteTime(edf) >= started)
                    Dim id As New cIdentity
                    Assert.Equal({id.Soft_Ver, id.Soft_Rev}, Get_EDF_Map(edf))
                End Sub)
@@ -172,7 +290,8 @@ Public Class FilesTests
     Public Sub EngineReport_WritesThePdf_AndHistoryListsItFromTheDatabase()
         Ui.Run(Sub()
                    App.OpenSession(App.EMM)
-                   Dim pdf = Temp & "report " & Now.Ticks & ".pdf"
+                   ' The report's folder as the program names it, with a Windows separator.
+                   Dim pdf = App_Path() & "Export\report " & Now.Ticks & ".pdf"
                    App.Main.mnuReport.PerformClick()
                    Dim report = Application.OpenForms.OfType(Of frmReport).First
                    Choosing(App.Main.dlgSave, pdf, Sub()
@@ -186,7 +305,11 @@ Public Class FilesTests
                    Dim engine = history.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(2).Value) = "2210457")
                    ' A click on the engine's row lists its reports.
                    GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(history.DataGridView1, {New DataGridViewCellEventArgs(2, engine.Index)})
-                   Assert.Contains(history.DataGridView2.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(5).Value) = pdf)
+                   Dim row = history.DataGridView2.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(5).Value) = pdf)
+                   Assert.Equal(New cIdentity().Boot_Ver, CStr(row.Cells("BootVer").Value))
+                   ' Show Selected Report hands the viewer the file that was written.
+                   row.Selected = True
+                   Assert.Equal({pdf.Replace("\", "/")}, Viewed(Sub() history.Button1.PerformClick()))
                    history.Close()
                End Sub)
     End Sub
@@ -203,7 +326,20 @@ Public Class FilesTests
                                                            Until(Function() IO.File.Exists(pdf), 30000)
                                                        End Sub)
                        Assert.True(New FileInfo(pdf).Length > 1000, device)
+                       ' The MCM's active fault (object 118: fault 7) is in its report.
+                       If device = App.MCM Then Assert.Contains("1 fault is currently being detected!", PdfText(pdf))
                    Next
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ServiceCodeChart_OpensInTheViewer()
+        Ui.Run(Sub()
+                   App.OpenSession(App.EMM)
+                   App.Main.faults.PerformClick()
+                   Dim faults = Application.OpenForms.OfType(Of frmHrdFlt).First
+                   Assert.Equal({App_Path() & "Code_Chart.pdf"}, Viewed(Sub() faults.Button5.PerformClick()))
+                   faults.Close()
                End Sub)
     End Sub
 

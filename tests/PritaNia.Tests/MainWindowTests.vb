@@ -14,8 +14,10 @@ Public Class MainWindowTests
     End Function
 
     <Fact>
-    Public Sub EachDeviceSessionShowsItsOwnToolbar_AndDisconnectHidesIt()
+    Public Sub EachDeviceSessionShowsItsOwnToolbarAndScreenSelection_AndDisconnectHidesIt()
         Ui.Run(Sub()
+                   App.OpenSession(App.EMM)
+                   Assert.True(App.Main.mnuDisplay3.Available)
                    App.OpenSession(App.ControlHead)
                    Assert.Equal("CH", modCode.g_strDeviceType)
                    Assert.Equal("Create CH Report", App.Main.mnuReport.Text)
@@ -23,7 +25,9 @@ Public Class MainWindowTests
                    App.OpenSession(App.MCM)
                    Assert.Equal("MCM", modCode.g_strDeviceType)
                    Assert.True(App.Main.tests.Available)
-                   Assert.True(App.Main.mnuDisplay9.Available)
+                   ' Monitor, Software, Identification, Faults, Tests, Config and History only
+                   Assert.Equal({"mnuDisplay1", "mnuDisplay6", "mnuDisplay7", "mnuDisplay8", "mnuDisplay9", "mnuDisplay10", "mnuDisplay13"},
+                                App.Main.mnuDisplayDropdown.DropDownItems.Cast(Of ToolStripItem).Where(Function(i) i.Available).Select(Function(i) i.Name))
                    App.Connect.cmdDisconnectDevice.PerformClick()
                    Assert.False(App.Main.monitor.Available)
                    Assert.True(App.Main.history.Available)
@@ -79,7 +83,15 @@ Public Class MainWindowTests
                    Dim activate = DirectCast(OpenForm("frmActivate"), frmActivate)
                    Assert.True(activate.Visible)
                    Assert.Equal(0, cryp2007.GetRuns())
-                   activate.Dispose()
+                   ' The third wrong code lets the user past, into the connect window already open.
+                   Dim connect = App.Connect
+                   activate.txtActivation.Text = "1234-5678"
+                   For attempt = 1 To 3
+                       activate.cmdEnter.PerformClick()
+                   Next
+                   Assert.True(activate.IsDisposed)
+                   Assert.Same(connect, Module1.ffrmConnect)
+                   Assert.Equal(1, Application.OpenForms.OfType(Of frmConnect).Count)
                End Sub)
     End Sub
 
