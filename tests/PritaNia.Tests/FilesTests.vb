@@ -129,19 +129,23 @@ Public Class FilesTests
                                  Select String.Concat(Enumerable.Range(0, hex.Length \ 4).Select(Function(i) glyphs(hex.Substring(4 * i, 4)))))
     End Function
 
-    ' The status bar's texts while action runs, and until the polls that follow a burn have run.
-    Private Shared Function Statuses(action As Action) As List(Of String)
+    ' Opens a session with device and its Software screen, and presses the button with file chosen:
+    ' returns the messages shown, and the status bar's texts until the polls after the burn have run.
+    Private Shared Function Burn(device As String, file As String, button As Func(Of frmLdSoft, Button)) As (Said As String, Statuses As List(Of String))
+        App.OpenSession(device)
+        App.Main.code.PerformClick()
         Dim seen As New List(Of String)
+        Dim said As String = Nothing
         Dim status = App.Main.sbStatusBar.Items(0)
         Dim record As EventHandler = Sub() seen.Add(status.Text)
         AddHandler status.TextChanged, record
         Try
-            action()
+            said = Shown(Sub() Choosing(App.Main.dlgOpen, file, Sub() button(Module1.ffrmLdSoft).PerformClick()))
             Ui.Wait(500)
         Finally
             RemoveHandler status.TextChanged, record
         End Try
-        Return seen
+        Return (said, seen)
     End Function
 
     ' An .ect file as modECTupdate reads it, enciphered with the program's own DES: 16-byte header
@@ -197,12 +201,10 @@ Public Class FilesTests
                    App.OpenSession(App.EMM)
                    Dim id As New cIdentity
                    Dim ect = MakeEct(Temp & "update.ect", App.Connect.oFam.HP, App.Connect.oFam.Mod_suffix, id.Soft_Ver, CInt(id.Soft_Rev))
-                   App.Main.code.PerformClick()
-                   Dim said As String = Nothing
-                   Dim seen = Statuses(Sub() said = Shown(Sub() Choosing(App.Main.dlgOpen, ect, Sub() Module1.ffrmLdSoft.CmdBurn_2.PerformClick())))
+                   Dim burnt = Burn(App.EMM, ect, Function(s) s.CmdBurn_2)
                    ' Load Program erased and wrote the flash, and its checksum matched the file's.
-                   Assert.Equal("", said)
-                   Assert.Contains("Complete", seen)
+                   Assert.Equal("", burnt.Said)
+                   Assert.Contains("Complete", burnt.Statuses)
                    Dim emm = VCIWRAPPERLib.SimBus.Nodes.First(Function(n) n.Address = &H10)
                    Assert.Equal(ProgramData(&HE08000), Enumerable.Range(0, 4096).Select(Function(i) emm.ReadByte(&H780000 + i)))
                    Assert.False(IO.File.Exists(ect & ".dec"))
@@ -213,38 +215,23 @@ Public Class FilesTests
     Public Sub LoadProgram_ReportsAnMcmProgramWhoseFlashChecksumDoesNotMatch()
         Ui.Run(Sub()
                    ' Page E8 is written, but the MCM's checksum covers pages E0-E7 and F8-FF only.
-                   Dim program = MakeS19(Temp & "mcm.s19", &HE88000)
-                   App.OpenSession(App.MCM)
-                   App.Main.code.PerformClick()
-                   Dim said As String = Nothing
-                   Statuses(Sub() said = Shown(Sub() Choosing(App.Main.dlgOpen, program, Sub() Module1.ffrmLdSoft.CmdBurn_0.PerformClick())))
-                   Assert.Contains("Checksums do not match", said)
+                   Assert.Contains("Checksums do not match", Burn(App.MCM, MakeS19(Temp & "mcm.s19", &HE88000), Function(s) s.CmdBurn_0).Said)
                End Sub)
     End Sub
 
     <Fact>
     Public Sub CoProcessorFirmware_LoadsAnImageThatChecks_AndRefusesOneThatDoesNot()
         Ui.Run(Sub()
-                   App.OpenSession(App.EMM)
-                   App.Main.code.PerformClick()
-                   Dim seen = Statuses(Sub() Choosing(App.Main.dlgOpen, MakeFirmware(Temp & "coproc.s19", 0), Sub() Module1.ffrmLdSoft.CmdBurn_5.PerformClick()))
-                   Assert.Contains("Programming Complete", seen)
-                   ' A burn ends the session (the module restarts): the user connects again.
-                   App.OpenSession(App.EMM)
-                   App.Main.code.PerformClick()
-                   Dim said As String = Nothing
-                   Statuses(Sub() said = Shown(Sub() Choosing(App.Main.dlgOpen, MakeFirmware(Temp & "bad coproc.s19", 1), Sub() Module1.ffrmLdSoft.CmdBurn_5.PerformClick())))
-                   Assert.Contains("Wrong checksum of co-processor after update", said)
+                   Assert.Contains("Programming Complete", Burn(App.EMM, MakeFirmware(Temp & "coproc.s19", 0), Function(s) s.CmdBurn_5).Statuses)
+                   ' A burn ends the session (the module restarts): Burn connects again.
+                   Assert.Contains("Wrong checksum of co-processor after update", Burn(App.EMM, MakeFirmware(Temp & "bad coproc.s19", 1), Function(s) s.CmdBurn_5).Said)
                End Sub)
     End Sub
 
     <Fact>
     Public Sub PowerSteeringFirmware_LoadsAnImageThatChecks()
         Ui.Run(Sub()
-                   App.OpenSession(App.EMM)
-                   App.Main.code.PerformClick()
-                   Dim seen = Statuses(Sub() Choosing(App.Main.dlgOpen, MakeFirmware(Temp & "steering.s19", 0), Sub() Module1.ffrmLdSoft.CmdBurn_6.PerformClick()))
-                   Assert.Contains("Programming Complete", seen)
+                   Assert.Contains("Programming Complete", Burn(App.EMM, MakeFirmware(Temp & "steering.s19", 0), Function(s) s.CmdBurn_6).Statuses)
                End Sub)
     End Sub
 
