@@ -176,22 +176,15 @@ Public Class FilesTests
     Public Sub LoadProgram_BurnsAControlHeadFile_AndItsChecksumMatchesTheHeadsMemory()
         Ui.Run(Sub()
                    ' The file's path must hold the head's firmware number (id 2 "500851 v2.14").
-                   Dim program = MakeS19(Temp & "500851 v2.15.s19")
-                   App.OpenSession(App.ControlHead)
-                   App.Main.code.PerformClick()
-                   Dim said = Shown(Sub() Choosing(App.Main.dlgOpen, program, Sub() Module1.ffrmLdSoft.CmdBurn_0.PerformClick()))
-                   Ui.Wait(500) ' the head reboots: the next poll ends the session
-                   Assert.Contains("Control head will now reboot.", said)
+                   ' The head reboots: the poll after the burn ends the session.
+                   Assert.Contains("Control head will now reboot.", Burn(App.ControlHead, MakeS19(Temp & "500851 v2.15.s19"), Function(s) s.CmdBurn_0).Said)
                End Sub)
     End Sub
 
     <Fact>
     Public Sub LoadProgram_RefusesAFileNotMadeForTheHead()
         Ui.Run(Sub()
-                   Dim program = MakeS19(Temp & "other head.s19")
-                   App.OpenSession(App.ControlHead)
-                   App.Main.code.PerformClick()
-                   Assert.Contains("Chosen file is not compatible with this device", Shown(Sub() Choosing(App.Main.dlgOpen, program, Sub() Module1.ffrmLdSoft.CmdBurn_0.PerformClick())))
+                   Assert.Contains("Chosen file is not compatible with this device", Burn(App.ControlHead, MakeS19(Temp & "other head.s19"), Function(s) s.CmdBurn_0).Said)
                End Sub)
     End Sub
 
@@ -240,8 +233,7 @@ Public Class FilesTests
         Ui.Run(Sub()
                    App.OpenSession(App.EMM)
                    Dim ect = MakeEct(Temp & "other.ect", 200, App.Connect.oFam.Mod_suffix, "0000000", 0)
-                   App.Main.code.PerformClick()
-                   Assert.Contains("Horsepower doesn't match!", Shown(Sub() Choosing(App.Main.dlgOpen, ect, Sub() Module1.ffrmLdSoft.CmdBurn_2.PerformClick())))
+                   Assert.Contains("Horsepower doesn't match!", Burn(App.EMM, ect, Function(s) s.CmdBurn_2).Said)
                End Sub)
     End Sub
 
