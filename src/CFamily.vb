@@ -56,7 +56,7 @@ Public Class CFamily
         Eng_History(2, 2, 0) = True
         Eng_History(2, 3, 0) = True
         Eng_History(2, 2, 1) = True
-        Eng_History(2, 3, 0) = True
+        Eng_History(2, 3, 1) = True
         Eng_History(3, 1, 0) = True
         Eng_History(3, 1, 1) = True
         Eng_History(3, 2, 1) = True
