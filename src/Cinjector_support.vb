@@ -108,7 +108,8 @@ Module Cinjector_support
                 strSN = CStr(c(5))
                 strDelay = CStr(c(6))
                 strPress = CStr(c(7))
-                ' For a 7-field line strCycCount is not cleared and keeps its previous value.
+                ' For a 7-field line strCycCount is cleared.
+                strCycCount = Nothing
                 If c.Count = 8 Then strCycCount = CStr(c(8))
 
                 'strip out the injector ID from the serial number
