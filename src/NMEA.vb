@@ -15,14 +15,14 @@ Module NMEA
     ' Performs an NMEA 2000 address claim for the program.
 
     Function AddressClaim() As Boolean
-        Dim tstAddr As Single
+        Dim tstAddr As ULong
         Dim s2 As String
         Dim rv As Integer
         Dim rdata() As Byte
         Dim i As Integer
         Dim Retries As Byte = 5
         Dim rstatus As Byte
-        Dim Claim_Address As Single
+        Dim Claim_Address As ULong
 
         s2 = ""
         ' Every call restarts the search at address 00.
@@ -39,14 +39,12 @@ Module NMEA
         g_msg(6) = &H20
         g_msg(7) = &HC0
         'Extract ID from CAN ID
-        For i = (0) To 7
-            s2 = s2 & g_msg(i)
+        Claim_Address = 0
+        For i = (7) To 0 Step -1
+            Claim_Address = (Claim_Address << 8) Or CULng(g_msg(i))
         Next i
 
-        ' s2 joins each byte in decimal with no separator, so a byte of &H14 adds "20" and &H0
-        ' adds "0". Val reads the result as a number near 2.55e19, and Single keeps only about
-        ' seven significant digits of it.
-        Claim_Address = Val(s2)
+        ' Claim_Address holds the 64-bit NAME, with g_msg(7) as the most significant byte.
 
 
 ADDRESS_CLAIM:
@@ -74,13 +72,11 @@ ADDRESS_CLAIM:
             If Hex(g_lngCanId) = "18EEFF" & g_strSource Then
                 'gather up the address claim data bytes into a string
                 s2 = vbNullString
-                ' The received claim is reduced the same way, so both sides compare as
-                ' decimal-joined numbers, not as 64-bit NAMEs.
-                For i = (LBound(rdata)) To (UBound(rdata))
-                    s2 = s2 & CStr(rdata(i))
+                ' The received claim is read the same way, so both sides compare as 64-bit NAMEs.
+                tstAddr = 0
+                For i = (UBound(rdata)) To (LBound(rdata)) Step -1
+                    tstAddr = (tstAddr << 8) Or CULng(rdata(i))
                 Next i
-                'Convert to single data type
-                tstAddr = CSng(s2)
                 'Compare to claimed address
                 If tstAddr > Claim_Address Then
                     'Original destination address is maintained.  Try again
@@ -651,6 +647,7 @@ ADDRESS_CLAIM:
             Exit Function
         End If
 
+        Version_Num = Version_Num.PadLeft(4, "0"c)
         Dim slen As Integer = Len(Version_Num)
 
         ' The last three digits become the fraction, so "2100" reads "2.100".
