@@ -64,7 +64,7 @@ Friend Module basUnsignedWord
         wordX = LongToUnsigned(wordA) + LongToUnsigned(wordB)
 
         ' A sum past 2^32 wraps, e.g. -1 (&HFFFFFFFF) plus 2 gives 1.
-        If wordX > OFFSET_4 Then wordX = wordX - OFFSET_4
+        If wordX >= OFFSET_4 Then wordX = wordX - OFFSET_4
 
         ret = UnsignedToLong(wordX)
         Return ret
