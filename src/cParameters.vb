@@ -173,11 +173,15 @@ Public Class cParameters
 
         For Each DataPnt In Me.m_Pcollect                                   ' Re-read all data
             ' EMM_Offset takes a cylinder argument, so it is called for cylinder 1.
-            If DataPnt(1) = "EMM_Offset" Then
-                Dx = CallByName(Me, CStr(DataPnt(1)), CallType.Get, 1)
-            Else
-                Dx = CallByName(Me, CStr(DataPnt(1)), CallType.Get)
-            End If
+            Try
+                If DataPnt(1) = "EMM_Offset" Then
+                    Dx = CallByName(Me, CStr(DataPnt(1)), CallType.Get, 1)
+                Else
+                    Dx = CallByName(Me, CStr(DataPnt(1)), CallType.Get)
+                End If
+            Catch ex As Exception
+                ' Names without a matching parameterless getter are skipped.
+            End Try
         Next
 
     End Sub
@@ -613,7 +617,7 @@ Public Class cParameters
             cycarray.Add(17) : cycarray.Add(228) : cycarray.Add(238)
             ' Refused while rpm is nonzero, so the offset can only be written with the engine
             ' stopped. rpm is text and is compared as a number.
-            If rpm <> 0 Then TimedMsgBox.MsgBoxEx(My.Resources.Snipe_Diagnostics._2004, 3, MsgBoxStyle.Information, "Crank Sensor Offset") : Exit Property
+            If rpm <> "0" Then TimedMsgBox.MsgBoxEx(My.Resources.Snipe_Diagnostics._2004, 3, MsgBoxStyle.Information, "Crank Sensor Offset") : Exit Property
 
             ' Only families 1 to 5 are handled. For any other family the setter sends nothing and
             ' shows nothing.
@@ -770,6 +774,7 @@ Public Class cParameters
                     RaveOilFreq = 0.03906
                 Case Else
                     MsgBox("This EMM family is not supported.", MsgBoxStyle.Exclamation, "RAVE oil frequency")
+                    Return "ERR"
             End Select
 
             Bytes = ffrmConnect.oComm.CCP_DIAG_SVC_UPLOAD(m_Pcollect("Cyl_Oil_Freq")(0), 2, 0, 0, 2, 0, False)
@@ -1438,6 +1443,7 @@ Public Class cParameters
 
 
             ' Turns the raw period into a per-minute rate: raw 500 gives 1/(500*0.002)*60 = 60.0.
+            If Byte2(Bytes(0), Bytes(1)) = 0 Then Return "ERR"
             mvarMAIN_OIL_PERIOD = Format(1 / (Byte2(Bytes(0), Bytes(1)) * MainOilTime) * 60, "##0.0#")
             If Err.Number = 11 Then mvarMAIN_OIL_PERIOD = "ERR"
 
@@ -1696,11 +1702,14 @@ Public Class cParameters
                     If Cmd <> 1 Then Err_Handle("EEPROM write error", "Oil Type") : Exit Property
                 Next
                 OilTypeValue = 0 'This is XD100 value
+            Else
+                Err_Handle("Unknown oil type", "Oil Type") : Exit Property
             End If
 
             g_SendData(0) = OilTypeValue
 
             Cmd = ffrmConnect.oComm.CCP_DIAG_SVC_DNLOAD(m_Pcollect("Oil_Type")(0), 1, g_SendData, 0, 0, 2, 0)
+            If Cmd <> 1 Then Err_Handle("RAM write error", "Oil Type") : Exit Property
 
         End Set
 
@@ -1768,6 +1777,7 @@ Public Class cParameters
                     RaveOilFreq = 0.03906
                 Case Else
                     MsgBox("This EMM family is not supported.", MsgBoxStyle.Exclamation, "RAVE oil frequency")
+                    Return "ERR"
             End Select
 
             Bytes = ffrmConnect.oComm.CCP_DIAG_SVC_UPLOAD(m_Pcollect("RAVE_Oil_Freq")(0), 2, 0, 0, 2, 0, False)
@@ -1838,7 +1848,7 @@ Public Class cParameters
             Dim Cmd As Byte
             Dim max_temp As Integer
             If Val(value) > 10000 Then
-                max_temp = 1000
+                max_temp = 10000
             ElseIf Val(value) < 0 Then
                 max_temp = 0
             Else
@@ -2185,9 +2195,9 @@ Public Class cParameters
 
             Dim II As Integer
             For II = 0 To 3
-                ' Each 8-character group is converted as given, with no inversion. value needs at
+                ' Each 8-character group is inverted back, matching the getter. value needs at
                 ' least 32 characters, and group II starts at position II*8 + 1.
-                g_SendData(II) = CByte(BinToDec(Mid(value, (II * 8) + 1, 8)))
+                g_SendData(II) = Not CByte(BinToDec(Mid(value, (II * 8) + 1, 8)))
             Next
             Dim Cmd As Byte = ffrmConnect.oComm.CCP_DIAG_SVC_DNLOAD(m_Pcollect("Software_Options")(0), 4, g_SendData, 0, 0, 2, 0)
             If Cmd <> 1 Then Err_Handle("RAM write error", "Software Options") : Exit Property
