@@ -18,18 +18,20 @@ Public Class clsCRC
         CRC32 = 1
     End Enum
 
-    Private Declare Function CallWindowProc Lib "user32" Alias "CallWindowProcA" (ByVal lpPrevWndFunc As Long, ByVal hWnd As Long, ByVal Msg As Long, ByVal wParam As Long, ByVal lParam As Long) As Long
+    Private Declare Function CallWindowProc Lib "user32" Alias "CallWindowProcA" (ByVal lpPrevWndFunc As Integer, ByVal hWnd As Integer, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
     Private Declare Function VarPtr Lib "msvbvm60.dll" (ByVal lpObject As Object) As Long
+    Private Declare Function VirtualAlloc Lib "kernel32" (ByVal lpAddress As IntPtr, ByVal dwSize As IntPtr, ByVal flAllocationType As Integer, ByVal flProtect As Integer) As IntPtr
+    Private Declare Function VirtualFree Lib "kernel32" (ByVal lpAddress As IntPtr, ByVal dwSize As IntPtr, ByVal dwFreeType As Integer) As Integer
 
     Private m_CRC16 As Long
     Private m_CRC16Asm() As Byte
     Private m_CRC16Init As Boolean
-    Private m_CRC16Table(255) As Long
+    Private m_CRC16Table(255) As Integer
 
     Private m_CRC32 As Long
     Private m_CRC32Asm() As Byte
     Private m_CRC32Init As Boolean
-    Private m_CRC32Table(255) As Long
+    Private m_CRC32Table(255) As Integer
 
     ''' <summary>
     ''' Continues from the current register, so a large input can be fed in several calls between
@@ -57,7 +59,15 @@ Public Class clsCRC
             Case CRCAlgorithms.CRC16
                 ' Arguments in order: code, running CRC-16 register, first data byte, table, byte
                 ' count.
-                CallWindowProc(VarPtr(m_CRC16Asm(0)), VarPtr(m_CRC16), VarPtr(ByteArray(lngFrom)), VarPtr(m_CRC16Table(0)), lngLength)
+                Dim crc16Reg() As Long = {m_CRC16}
+                Dim h16Val As System.Runtime.InteropServices.GCHandle = System.Runtime.InteropServices.GCHandle.Alloc(crc16Reg, System.Runtime.InteropServices.GCHandleType.Pinned)
+                Dim h16Data As System.Runtime.InteropServices.GCHandle = System.Runtime.InteropServices.GCHandle.Alloc(ByteArray, System.Runtime.InteropServices.GCHandleType.Pinned)
+                Dim h16Table As System.Runtime.InteropServices.GCHandle = System.Runtime.InteropServices.GCHandle.Alloc(m_CRC16Table, System.Runtime.InteropServices.GCHandleType.Pinned)
+                RunAsm(m_CRC16Asm, h16Val.AddrOfPinnedObject().ToInt32(), h16Data.AddrOfPinnedObject().ToInt32(), h16Table.AddrOfPinnedObject().ToInt32(), lngLength)
+                m_CRC16 = crc16Reg(0)
+                h16Val.Free()
+                h16Data.Free()
+                h16Table.Free()
 
             Case CRCAlgorithms.CRC32
                 Dim hAsmHandle As System.Runtime.InteropServices.GCHandle
@@ -76,7 +86,8 @@ Public Class clsCRC
                 ' ToInt32 raises OverflowException when an address does not fit in 32 bits, so
                 ' this path needs addresses below that limit.
                 pAsm = add1.ToInt32()
-                hValHandle = System.Runtime.InteropServices.GCHandle.Alloc(m_CRC32, System.Runtime.InteropServices.GCHandleType.Pinned)
+                Dim crcReg() As Long = {m_CRC32}
+                hValHandle = System.Runtime.InteropServices.GCHandle.Alloc(crcReg, System.Runtime.InteropServices.GCHandleType.Pinned)
                 add1 = hValHandle.AddrOfPinnedObject()
                 pVal = add1.ToInt32()
                 hDataHandle = System.Runtime.InteropServices.GCHandle.Alloc(ByteArray, System.Runtime.InteropServices.GCHandleType.Pinned)
@@ -86,12 +97,30 @@ Public Class clsCRC
                 add1 = TableHandle.AddrOfPinnedObject()
                 pTable = add1.ToInt32()
 
-                CallWindowProc(pAsm, pVal, pData, pTable, 5)
+                RunAsm(m_CRC32Asm, pVal, pData, pTable, lngLength)
+                m_CRC32 = crcReg(0)
+                hAsmHandle.Free()
+                hValHandle.Free()
+                hDataHandle.Free()
+                TableHandle.Free()
         End Select
 
     ' Reached both by the error jump and by falling through on success.
     Errfunc:
         AddBytes = value
+    End Function
+
+    Private Function RunAsm(ByVal Asm() As Byte, ByVal pReg As Integer, ByVal pData As Integer, ByVal pTable As Integer, ByVal lngLength As Integer) As Integer
+        ' Runs the code from memory that allows execution, then releases that memory. An empty
+        ' input leaves the register as it is.
+        If lngLength <= 0 Then Exit Function
+        Dim pCode As IntPtr = VirtualAlloc(IntPtr.Zero, New IntPtr(Asm.Length), &H3000, &H40)
+        Try
+            System.Runtime.InteropServices.Marshal.Copy(Asm, 0, pCode, Asm.Length)
+            RunAsm = CallWindowProc(pCode.ToInt32(), pReg, pData, pTable, lngLength)
+        Finally
+            VirtualFree(pCode, IntPtr.Zero, &H8000)
+        End Try
     End Function
 
     Public Function AddString(ByVal Text As String)
@@ -101,7 +130,7 @@ Public Class clsCRC
         ' different bytes on machines with different regional settings.
         Temp = System.Text.Encoding.Default.GetBytes(Text)
 
-        AddString = Temp
+        AddString = AddBytes(Temp)
 
     End Function
 
@@ -155,11 +184,13 @@ Public Class clsCRC
         ' of no bytes. FileLen raises an error when the file does not exist.
         If FileLen(filename) <> 0 Then
             intHandle = FreeFile()
-            FileOpen(intHandle, filename, OpenMode.Binary, OpenAccess.Default, OpenShare.Default, -1)
-            ReDim btData((LOF(intHandle) - 1))
-            btData = System.IO.File.ReadAllBytes(filename)
-
-            FileClose(intHandle)
+            FileOpen(intHandle, filename, OpenMode.Binary, OpenAccess.Read, OpenShare.Shared, -1)
+            Try
+                ReDim btData((LOF(intHandle) - 1))
+                btData = System.IO.File.ReadAllBytes(filename)
+            Finally
+                FileClose(intHandle)
+            End Try
 
             varResult = CalculateBytes(btData)
         End If
@@ -174,7 +205,7 @@ Public Class clsCRC
         ' Same encoding as AddString, with the same dependence on the machine's code page.
         Temp = System.Text.Encoding.Default.GetBytes(Text)
 
-        CalculateString = Temp
+        CalculateString = CalculateBytes(Temp)
 
     End Function
 
