@@ -18,6 +18,8 @@ Public Class frmCH_Information
     ''' </summary>
     Private blnActive As Boolean
     Private FirstTime As Boolean
+    ' Font created by the last SizeChanged and shared by the scaled controls.
+    Private fntScaled As System.Drawing.Font
 
     PUBLIC SUB Poll()
         ' Tag "1" marks a form that is closing, so it is neither refreshed nor marked active
@@ -133,63 +135,70 @@ Public Class frmCH_Information
 
         ' The floor of 1 keeps a very small window from asking for a zero-size font.
         fh = CInt(12 * scale) : If fh < 1 Then fh = 1
-        Font = New System.Drawing.Font("Tahoma", fh)
+        ' A control given a font equal to the one it has keeps the old object, so the font is
+        ' only replaced (and the old one disposed) when the size changes.
+        Dim fntOld As System.Drawing.Font = Nothing
+        If fntScaled Is Nothing OrElse fntScaled.Size <> fh Then
+            fntOld = fntScaled
+            fntScaled = New System.Drawing.Font("Tahoma", fh)
+        End If
+        Font = fntScaled
 
         ' The numbers below repeat the designer positions and sizes; a layout change in the
         ' designer must be made here too, or the next resize moves controls back. Left-column
         ' labels keep Left 0.
-        txtInfo0.Font = New System.Drawing.Font("Tahoma", fh)
+        txtInfo0.Font = fntScaled
         txtInfo0.Width = CInt(265 * scale)
-        lblInfo0.Font = New System.Drawing.Font("Tahoma", fh)
+        lblInfo0.Font = fntScaled
         lblInfo0.Top = CInt(36 * scale)
 
-        txtInfo1.Font = New System.Drawing.Font("Tahoma", fh)
+        txtInfo1.Font = fntScaled
         txtInfo1.Width = CInt(265 * scale)
-        lblInfo1.Font = New System.Drawing.Font("Tahoma", fh)
+        lblInfo1.Font = fntScaled
         lblInfo1.Top = CInt(102 * scale)
 
-        txtInfo2.Font = New System.Drawing.Font("Tahoma", fh)
+        txtInfo2.Font = fntScaled
         txtInfo2.Width = CInt(265 * scale)
-        lblInfo2.Font = New System.Drawing.Font("Tahoma", fh)
+        lblInfo2.Font = fntScaled
         lblInfo2.Top = CInt(36 * scale)
         lblInfo2.Left = CInt(425 * scale)
 
-        txtInfo3.Font = New System.Drawing.Font("Tahoma", fh)
+        txtInfo3.Font = fntScaled
         txtInfo3.Width = CInt(265 * scale)
-        lblInfo3.Font = New System.Drawing.Font("Tahoma", fh)
+        lblInfo3.Font = fntScaled
         lblInfo3.Top = CInt(135 * scale)
 
-        txtInfo4.Font = New System.Drawing.Font("Tahoma", fh)
+        txtInfo4.Font = fntScaled
         txtInfo4.Width = CInt(265 * scale)
-        lblInfo4.Font = New System.Drawing.Font("Tahoma", fh)
+        lblInfo4.Font = fntScaled
         lblInfo4.Top = CInt(69 * scale)
 
-        txtInfo5.Font = New System.Drawing.Font("Tahoma", fh)
+        txtInfo5.Font = fntScaled
         txtInfo5.Width = CInt(265 * scale)
-        lblInfo5.Font = New System.Drawing.Font("Tahoma", fh)
+        lblInfo5.Font = fntScaled
         lblInfo5.Top = CInt(3 * scale)
 
-        txtInfo6.Font = New System.Drawing.Font("Tahoma", fh)
+        txtInfo6.Font = fntScaled
         txtInfo6.Width = CInt(265 * scale)
-        lblInfo6.Font = New System.Drawing.Font("Tahoma", fh)
+        lblInfo6.Font = fntScaled
         lblInfo6.Top = CInt(3 * scale)
         lblInfo6.Left = CInt(425 * scale)
 
-        txtInfo7.Font = New System.Drawing.Font("Tahoma", fh)
+        txtInfo7.Font = fntScaled
         txtInfo7.Width = CInt(265 * scale)
-        lblInfo7.Font = New System.Drawing.Font("Tahoma", fh)
+        lblInfo7.Font = fntScaled
         lblInfo7.Top = CInt(168 * scale)
 
-        txtInfo8.Font = New System.Drawing.Font("Tahoma", fh)
+        txtInfo8.Font = fntScaled
         txtInfo8.Width = CInt(265 * scale)
         txtInfo8.Height = CInt(44 * scale)
-        lblInfo8.Font = New System.Drawing.Font("Tahoma", fh)
+        lblInfo8.Font = fntScaled
         lblInfo8.Top = CInt(74 * scale)
         lblInfo8.Left = CInt(425 * scale)
 
-        txtInfo10.Font = New System.Drawing.Font("Tahoma", fh)
+        txtInfo10.Font = fntScaled
         txtInfo10.Width = CInt(265 * scale)
-        lblInfo10.Font = New System.Drawing.Font("Tahoma", fh)
+        lblInfo10.Font = fntScaled
         lblInfo10.Top = CInt(119 * scale)
         lblInfo10.Left = CInt(425 * scale)
 
@@ -235,9 +244,9 @@ Public Class frmCH_Information
         lblInfo10.Left = CInt(425 * scale)
         lblInfo10.Top = CInt(119 * scale)
 
-        txtYear.Font = New System.Drawing.Font("Tahoma", fh)
-        txtDay.Font = New System.Drawing.Font("Tahoma", fh)
-        txtSequence.Font = New System.Drawing.Font("Tahoma", fh)
+        txtYear.Font = fntScaled
+        txtDay.Font = fntScaled
+        txtSequence.Font = fntScaled
         txtYear.Top = CInt(149 * scale)
         txtDay.Top = CInt(149 * scale)
         txtSequence.Top = CInt(149 * scale)
@@ -248,6 +257,8 @@ Public Class frmCH_Information
         txtYear.Left = CInt(532 * scale)
         txtDay.Left = CInt(597 * scale)
         txtSequence.Left = CInt(660 * scale)
+
+        If fntOld IsNot Nothing AndAlso fntOld IsNot fntScaled Then fntOld.Dispose()
     End Sub
 
 End Class
