@@ -31,6 +31,8 @@ Partial Public Class frmCH_Monitor
     End Sub
 
 
+    Private fntScaled As Font
+
     ''' <summary>
     ''' Rescales all panels, indicators and fonts from a design layout of 744 x 375 pixels. Every
     ''' coordinate below is a design-time value times dFaktor.
@@ -60,7 +62,14 @@ Partial Public Class frmCH_Monitor
         ' rejects.
         If intSch < 1 Then intSch = 1
 
-        Me.Font = New Font("Tahoma", intSch)
+        ' A control given a font equal to the one it has keeps the old object, so the font is
+        ' only replaced (and the old one disposed) when the size changes.
+        Dim fntOld As Font = Nothing
+        If fntScaled Is Nothing OrElse fntScaled.Size <> intSch Then
+            fntOld = fntScaled
+            fntScaled = New Font("Tahoma", intSch)
+        End If
+        Me.Font = fntScaled
 
         fraKey.Width = 163 * dFaktor
         fraKey.Height = 159 * dFaktor
@@ -112,7 +121,7 @@ Partial Public Class frmCH_Monitor
                 shpKey(intLoop).Height = 23 * dFaktor
                 lblKey(intLoop).Left = 36 * dFaktor
                 lblKey(intLoop).Top = (5 + 28 * intLoop) * dFaktor
-                lblKey(intLoop).Font = New Font("Tahoma", intSch)
+                lblKey(intLoop).Font = fntScaled
             Next intLoop
 
             'CH Buttons
@@ -138,28 +147,28 @@ Partial Public Class frmCH_Monitor
             shpCHsync.Height = 23 * dFaktor
 
 
-            lblSide_0.Font = New Font("Tahoma", intSch)
-            lblSide_1.Font = New Font("Tahoma", intSch)
+            lblSide_0.Font = fntScaled
+            lblSide_1.Font = fntScaled
             lblSide_1.Left = 111 * dFaktor
 
             lblFwd.Top = 28 * dFaktor
             lblFwd.Left = 60 * dFaktor
-            lblFwd.Font = New Font("Tahoma", intSch)
+            lblFwd.Font = fntScaled
             lblNeut.Top = 56 * dFaktor
-            lblNeut.Font = New Font("Tahoma", intSch)
+            lblNeut.Font = fntScaled
             lblNeut.Left = 56 * dFaktor
             lblRev.Top = 84 * dFaktor
-            lblRev.Font = New Font("Tahoma", intSch)
+            lblRev.Font = fntScaled
             lblRev.Left = 60 * dFaktor  'left
 
             lblSync.Left = 52 * dFaktor
             lblSync.Top = 143 * dFaktor
-            lblSync.Font = New Font("Tahoma", intSch)
+            lblSync.Font = fntScaled
 
-            lblUp.Font = New Font("Tahoma", intSch)
+            lblUp.Font = fntScaled
             lblUp.Left = 5 * dFaktor
             lblUp.Top = 7 * dFaktor
-            lblDn.Font = New Font("Tahoma", intSch)
+            lblDn.Font = fntScaled
             lblDn.Left = 118 * dFaktor
             lblDn.Top = 7 * dFaktor
 
@@ -171,7 +180,7 @@ Partial Public Class frmCH_Monitor
 
                 lblCHButtons(intLoop).Top = (28 + 28 * intLoop) * dFaktor
                 lblCHButtons(intLoop).Left = 33 * dFaktor
-                lblCHButtons(intLoop).Font = New Font("Tahoma", intSch)
+                lblCHButtons(intLoop).Font = fntScaled
 
                 shpButton(intLoop * 2).Width = 23 * dFaktor
                 shpButton(intLoop * 2).Height = 23 * dFaktor
@@ -199,21 +208,21 @@ Partial Public Class frmCH_Monitor
             Next intLoop
 
             lblPort.Top = 162 * dFaktor
-            lblPort.Font = New Font("Tahoma", intSch)
+            lblPort.Font = fntScaled
             lblStbd.Top = 162 * dFaktor
-            lblStbd.Font = New Font("Tahoma", intSch)
+            lblStbd.Font = fntScaled
             lblStbd.Left = 122 * dFaktor
 
             lblCHbuttons_4.Left = 58 * dFaktor
             lblCHbuttons_4.Top = 182 * dFaktor
-            lblCHbuttons_4.Font = New Font("Tahoma", intSch)
+            lblCHbuttons_4.Font = fntScaled
 
             shpButton_10.Left = 72 * dFaktor
             shpButton_10.Top = 218 * dFaktor
 
             lblCHbuttons_5.Left = 106 * dFaktor
             lblCHbuttons_5.Top = 221 * dFaktor
-            lblCHbuttons_5.Font = New Font("Tahoma", intSch)
+            lblCHbuttons_5.Font = fntScaled
 
 
             'CS Panel
@@ -240,9 +249,9 @@ Partial Public Class frmCH_Monitor
             For intLoop = 0 To 2
                 shpCSMPanel(intLoop).Width = 23 * dFaktor
                 shpCSMPanel(intLoop).Height = 23 * dFaktor
-                lblCSMPanel(intLoop).Font = New Font("Tahoma", intSch)
+                lblCSMPanel(intLoop).Font = fntScaled
             Next intLoop
-            lblCSMPanel_3.Font = New Font("Tahoma", intSch)
+            lblCSMPanel_3.Font = fntScaled
 
             'Power
             For intLoop = 0 To 5
@@ -253,7 +262,7 @@ Partial Public Class frmCH_Monitor
                 shpPower(intLoop).Top = (5 + 28 * intLoop) * dFaktor
                 lblPower(intLoop).Left = 36 * dFaktor
                 lblPower(intLoop).Top = (5 + 28 * intLoop) * dFaktor
-                lblPower(intLoop).Font = New Font("Tahoma", intSch)
+                lblPower(intLoop).Font = fntScaled
             Next intLoop
 
             'GPOS
@@ -263,20 +272,20 @@ Partial Public Class frmCH_Monitor
                 shpGpos(intLoop).Top = (5 + 28 * intLoop) * dFaktor
                 lblGpos(intLoop).Top = (5 + 28 * intLoop) * dFaktor
                 lblGpos(intLoop).Left = 36 * dFaktor
-                lblGpos(intLoop).Font = New Font("Tahoma", intSch)
+                lblGpos(intLoop).Font = fntScaled
                 shpGpos(intLoop).Width = 23 * dFaktor
                 shpGpos(intLoop).Height = 23 * dFaktor
             Next intLoop
 
 
             'MT_Trim
-            Label1.Font = New Font("Tahoma", intSch)
+            Label1.Font = fntScaled
             Label1.Left = 76 * dFaktor
             Label1.Top = 27 * dFaktor
-            Label4.Font = New Font("Tahoma", intSch)
+            Label4.Font = fntScaled
             Label4.Left = 164 * dFaktor
             Label4.Top = 3 * dFaktor
-            Label5.Font = New Font("Tahoma", intSch)
+            Label5.Font = fntScaled
             Label5.Left = 6 * dFaktor
             Label5.Top = 3 * dFaktor
             ' Size and Top go through shpMT while Left goes through shpMT_0 and shpMT_1, so
@@ -315,24 +324,26 @@ Partial Public Class frmCH_Monitor
                 shp_Panel(intLoop * 2 + 9).Left = 119 * dFaktor
                 shp_Panel(intLoop * 2 + 9).Top = (200 + 28 * intLoop) * dFaktor
 
-                lblPanel(intLoop).Font = New Font("Tahoma", intSch)
+                lblPanel(intLoop).Font = fntScaled
                 lblPanel(intLoop).Top = (28 + 28 * intLoop) * dFaktor
                 lblPanel(intLoop).Left = 50 * dFaktor
-                lblPanel(intLoop + 4).Font = New Font("Tahoma", intSch)
+                lblPanel(intLoop + 4).Font = fntScaled
                 lblPanel(intLoop + 4).Top = (200 + 28 * intLoop) * dFaktor
                 lblPanel(intLoop + 4).Left = 45 * dFaktor
             Next intLoop
         End If
 
         ' These labels are adjusted on every resize, outside both array guards.
-        lblStart.Font = New Font("Tahoma", intSch)
-        lblStop.Font = New Font("Tahoma", intSch)
+        lblStart.Font = fntScaled
+        lblStop.Font = fntScaled
         lblStop.Left = 106 * dFaktor
-        lblpUp.Font = New Font("Tahoma", intSch)
+        lblpUp.Font = fntScaled
         lblpUp.Top = 177 * dFaktor
-        lblpDn.Font = New Font("Tahoma", intSch)
+        lblpDn.Font = fntScaled
         lblpDn.Top = 177 * dFaktor
         lblpDn.Left = 98 * dFaktor
+
+        If fntOld IsNot Nothing Then fntOld.Dispose()
 
     End Sub
 
