@@ -241,7 +241,7 @@ Exit_Poll:
                     Case 0 '12 bins F-MF7003-25AD Rev 5.0
                         chtProfile.Margin = New System.Windows.Forms.Padding(12, 1, 12, 1)
                         ReDim ChartAxis(12)
-                        For i As Integer = 1 To 11
+                        For i As Integer = 1 To 12
                             ChartAxis(i) = My.Resources.Snipe_Diagnostics.ResourceManager.GetString("_" & CStr(500 + i))
                         Next i
                         intNumBins = 12
