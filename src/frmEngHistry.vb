@@ -12,6 +12,7 @@ Public Class frmEngHistry
     ''' </summary>
     Private RepackedHistory(,) As Object '6 specified fields
     Private SortedBinHistory() As Object
+    Private fntScaled As System.Drawing.Font 'font created on resize
 
     Private Sub ReadHistory_V()
 
@@ -33,6 +34,7 @@ Public Class frmEngHistry
 
         End If
         TimedMsgBox.MsgBoxEx(My.Resources.Snipe_Diagnostics._2008, 1, MsgBoxStyle.Exclamation, "Engine History") 'diag error message
+        blnActive = False
         Me.Close()
 
     End Sub
@@ -163,8 +165,8 @@ Public Class frmEngHistry
                 End If
 
             Else
-                ' While blnActive is True, FormClosing cancels one close request, so a Close from
-                ' ReadHistory_V during loading does not close the form.
+                ' While blnActive is True, FormClosing cancels one close request, so a Close during
+                ' loading does not close the form. ReadHistory_V clears it before its own Close.
                 blnActive = True
                 'Populate form ONCE
                 If FirstTime = True Then
@@ -174,6 +176,7 @@ Public Class frmEngHistry
                     Select Case ffrmConnect.varEmmFamily
                         Case 2
                             ReadHistory_V()
+                            If Me.Tag = 1 Then Exit Sub 'form was closed after a failed read
                             MakeBinary()
                             Repack_V()
                             Display()
@@ -190,6 +193,7 @@ Public Class frmEngHistry
                 Exit Sub
             End If
         End If
+        Exit Sub
 
 L1:
         TimedMsgBox.MsgBoxEx(My.Resources.Snipe_Diagnostics._2034, 1, MsgBoxStyle.Exclamation, "Engine History") 'poll error message
@@ -254,7 +258,7 @@ L1:
 
         'if pressed button is not right mouse button
         If e.Button <> Windows.Forms.MouseButtons.Right Then
-            frmPopUp.Show()
+            frmPopUp.Hide()
             frmPopUp.lblText.Text = Nothing
 
             'Message based on ffrmConnect.varEmmFamily
@@ -268,7 +272,7 @@ L1:
             '5  Ecotronic IQ
 
             Dim intLoc As Integer = -1 'Default value of not over message window
-            Dim curX As Integer = CInt(msgHistory.Left) 'Left-most edge
+            Dim curX As Integer = If(msgHistory.RowHeadersVisible, msgHistory.RowHeadersWidth, 0) 'Left-most edge
             'Increment to proper column
             For intColIdx As Integer = 0 To msgHistory.ColumnCount - 1
                 ' Columns are hit-tested by summing widths from the left. A point past the last
@@ -317,15 +321,16 @@ L1:
                     End Select
             End Select
 
-            If e.X > (My.Computer.Screen.Bounds.Width / 2) Then 'Mouse cursor is over the right-half of the screen
-                frmPopUp.Left = e.X - 200
+            Dim ptScreen As System.Drawing.Point = msgHistory.PointToScreen(e.Location)
+            If ptScreen.X > (My.Computer.Screen.Bounds.Width / 2) Then 'Mouse cursor is over the right-half of the screen
+                frmPopUp.Left = ptScreen.X - 200
             Else 'Mouse cursor is over the left-half of the screen
-                frmPopUp.Left = e.X
+                frmPopUp.Left = ptScreen.X
             End If
-            If e.Y > (My.Computer.Screen.Bounds.Height / 2) Then 'Mouse cursor is over the bottem-half of the screen
-                frmPopUp.Top = e.Y - 100
+            If ptScreen.Y > (My.Computer.Screen.Bounds.Height / 2) Then 'Mouse cursor is over the bottem-half of the screen
+                frmPopUp.Top = ptScreen.Y - 100
             Else 'Mouse cursor is over the top-half of the screen
-                frmPopUp.Top = e.Y + 20
+                frmPopUp.Top = ptScreen.Y + 20
             End If
             If Not String.IsNullOrEmpty(frmPopUp.lblText.Text) Then
                 frmPopUp.Show()
@@ -352,10 +357,18 @@ L1:
         intFontSize = CInt(12 * dblRatio)
         ' Font sizes must be positive, so very small windows are clamped to 1.
         If intFontSize < 1 Then intFontSize = 1
-        Me.Font = New System.Drawing.Font("Tahoma", intFontSize)
+        ' A control given a font equal to the one it has keeps the old object, so the font is
+        ' only replaced (and the old one disposed) when the size changes.
+        Dim fntOld As System.Drawing.Font = Nothing
+        If fntScaled Is Nothing OrElse fntScaled.Size <> intFontSize Then
+            fntOld = fntScaled
+            fntScaled = New System.Drawing.Font("Tahoma", intFontSize)
+        End If
+        Me.Font = fntScaled
 
         'specific element changes
-        msgHistory.Font = New System.Drawing.Font("Tahoma", intFontSize)
+        msgHistory.Font = fntScaled
+        If fntOld IsNot Nothing Then fntOld.Dispose()
         msgHistory.Width = CInt(753 * dblRatio)
         msgHistory.Height = CInt(296 * dblRatio)
 
