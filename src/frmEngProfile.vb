@@ -21,6 +21,7 @@ Public Class frmEngProfile
     Private blnActive As Boolean
     Private Immediate As Boolean
     Private OptDisplayMode() As RadioButton
+    Private fntScaled As System.Drawing.Font
     ''' <summary>
     ''' Refreshes the profile. The refresh is skipped while the form is closing (Tag "1") or
     ''' minimized. Without Immediate or RapidUpdate, it runs only on one call in 40.
@@ -235,7 +236,7 @@ Public Class frmEngProfile
                 chtProf.Series(1) = seriesStbd
             Else 'single channel
                 ' Single-engine display drops the legend, and below it the starboard series.
-                chtProf.Legends(0) = Nothing
+                chtProf.Legends(0).Enabled = False
                 For n = 0 To PointCount Step 1
                     If bytProfilePort(n * 4) > 1 Then
                         If Not blnAllData Then
@@ -267,7 +268,7 @@ Public Class frmEngProfile
                     seriesPort.Points(n).AxisLabel = ChartAxis(n + 1)
                 Next n
                 chtProf.Series(0) = seriesPort
-                chtProf.Series(1) = Nothing
+                chtProf.Series(1).Enabled = False
             End If
             If (intNumBins = 12) Then
                 bytResp = ffrmConnect.oComm.CCP_DIAG_SVC_UPLOAD(98, 16, 0, 0, 2, 0, False)
@@ -380,7 +381,7 @@ Public Class frmEngProfile
                         seriesPort.Points(n + 8).AxisLabel = ChartAxis(n + 9)
                     Next n
                     chtProf.Series(0) = seriesPort
-                    chtProf.Series(1) = Nothing
+                    chtProf.Series(1).Enabled = False
                 End If
             End If
             ' The maximum temperatures are read from oPARAMS, not from the profile upload.
@@ -492,6 +493,7 @@ PollDone:
         Dim hgt As Double
         Dim scalefactor As Double
         Dim nupoint As Integer
+        Dim oldFont As System.Drawing.Font
         ' 659 × 346 is the reference size. The smaller ratio is used so the layout keeps its
         ' shape. For example, 988 × 346 gives a factor of 1 and a 12 pt font.
         wid = Me.Width / 659
@@ -500,7 +502,13 @@ PollDone:
         nupoint = 12 * scalefactor
         ' A font size of zero is not allowed, so very small windows keep 1 pt.
         If nupoint < 1 Then nupoint = 1
-        Me.Font = New System.Drawing.Font("Tahoma", nupoint)
+        ' A control given a font equal to the one it has keeps the old object, so the font is
+        ' only replaced (and the old one disposed) when the size changes.
+        If fntScaled Is Nothing OrElse fntScaled.Size <> nupoint Then
+            oldFont = fntScaled
+            fntScaled = New System.Drawing.Font("Tahoma", nupoint)
+        End If
+        Me.Font = fntScaled
 
         chtProf.Width = 472 * scalefactor
         txtProfile.Width = 472 * scalefactor
@@ -509,40 +517,40 @@ PollDone:
         txtProfile.Height = 267 * scalefactor
 
 
-        lblBinWarnPort.Font = New System.Drawing.Font("Tahoma", nupoint)
+        lblBinWarnPort.Font = fntScaled
         lblBinWarnPort.Top = 270 * scalefactor
 
-        lblBinWarnStbd.Font = New System.Drawing.Font("Tahoma", nupoint)
+        lblBinWarnStbd.Font = fntScaled
         lblBinWarnStbd.Top = 289 * scalefactor
 
-        Label1.Font = New System.Drawing.Font("Tahoma", nupoint)
+        Label1.Font = fntScaled
         Label1.Left = 493 * scalefactor
 
-        txtTime.Font = New System.Drawing.Font("Tahoma", nupoint)
+        txtTime.Font = fntScaled
         txtTime.Left = 497 * scalefactor
         txtTime.Top = 22 * scalefactor
         txtTime.Width = 100 * scalefactor
 
-        cmdClrProf.Font = New System.Drawing.Font("Tahoma", nupoint)
+        cmdClrProf.Font = fntScaled
         cmdClrProf.Left = 490 * scalefactor
         cmdClrProf.Top = 55 * scalefactor
         cmdClrProf.Width = 114 * scalefactor
         cmdClrProf.Height = 30 * scalefactor
 
-        lblPort.Font = New System.Drawing.Font("Tahoma", nupoint)
+        lblPort.Font = fntScaled
         lblPort.Left = 480 * scalefactor
         lblPort.Top = 88 * scalefactor
 
-        txtMaxPort.Font = New System.Drawing.Font("Tahoma", nupoint)
+        txtMaxPort.Font = fntScaled
         txtMaxPort.Left = 527 * scalefactor
         txtMaxPort.Top = 85 * scalefactor
         txtMaxPort.Width = 78 * scalefactor
 
-        lblStbd.Font = New System.Drawing.Font("Tahoma", nupoint)
+        lblStbd.Font = fntScaled
         lblStbd.Left = 480 * scalefactor
         lblStbd.Top = 121 * scalefactor
 
-        txtMaxStbd.Font = New System.Drawing.Font("Tahoma", nupoint)
+        txtMaxStbd.Font = fntScaled
         txtMaxStbd.Left = 527 * scalefactor
         txtMaxStbd.Top = 118 * scalefactor
         txtMaxStbd.Width = 78 * scalefactor
@@ -551,13 +559,14 @@ PollDone:
         Panel1.Top = 203 * scalefactor
         Panel1.Width = 113 * scalefactor
         Panel1.Height = 82 * scalefactor
-        Label2.Font = New System.Drawing.Font("Tahoma", nupoint)
-        OptDisplayMode_0.Font = New System.Drawing.Font("Tahoma", nupoint)
+        Label2.Font = fntScaled
+        OptDisplayMode_0.Font = fntScaled
         OptDisplayMode_0.Left = 10 * scalefactor
         OptDisplayMode_0.Top = 22 * scalefactor
-        OptDisplayMode_1.Font = New System.Drawing.Font("Tahoma", nupoint)
+        OptDisplayMode_1.Font = fntScaled
         OptDisplayMode_1.Left = 10 * scalefactor
         OptDisplayMode_1.Top = 51 * scalefactor
+        If oldFont IsNot Nothing Then oldFont.Dispose()
     End Sub
 
 End Class

@@ -37,6 +37,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
 
     Public Class Legend
         Public Property Name As String = ""
+        Public Property Enabled As Boolean = True
     End Class
 
     Public Class DataPoint
@@ -73,6 +74,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         Public Property LegendText As String = ""
         Public Property Color As Color = Color.Empty
         Public Property ChartType As SeriesChartType = SeriesChartType.Column
+        Public Property Enabled As Boolean = True
         Public ReadOnly Property Points As New DataPointCollection
 
         Public Sub New()
@@ -83,8 +85,8 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         End Sub
     End Class
 
-    ''' <summary>Chart.ChartAreas / Legends / Series: a list whose changes repaint the chart. An entry may be
-    ''' set to Nothing, which leaves it out of the picture.</summary>
+    ''' <summary>Chart.ChartAreas / Legends / Series: a list whose changes repaint the chart. An entry that is
+    ''' not Enabled, or set to Nothing, is left out of the picture.</summary>
     Public Class ChartElementCollection(Of T As Class)
         Friend ReadOnly List As New List(Of T)
         Private ReadOnly mOwner As Chart
@@ -179,7 +181,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
             ' The series of this area (an empty ChartArea name means the first area), with their colours.
             Dim drawn As New List(Of Charting.Series), colours As New List(Of Color)
             For Each s As Charting.Series In Series.List
-                If s IsNot Nothing AndAlso (s.ChartArea = "" OrElse s.ChartArea = area.Name) Then
+                If s IsNot Nothing AndAlso s.Enabled AndAlso (s.ChartArea = "" OrElse s.ChartArea = area.Name) Then
                     colours.Add(SeriesColor(s, Series.List.IndexOf(s)))
                     drawn.Add(s)
                 End If
@@ -188,7 +190,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
             Dim plotArea As Rectangle = Rectangle.Inflate(bounds, -Pad, -Pad)
 
             ' Legend, docked right: the series naming it (or naming none), each by LegendText or Name.
-            If Legends.List.Count > 0 AndAlso Legends.List(0) IsNot Nothing Then
+            If Legends.List.Count > 0 AndAlso Legends.List(0) IsNot Nothing AndAlso Legends.List(0).Enabled Then
                 Dim leg As Legend = Legends.List(0)
                 Dim entries As New List(Of Integer)
                 For k As Integer = 0 To drawn.Count - 1
