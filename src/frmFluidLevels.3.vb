@@ -119,6 +119,7 @@ Partial Public Class frmFluidLevels
                 If optCalPts(i).Name = sender.Name Then Index = i
             End If
         Next i
+        If Not CType(sender, RadioButton).Checked Then Exit Sub
         ' Save Config disabled indicates Config is already saved, if we're here, the config is already saved.
         If Not cmdSaveConfig(Index \ 5).Enabled Then
             cmdSetLevel(Index \ 5).Enabled = True
