@@ -33,11 +33,8 @@ Public Sub Poll(Optional ByVal screen As Integer = 0)
     If ActiveFaultPnl.Visible = True Or screen = 1 Then
         ' Device Type
         If Me.Tag <> "1" And Me.WindowState <> FormWindowState.Minimized Then
-            ' Bail out while a fault is selected, so the list is never cleared under a selection.
-            ' lbHardFaults_SelectedIndexChanged has no check for a Nothing item.
-            If lbHardFaults.SelectedItem IsNot Nothing Then
-                Exit Sub
-            End If
+            ' The list may be rebuilt while a fault is selected. lbHardFaults_SelectedIndexChanged
+            ' returns early when no item is selected.
 
             blnActive = True
             Dim intSector As Integer
@@ -61,24 +58,30 @@ Public Sub Poll(Optional ByVal screen As Integer = 0)
                 Exit Sub ' Failure to read
             End If
 
-            Dim bytCount As Byte
+            Dim bytCount As Integer
             Dim bitCount As Byte
             Dim intBytOnCount As Byte = 0
             Dim intLBCount As Integer = 0
+            Dim strNewList As String = ""
+            Dim strShownList As String = ""
 
-            ' This first pass only counts set bits. The list is rebuilt only when that count
-            ' differs from the number of entries already shown.
+            ' This first pass counts set bits and builds the text of each entry. The list is
+            ' rebuilt only when that text differs from the entries already shown.
             For bytCount = 0 To intSector - 1
                 If Not bytRxData(bytCount) = 0 Then
                     For bitCount = 0 To 7
                         If (bytRxData(bytCount) And (2 ^ bitCount)) = 2 ^ bitCount Then
                             intLBCount += 1
+                            strNewList &= Str(((bytCount * 8) + bitCount + 1)) & " - " & FaultCode(((bytCount * 8) + bitCount + 1)) & vbLf
                         End If
                     Next
                 End If
             Next
+            For Each objItem As Object In lbHardFaults.Items
+                strShownList &= objItem.ToString & vbLf
+            Next
 
-            If (intLBCount <> lbHardFaults.Items.Count) Then
+            If (intLBCount <> lbHardFaults.Items.Count) Or strNewList <> strShownList Then
                 ' Pumps messages only when input is waiting, so the window stays responsive
                 ' without calling DoEvents on every poll.
                 If GetInputState() <> 0 Then Application.DoEvents()
@@ -143,7 +146,15 @@ Public Sub Poll(Optional ByVal screen As Integer = 0)
         End While
 
         Dim intROFaultCount As Integer = lbOccurredFaults.Items.Count
-        If Not (intArrayCount = intROFaultCount) Then
+        Dim strNewCodes As String = ""
+        Dim strShownCodes As String = ""
+        For intSlot As Integer = 0 To intArrayCount - 1
+            strNewCodes &= varStorFaults(0, intSlot) & vbLf
+        Next
+        For Each objItem As Object In lbOccurredFaults.Items
+            strShownCodes &= objItem.ToString.Substring(0, objItem.ToString.IndexOf(" -")) & vbLf
+        Next
+        If Not (intArrayCount = intROFaultCount) Or strNewCodes <> strShownCodes Then
             lbOccurredFaults.Items.Clear()
             Dim bytCount As Integer = 0
             On Error Resume Next
@@ -370,6 +381,7 @@ Private Sub frmHrdFlt_FormClosing(ByVal sender As Object, ByVal e As System.Wind
     If blnActive = True Then
         blnActive = False
         e.Cancel = True
+        Me.Tag = 0
         Exit Sub
     End If
 End Sub
@@ -582,8 +594,8 @@ End Sub
 
 Private Sub lbHardFaults_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbHardFaults.SelectedIndexChanged
     ' Str gives positive numbers a leading space, so the text before " -" looks like " 20". This
-    ' handler expects an item to be selected, and Poll keeps that true by not rebuilding the list
-    ' while one is.
+    ' handler returns early when no item is selected, as when Poll rebuilds the list.
+    If lbHardFaults.SelectedItem Is Nothing Then Exit Sub
     HrdFaultCodeVal.Text = lbHardFaults.SelectedItem.ToString.Substring(0, lbHardFaults.SelectedItem.ToString.IndexOf(" -"))
     ' The resource key is an underscore, then the code padded to three characters with spaces
     ' turned into zeros, then _0 for the display text, _1 for the time to activate or _2 for the
@@ -670,7 +682,11 @@ Private Sub btnClearFaults_Click(ByVal sender As System.Object, ByVal e As Syste
             Else
                 btnClearFaults.Enabled = False
                 Dim intActionCode As Byte = InitActionCode(2, True, True, True)
-                If Not intActionCode = 1 Then Exit Sub
+                If Not intActionCode = 1 Then
+                    btnClearFaults.Tag = 0
+                    btnClearFaults.Enabled = True
+                    Exit Sub
+                End If
                 btnClearFaults.Tag = 0
                 btnClearFaults.Enabled = True
 
