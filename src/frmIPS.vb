@@ -4,6 +4,7 @@ Public Class frmIPS
     Private blnActive As Boolean
     Private lblParam() As Label
     Private txtParam() As TextBox
+    Private paramFont As System.Drawing.Font
 
     Public Sub Poll()
         Dim oTrace As New cTracer : Call oTrace.Enter("frmMCM_Config_Poll")
@@ -19,6 +20,7 @@ Public Class frmIPS
                 ' FirstTime stays True on failure, so the next poll retries the status read.
                 If Not IsArrayAllocated(strStatus) Then
                     TimedMsgBox.MsgBoxEx("Unable to read IPS MODE", 2, MsgBoxStyle.Exclamation, "IPS parameters")
+                    blnActive = False
                     Exit Sub
                 End If
                 FirstTime = False
@@ -138,7 +140,15 @@ Public Class frmIPS
         newFontSize = CInt(12 * newMult) 'single = base point size of font in design
         If newFontSize < 1 Then newFontSize = 1
 
-        Me.Font = New System.Drawing.Font("Tahoma", newFontSize) ' Set the global font for new created controls
+        ' A control given a font equal to the one it has keeps the old object, so the font is only
+        ' replaced (and the old one disposed) when the size changes. Before the constructor fills
+        ' the arrays only the form uses paramFont, so the early exit below just skips the dispose.
+        Dim oldFont As System.Drawing.Font = Nothing
+        If paramFont Is Nothing OrElse paramFont.Size <> newFontSize Then
+            oldFont = paramFont
+            paramFont = New System.Drawing.Font("Tahoma", newFontSize)
+        End If
+        Me.Font = paramFont ' Set the global font for new created controls
 
         txtParam_0.Left = CInt(4 * newMult)
         txtParam_0.Top = CInt(22 * newMult)
@@ -192,9 +202,10 @@ Public Class frmIPS
         ' constructor fills the arrays.
         If lblParam Is Nothing Then Exit Sub
         For xIndex = 0 To UBound(lblParam)
-            If lblParam(xIndex) IsNot Nothing Then lblParam(xIndex).Font = New System.Drawing.Font("Tahoma", newFontSize) ' Set the global font for new created controls
-            If txtParam(xIndex) IsNot Nothing Then txtParam(xIndex).Font = New System.Drawing.Font("Tahoma", newFontSize) ' Set the global font for new created controls
+            If lblParam(xIndex) IsNot Nothing Then lblParam(xIndex).Font = paramFont ' Set the global font for new created controls
+            If txtParam(xIndex) IsNot Nothing Then txtParam(xIndex).Font = paramFont ' Set the global font for new created controls
         Next
+        If oldFont IsNot Nothing Then oldFont.Dispose()
 
     End Sub
 End Class
