@@ -138,6 +138,7 @@ reopenBurnProgramDialog:
                         ' of the ID the device returns.
                         If InStr(strUpdateFileChoice, strDevice) = 0 Then
                             MessageBox.Show("Chosen file is not compatible with this device", "Load Program", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            FileClose(filenum%)
                             GoTo Errorpoint
                         End If
 
@@ -452,7 +453,7 @@ FileError:
         Select Case Err
 
             Case Else
-                MsgBox(Err.ToString, MsgBoxStyle.Exclamation)
+                MsgBox(Err.Description, MsgBoxStyle.Exclamation)
         End Select
         Err.Number = 0
         ffrmMain.sbStatusBar.Items.Item(0).Text = "Status"
