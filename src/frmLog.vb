@@ -196,6 +196,7 @@ Public Class frmLog
         ffrmMain.sbStatusBar.Items.Item(0).Text = "Log Complete."
         WriteFile = True
 ExitWriteFile:
+        If Not WriteFile Then MessageBox.Show("Unable to write the log file to the Export folder.")
     End Function
 
     Private Function UserDefined(ByVal ReadMode As Integer, ByVal Address As String, _
@@ -532,7 +533,7 @@ ExitUserDefined:
         ' count the number of parameters selected
         For intIndex = LBound(chkParam) To UBound(chkParam)
             If Not chkParam(intIndex) Is Nothing Then
-                If chkParam(intIndex).Checked Then intNumParams += 1
+                If chkParam(intIndex).Checked And chkParam(intIndex).Enabled Then intNumParams += 1
             End If
         Next intIndex
 
@@ -600,7 +601,7 @@ ExitUserDefined:
             End Select
             cmdSample.Enabled = True
         Else
-            cmdSample.Enabled = False
+            cmdSample.Enabled = (intNumParams > 0)
         End If
 
     End Sub
