@@ -43,6 +43,7 @@ Public Class frmMCM_Config
             Case 10, 11, 12, 13, 14, 15, 16
                 ' Status: LC_STATUS_POSCC_ST0, LC_STATUS_POSCC_ST0B, LC_STATUS_POSCC_ST2, LC_STATUS_POSCC_ST3, LC_STATUS_POSCC_ST4, LC_STATUS_POSCC_ST4B, LC_STATUS_POSCC_ST6
                 strStatus = "Move throttle lever to indicated position and press trim button"
+                Dim imgOld As Image = imgCalPos.Image
                 Select Case bytData(0)
                     Case 10, 12
                         imgCalPos.Image = My.Resources.bmp101
@@ -55,6 +56,7 @@ Public Class frmMCM_Config
                     Case 15
                         imgCalPos.Image = My.Resources.bmp104
                 End Select
+                If imgOld IsNot Nothing AndAlso imgOld IsNot imgCalPos.Image Then imgOld.Dispose()
                 imgCalPos.Visible = True
 
             ' Leaves the status text empty and the picture and button as they were.
