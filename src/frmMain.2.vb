@@ -601,7 +601,7 @@ Partial Public Class frmMain
         '
         Me.mnuDisplay20.Name = "mnuDisplay20"
         Me.mnuDisplay20.Size = New System.Drawing.Size(193, 22)
-        Me.mnuDisplay20.Text = "Shift & Throttle"
+        Me.mnuDisplay20.Text = "Shift && Throttle"
         Me.mnuDisplay20.Visible = False
         '
         'mnuDisplay21
@@ -843,7 +843,7 @@ Partial Public Class frmMain
         Me.SSR_SandT.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.SSR_SandT.Name = "SSR_SandT"
         Me.SSR_SandT.Size = New System.Drawing.Size(83, 67)
-        Me.SSR_SandT.Text = "Shift & Throttle"
+        Me.SSR_SandT.Text = "Shift && Throttle"
         Me.SSR_SandT.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'RAV_test
