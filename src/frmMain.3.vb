@@ -7,6 +7,8 @@ Partial Public Class frmMain
 
     Private strHelpPath As String = App_Path() & "CAN_Diag.chm"
 
+    Private appMutex As Mutex
+
     Private Sub monitor_Click(sender As System.Object, e As System.EventArgs) Handles monitor.Click, mnuDisplay1.Click
         For Each s In Application.OpenForms
             ' All three monitor names are checked whatever the device type, so only one monitor of
@@ -164,7 +166,7 @@ Partial Public Class frmMain
 
         ' The mutex is named after the product, so a second copy of the program finds it already
         ' owned. WaitOne(0) returns at once and does not wait.
-        Dim appMutex As New Mutex(False, Application.ProductName)
+        appMutex = New Mutex(False, Application.ProductName)
 
         If Not appMutex.WaitOne(0, False) Then
             ' Exit Sub leaves the constructor, so the rest of the startup never runs in this copy.
