@@ -116,8 +116,8 @@ Partial Public Class frmMain
         Next z
 
         'low battery power check
-        If Timer() - cn > 120 Then
-            ' Runs at most once every 120 seconds of Timer().
+        If Timer() - cn > 120 Or Timer() < cn Then
+            ' Runs at most once every 120 seconds of Timer(), and also once after Timer() wraps at midnight.
             vsVersion = BatteryStatus.GetBatteryTime(1)
             vsAC = BatteryStatus.GetACStatus()
             cn = Timer()
