@@ -90,7 +90,7 @@ Partial Public Class frmMain
     ''' Imported from user32 and resolved only when first called. The index passed in selects which
     ''' system metric is returned.
     ''' </summary>
-    Private Declare Function GetSystemMetrics Lib "user32" (ByVal nIndex As Long) As Long
+    Private Declare Function GetSystemMetrics Lib "user32" (ByVal nIndex As Integer) As Integer
     ''' <summary>
     ''' Win32 index values for GetSystemMetrics: 5 asks for the width of a window border in pixels
     ''' and 6 for its height.
