@@ -226,7 +226,7 @@ Partial Public Class frmMonitor
                     Else
                         temp5 = CDec(varMinMax(tooltipIndex, 0))
                     End If
-                Case 5, 6, 32
+                Case 5, 6, 32, 63
                     If Decimal.TryParse(varMinMax(tooltipIndex, 0), temp4) Then
                         If GetSetting(My.Application.Info.Title, "Settings", "Unit", 0) = 0 Then
                             temp5 = temp4
@@ -250,7 +250,7 @@ Partial Public Class frmMonitor
                     Else
                         temp6 = CDec(varMinMax(tooltipIndex, 1))
                     End If
-                Case 5, 6, 32
+                Case 5, 6, 32, 63
                     If Decimal.TryParse(varMinMax(tooltipIndex, 1), temp8) Then
                         If GetSetting(My.Application.Info.Title, "Settings", "Unit", 0) = 0 Then
                             temp6 = temp8
