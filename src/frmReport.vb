@@ -108,6 +108,7 @@ Public Class frmReport
             End If
         Catch
             MessageBox.Show("File is Currently Open. Please close it and try again.")
+            blnActive = False
             Me.Close()
             Exit Sub
         End Try
@@ -1120,8 +1121,8 @@ Public Class frmReport
 
 ReportFailed:
         MessageBox.Show("Unable to create complete Engine Report" & vbCrLf & "One or more parameters were missing or unobtainable", "Create Engine Report", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-        Me.Close()
         blnActive = False
+        Me.Close()
 
     End Sub
     Public Function save2MinHistoryToDB(ByVal reportID As Integer, ByVal time As String, ByVal rpm As String, ByVal tps As String, ByVal temp As String, ByVal volts As String, ByVal oil As String)
