@@ -346,6 +346,9 @@ Partial Public Class frmShift_Throt
         For Byte1 = 0 To 5
             ' A slot whose first byte is &HFF is treated as empty and not counted.
             If aFaults(Byte1, 0) <> &HFF Then       'allocate next column to hold data
+                For l_cntr = 0 To 42                'move record to next free slot
+                    aFaults(bytFaultCount, l_cntr) = aFaults(Byte1, l_cntr)
+                Next l_cntr
                 bytFaultCount = bytFaultCount + 1
             End If
         Next Byte1
@@ -360,7 +363,7 @@ Partial Public Class frmShift_Throt
             Exit Sub
         End If
 
-        For Byte1 = 0 To 5
+        For Byte1 = 0 To bytFaultCount - 1
             If aFaults(Byte1, 0) <> &HFF Then   'data values do not equal FF
                 'record and convert faults data for storage and display
                 flxFaults.Rows.Item(0).Cells.Item(Byte1 + 1).Value = aFaults(Byte1, 0) * 256L + aFaults(Byte1, 1)      'fault #
@@ -492,18 +495,20 @@ Partial Public Class frmShift_Throt
         If model = Nothing Then Me.cmdSetRotation.Text = "INVALID" : Exit Sub
         GCdir = ffrmConnect.oPARAMS.GC_Direction
         If g_blnRxBufferMT Then GCdir = "ERROR"
+        If Not Me.cmdSetRotation.Tag = CheckState.Checked Then Me.cmdSetRotation.Enabled = True
 
         ' Any C in Mod_Features marks a counter-rotation model. SetUpSettings and
         ' cmdSetRotation_Click use the same test.
         If InStr(model, "C") Then
             Select Case GCdir
                 Case "ERROR"
-                    ' Nothing in this method enables cmdSetRotation again once an ERROR reading
-                    ' disables it.
+                    ' A later reading other than ERROR enables cmdSetRotation again unless a
+                    ' click is armed.
                     Me.cmdSetRotation.Enabled = False
                     Me.cmdSetRotation.BackColor = ffrmConnect.oPARAMS.GC_Direction_bColor
                     Me.cmdCalibrate.Enabled = False     'do not enable calibration if errors present
                 Case "CORO"             'normal operation
+                    Me.cmdSetRotation.Text = "Counter Rotation"
                     Me.cmdSetRotation.BackColor = ffrmConnect.oPARAMS.GC_Direction_bColor
                     Me.cmdCalibrate.Enabled = True      'normal operation
                 Case "NORM"             'bad, model mismatch
@@ -523,6 +528,7 @@ Partial Public Class frmShift_Throt
                     Me.cmdSetRotation.BackColor = ffrmConnect.oPARAMS.GC_Direction_bColor
                     Me.cmdCalibrate.Enabled = False     'do not enable calibration if errors present
                 Case "NORM"             'normal operation
+                    Me.cmdSetRotation.Text = "Standard Rotation"
                     Me.cmdSetRotation.BackColor = ffrmConnect.oPARAMS.GC_Direction_bColor
                     Me.cmdCalibrate.Enabled = True      'normal operation
                 Case "CORO"             'bad, model mismatch
@@ -667,6 +673,7 @@ There:
                 cmdSetRotation.Enabled = True
                 Exit Sub
         End Select
+        cmdSetRotation.Tag = CheckState.Unchecked            'clear button status
         'initiate action code to change the direction
         FaultsCode = InitActionCode(199, False, False, False)
         If FaultsCode <> 1 Then
