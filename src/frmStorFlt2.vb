@@ -176,7 +176,7 @@ Public Class frmStorFlt2
 
         ' Counts the leading slots that hold a code. In VB comparison a code of 0 also equals
         ' Nothing and ends the count.
-        Do Until varStorFaults(0, intArrayCount) = Nothing
+        Do Until intArrayCount > UBound(varStorFaults, 2) OrElse varStorFaults(0, intArrayCount) = Nothing
             intArrayCount = intArrayCount + 1
         Loop
 
@@ -194,7 +194,7 @@ Public Class frmStorFlt2
             i = 0
             ' A failing lookup skips that entry instead of stopping the rebuild.
             On Error Resume Next
-            Do Until varStorFaults(0, i) = Nothing
+            Do Until i > UBound(varStorFaults, 2) OrElse varStorFaults(0, i) = Nothing
 
                 ' Codes at or past the end of FaultCode get a generic text instead of an index
                 ' lookup.
@@ -362,7 +362,7 @@ Public Class frmStorFlt2
     Private Sub parseMCM()
         Dim i%, j%, k%
         Dim varTemp2 As Object
-        Dim intBitFields%
+        Dim intBitFields% = 15 'All records hold faults unless a 255 value ends the list
 
         For i = 0 To 15
             If bytFaults(i * 28) <> 255 Then
@@ -554,7 +554,7 @@ Public Class frmStorFlt2
         Dim N%
         Me.txtStoredFaults.Text = Nothing
         N = 0
-        Do Until varStorFaults(0, N) = Nothing
+        Do Until N > UBound(varStorFaults, 2) OrElse varStorFaults(0, N) = Nothing
             ' The first bound tells the layouts apart. Setupform sizes it 3 for code, first, last
             ' and count, and 2 for the hidden view of code, last and count.
             If UBound(varStorFaults) = 3 Then
@@ -580,7 +580,12 @@ Public Class frmStorFlt2
                 Me.txtStoredFaults.Text = txtStoredFaults.Text & Strings.Right("     " & varStorFaults(2, N), 5) & " | "
                 Me.txtStoredFaults.Text = txtStoredFaults.Text & Strings.Right("       " & varStorFaults(1, N), 7) & " | "
                 'FAULT DESCRIPTION
-                Me.txtStoredFaults.Text = txtStoredFaults.Text & FaultCode(varStorFaults(0, N))
+                If varStorFaults(0, N) < FaultCode.Length Then
+                    Me.txtStoredFaults.Text = txtStoredFaults.Text & FaultCode(varStorFaults(0, N))
+                Else
+                    Me.txtStoredFaults.Text = txtStoredFaults.Text & varStorFaults(0, N) & _
+                               " - Fault outside defined range"
+                End If
             Else
                 For i = 0 To UBound(varStorFaults)
                     Me.txtStoredFaults.Text = txtStoredFaults.Text & _
@@ -676,11 +681,11 @@ Public Class frmStorFlt2
 
         bRetVal = InitActionCode(&H2, True, True, True)
 
-        ' Only a return of 1 counts as success. That re-enables the button, disarms it and forces
-        ' a refresh on the next poll.
-        If bRetVal <> 1 Then Exit Sub
+        ' The button is re-enabled and disarmed either way. Only a return of 1 counts as success,
+        ' which forces a refresh on the next poll.
         cmdClrStored.Tag = 0
         cmdClrStored.Enabled = True
+        If bRetVal <> 1 Then Exit Sub
         FirstTime = True
 
     End Sub
