@@ -12,7 +12,7 @@ Public Class frmTip
         'This section of code reads the registry to determine whether the user
         'wants the tips to be displayed at startup.
         DoLoadOnStartup = GetSetting(My.Application.Info.Title, "Options", _
-                                        "Show Tips at Startup", 1).ToUpper = "TRUE"
+                                        "Show Tips at Startup", "True").ToUpper = "TRUE"
         ' Setting this to True raises CheckedChanged, which writes the setting back through
         ' SaveSetting.
         chkLoadTipsAtStartup.Checked = DoLoadOnStartup
