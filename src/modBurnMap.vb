@@ -269,7 +269,9 @@ Module modBurnMap
             Input(intFileNumber, bytTakeCols)
             ' Column breakpoints start at byte 40 of sector 192, so 12 words end exactly at byte
             ' 63. Row breakpoints start at byte 16 and end at byte 39 under the same limit.
-            If bytTakeCols > 12 Then GoTo Bad_Dimensions
+            ' In 502 files the table must end within sectors 193 to 195, before the takeoff data
+            ' at sector 196, which leaves room for 96 words.
+            If bytTakeCols > 12 OrElse (intMapType >= 502 AndAlso CInt(bytTakeRows) * bytTakeCols > 96) Then GoTo Bad_Dimensions
             For intCol = 0 To bytTakeCols - 1
                 Input(intFileNumber, pcloadDeadbandUplLo(intCol))
                 pcloadDeadbandUplLo(intCol) = (pcloadDeadbandUplLo(intCol) + 65536) Mod 65536
