@@ -82,7 +82,7 @@ Module modBurnProgram
                     Checksum = Checksum + iLine_X(lngY_Byte - 1)
                 Next
                 CheckSum_line = Val("&H" & Mid(strCurrentLine, 9 + 2 * (lngY_Byte), 2))
-                If CheckSum_line = (Checksum And 255) Then
+                If Not CheckSum_line = ((Not Checksum) And 255) Then
                     MsgBox("Checksum Error!")
                     GoTo BurnExit
                 ElseIf lngX_Byte < nXGATE_X_Memory Or lngX_Byte > nXGATE_Y_Memory Then
@@ -218,6 +218,7 @@ Module modBurnProgram
         ReDim jSingleBlock(5)
         bTap = True
         For lngMemory = 1 To nXGATE_Memory
+            bTap = True
             For lngPage = 1 To 256
                 'Check mapping to see if we need to download this page
                 If bBinaryProgMap(lngMemory - 1, lngPage - 1) = True Then
