@@ -427,6 +427,7 @@ Module modCode
         'test whether the current time minus the start time is less than the required delay.
         Do
             Application.DoEvents()
+            If Timer() < sngStart Then sngStart = sngStart - 86400
         Loop Until Timer() - sngStart >= sngTime
     End Sub
 
@@ -541,15 +542,20 @@ Module modCode
             lngRetVal = RegQueryValueEx(hVLKey, ValueName, 0, lngType, bytVLValue, lngDataLen)
         End If
 
+        If lngRetVal <> ERROR_SUCCESS Then
+            RegCloseKey(hVLKey)
+            Exit Function
+        End If
+
         Select Case lngType
             Case REG_DWORD
-                CopyMemory(lngVLValue, bytVLValue(0), CLng(4))
+                lngVLValue = BitConverter.ToUInt32(bytVLValue, 0)
                 GetRegistryValue = lngVLValue
             Case REG_SZ, REG_EXPAND_SZ
                 ' Registry string data ends in a null. Dropping one byte removes it, and
                 ' REG_MULTI_SZ drops two for its double terminator.
                 strVLValue = Space(CInt(lngDataLen - 1))
-                CopyMemory(strVLValue, bytVLValue(0), lngDataLen - 1) 'Omit trailing null character.
+                strVLValue = System.Text.Encoding.Default.GetString(bytVLValue, 0, CInt(lngDataLen - 1)) 'Omit trailing null character.
                 GetRegistryValue = strVLValue
             Case REG_BINARY
                 ' The buffer is trimmed to the byte count the query reported. For example, 1024
@@ -561,7 +567,7 @@ Module modCode
             Case REG_MULTI_SZ
                 'Remove obvious double null at end of value data returned.
                 strVLValue = Space(lngDataLen - 2)
-                CopyMemory(strVLValue, bytVLValue(0), CLng(lngDataLen - 2))
+                strVLValue = System.Text.Encoding.Default.GetString(bytVLValue, 0, CInt(lngDataLen - 2))
                 GetRegistryValue = strVLValue
             Case Else
                 ' The key is closed before raising, because the RegCloseKey after End Select is
@@ -682,7 +688,7 @@ InitActionCode_Fail:
         Dim Ret As Long
         Dim LinkName As String
 
-        LinkName = ""
+        LinkName = Space(254)
 
         Ret = InternetGetConnectedStateEx(DialConStatus, LinkName, 254, 0)
 
@@ -1021,7 +1027,7 @@ SaveFilehdl:
                 FinDigitPos = i - 1
 
                 'Verify that 1 <= (Num Digits) <= 3.
-                If (FinDigitPos - DigitPos > 3) Or (FinDigitPos - DigitPos < 1) Then
+                If (FinDigitPos - DigitPos + 1 > 3) Or (FinDigitPos - DigitPos + 1 < 1) Then
                     ValidModel = False
                     GoTo L_ValidModel
                 End If
@@ -1136,7 +1142,7 @@ L_ValidModel:
         Next
 
         'compare the data that is in EMM and that in the Dealer Number stored value
-        If Not (strDealerNumber = strLast_Servby) Then 'data not present
+        If Len(strDealerNumber) >= 6 And Not (strDealerNumber = strLast_Servby) Then 'data not present
 
             'move the previous servicing dealer number to the last serviced value
             For I = 0 To 5
