@@ -7,8 +7,10 @@ Module modErrorHandling
         On Error GoTo NoResource
         'use the current resource manager to fetch the resource string if possible
         'notice all out resource keys have an underscore so we can remain VB Friendly!!!!
-        Return (My.Resources.Snipe_Diagnostics.ResourceManager.GetString("_" & CStr(ErrorNum)))
-NoResource: 'we end up here simply if the resource manager does not have a string to return! 
+        Dim strText As String = My.Resources.Snipe_Diagnostics.ResourceManager.GetString("_" & CStr(ErrorNum))
+        If strText Is Nothing Then strText = "An unknown error has occurred!"
+        Return (strText)
+NoResource: 'we end up here if the resource manager fails while fetching the string! 
         If Err.Number <> 0 Then
             GetErrorTextFromResource = "An unknown error has occurred!"
         End If
