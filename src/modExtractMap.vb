@@ -99,7 +99,7 @@ Module modExtractMap
         ReDim lngValues(0 To UBound(vntKeyFactors))
         'read and convert the values for each key to numeric values
         For i = LBound(vntKeyFactors) To UBound(vntKeyFactors)
-            If vntKeyFactors(i) Is Nothing Then
+            If vntKeyFactors(i) Is Nothing OrElse vntKeyFactors(i).ToString.Trim = "" Then
                 lngValues(i) = 0
             Else
                 lngValues(i) = CLng(vntKeyFactors(i).ToString.Trim)
