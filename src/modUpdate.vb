@@ -1,8 +1,8 @@
 Option Explicit
 Module modUpdate
     Public Structure tagInitCommonControlsEx
-        Public lngSize As Long
-        Public lngICC As Long
+        Public lngSize As Integer
+        Public lngICC As Integer
     End Structure
     Public Declare Function InitCommonControlsEx Lib "comctl32.dll" _
        (ByRef iccex As tagInitCommonControlsEx) As Boolean
