@@ -38,6 +38,22 @@ Module transfer_functions
 
   End Function
 
+  ' Limits data file content to plain value types and arrays of them
+  Private NotInheritable Class EdfTypeBinder
+    Inherits SerializationBinder
+    Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+      Dim t As Type = GetType(Object).Assembly.GetType(typeName)
+      Dim e As Type = t
+      While e IsNot Nothing AndAlso e.IsArray
+        e = e.GetElementType()
+      End While
+      If e Is Nothing OrElse Not (e.IsPrimitive OrElse e Is GetType(String) OrElse e Is GetType(Decimal) OrElse e Is GetType(DateTime) OrElse e Is GetType(Object)) Then
+        Throw New SerializationException("Unexpected type in data file: " & typeName)
+      End If
+      Return t
+    End Function
+  End Class
+
   ' Convert a byte array to an Object
   Public Function ByteArrayToObject(ByVal _ByteArray() As Byte) As Object
     Try
@@ -46,6 +62,7 @@ Module transfer_functions
 
       ' Create a Binary Formatter
       Dim a_binformatter As New BinaryFormatter
+      a_binformatter.Binder = New EdfTypeBinder
 
       ' Rewind the stream
       a_memstream.Position = 0
@@ -74,6 +91,9 @@ Module transfer_functions
     ' Convert from bytes to original object
     Dim tempmapping() As Object
     tempmapping = ByteArrayToObject(buffer)
+    If tempmapping Is Nothing Then
+      Throw New InvalidDataException("EDF file could not be read: " & filename)
+    End If
 
     Get_EDF_Map = {tempmapping(510), tempmapping(511)}
 
@@ -92,7 +112,7 @@ Module transfer_functions
     'load the object with data in a specific order and a specific length. See manual for mapping. 512 numbers
 
     ' get the EMM data          
-    EXTRACT_DATA(True)
+    If Not EXTRACT_DATA(True) Then Exit Sub
     Extracted(510) = ffrmConnect.oIDENT.Soft_Ver
     Extracted(511) = ffrmConnect.oIDENT.Soft_Rev
 
@@ -263,7 +283,7 @@ Module transfer_functions
           TimedMsgBox.MsgBoxEx("Unhandled code type encountered while attempting injector data transfer", 4, MsgBoxStyle.Critical, "CAN Diagnostics")
       End Select
 
-      On Error Resume Next
+      On Error GoTo ErrHandler
       For i = 1 To CInt(Val(ffrmConnect.oFam.varNumCyl))
         INJECTOR(i) = Nothing
       Next
