@@ -268,7 +268,7 @@ HandleDnLoadError:
             MessageBox.Show("Write Failure")
             Exit Sub
         End If
-        While ffrmConnect.oPARAMS.rpm > 0
+        While Val(ffrmConnect.oPARAMS.rpm) > 0
             Application.DoEvents()
         End While
         writeToEMM("24", "1", "0") ' unpause key on server control port

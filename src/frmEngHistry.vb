@@ -151,7 +151,7 @@ Public Class frmEngHistry
 
             ' History is only read with rpm at 0. A nonzero rpm closes the form with the engine
             ' running message when g_blnRxBufferMT is False.
-            If ffrmConnect.oPARAMS.rpm <> 0 Then
+            If ffrmConnect.oPARAMS.rpm <> "0" Then
 
                 If g_blnRxBufferMT = False Then
 

@@ -53,7 +53,7 @@ Partial Public Class frmShift_Throt
                 SetUpSettings()
             End If
             'Set button stie depending on if engine is moving  ********************************************
-            If ffrmConnect.oPARAMS.rpm <> 0.0 Then
+            If ffrmConnect.oPARAMS.rpm <> "0" Then
                 ' Hidden buttons also ignore PerformClick, so an armed calibrate or rotation click
                 ' waits until rpm reads zero again.
                 cmdCalibrate.Visible = False

@@ -114,7 +114,7 @@ Public Class frmVCLU
                     MsgBoxEx("Cubics, P widths, & Delay2 P widths must be" _
                         & " in ascending order.", 2, vbCritical, _
                         "Store Injector Coefficients")
-                ElseIf ffrmConnect.oPARAMS.rpm <> 0 Then ' Engine must be off
+                ElseIf ffrmConnect.oPARAMS.rpm <> "0" Then ' Engine must be off
                     MsgBoxEx(My.Resources.Snipe_Diagnostics._2004, 1, _
                         vbCritical, "Save Injector Coefficients")
                 ElseIf g_blnRxBufferMT Then
