@@ -220,9 +220,8 @@ Partial Public Class frmMain
 
         Me.Visible = True
 
-        ' The default of 1 becomes "1", which never equals "TRUE". Tips therefore show only when
-        ' the stored value reads True in some casing.
-        If GetSetting(My.Application.Info.Title, "Options", "Show Tips at Startup", 1).ToUpper = "TRUE" Then
+        ' With no stored value the tips show, as frmTip's check box then reads.
+        If GetSetting(My.Application.Info.Title, "Options", "Show Tips at Startup", "True").ToUpper = "TRUE" Then
             Dim ffrmTips As frmTip = New frmTip
             ' The tip form is kept below the toolbar.
             If ffrmTips.Top < Me.tbToolBar.Bottom Then ffrmTips.Top = Me.tbToolBar.Bottom
