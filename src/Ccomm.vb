@@ -44,6 +44,7 @@ Public Class Ccomm
             If Not ffrmConnect.oVCI Is Nothing Then
                 bytStatus = ffrmConnect.oVCI.VCI_ReadQueStatus(g_intBoardHdl, g_lngInitRxHdl)
             End If
+            If Timer() < timer_start Then timer_start = timer_start - 86400
         Loop
         If bytStatus > 0 Then
             bytStatus = ffrmConnect.oVCI.VCI_ReadQueObj(g_intBoardHdl, g_lngInitRxHdl, lngMsgID, g_lngCanId, bytRemoteFormat, bFrmsg, bData, bytStatus)

@@ -108,7 +108,7 @@ Public Class frmTests
             ' set when the test starts. A failed stop leaves the button yellow, so it is retried
             ' on the next pass.
             If cmdTest(37).BackColor = Color.Yellow Or cmdTest(38).BackColor = Color.Yellow Then
-                If Timer() - sngTime > 5 Then
+                If Timer() - sngTime > 5 Or Timer() < sngTime Then
                     Result = InitActionCode(0, False, True, False)
                     If Result <> 1 Then Exit Sub
                     blnTestFinished = True

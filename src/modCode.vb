@@ -877,6 +877,7 @@ OpenFilehdl:
             If IsArrayAllocated(bytResp) = False Then Exit Function
             ' Messages are pumped only when input is pending, which keeps the polling loop tight.
             If GetInputState() Then Application.DoEvents()
+            If Timer() < timeout Then timeout = timeout - 86400
         Loop Until bytResp(0) = 0 Or (Timer() - timeout) >= 3
 
         If bytResp(0) = 0 Then Ready = True
