@@ -42,6 +42,15 @@ Public Class EmmScreensBTests
                    f.Button1.PerformClick()
                    Assert.True(Until(Function() f.lbHardFaults.Items.Count = 1, 10000))
                    Assert.Equal(" 44 - EMM fault code 44", f.lbHardFaults.Items(0))
+                   ' A selected fault does not hold the list: 44 clearing as 45 sets shows 45.
+                   Dim active = Served(118, 32)
+                   Try
+                       f.lbHardFaults.SelectedIndex = 0
+                       Serve(118, active.Select(Function(b, i) If(i = 5, CByte(&H10), b)).ToArray())
+                       Assert.True(Until(Function() f.lbHardFaults.Items.Cast(Of String).SequenceEqual({" 45 - EMM fault code 45"}), 10000))
+                   Finally
+                       Serve(118, active)
+                   End Try
                    f.Button2.PerformClick()
                    Assert.True(Until(Function() f.lbOccurredFaults.Items.Count = 3, 10000))
                    Assert.Equal({"44 - EMM fault code 44", "2 - Excessive knock detected", "61 - EMM fault code 61"}, f.lbOccurredFaults.Items.Cast(Of String))

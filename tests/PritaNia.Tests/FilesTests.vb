@@ -209,6 +209,11 @@ Public Class FilesTests
         Ui.Run(Sub()
                    ' Page E8 is written, but the MCM's checksum covers pages E0-E7 and F8-FF only.
                    Assert.Contains("Checksums do not match", Burn(App.MCM, MakeS19(Temp & "mcm.s19", &HE88000), Function(s) s.CmdBurn_0).Said)
+                   ' A record whose checksum byte does not fit its bytes is refused.
+                   Dim lines = IO.File.ReadAllLines(MakeS19(Temp & "mcm bad.s19", &HE08000))
+                   lines(1) = lines(1).Remove(lines(1).Length - 2) & ((Convert.ToInt32(lines(1).Substring(lines(1).Length - 2), 16) + 1) And 255).ToString("X2")
+                   IO.File.WriteAllLines(Temp & "mcm bad.s19", lines)
+                   Assert.Contains("Checksum Error!", Burn(App.MCM, Temp & "mcm bad.s19", Function(s) s.CmdBurn_0).Said)
                End Sub)
     End Sub
 
@@ -334,6 +339,10 @@ Public Class FilesTests
                    Assert.False(log.chkParam_1.Checked OrElse log.cmdSample.Enabled)
                    log.chkParam_1.Checked = True
                    log.chkParam_23.Checked = True
+                   ' Unchecking one of two leaves Begin Logging on.
+                   log.chkParam_23.Checked = False
+                   Assert.True(log.cmdSample.Enabled)
+                   log.chkParam_23.Checked = True
                    Dim before = Directory.GetFiles(App_Path() & "Export", "2210457 *.csv")
                    log.cmdSample.PerformClick()
                    Ui.Wait(1200)
@@ -363,7 +372,13 @@ Public Class FilesTests
                    Assert.Equal(120, records.Rows.Count)
                    ' The newest record (at &H3002DC) is &H207AC400: RPM 8 x 100, TPS 15, temperature 44.
                    Assert.Equal({"0", "800", "44", "15"}, {0, 1, 2, 3}.Select(Function(c) CStr(records.Rows(0).Cells(c).Value)))
-                   records.FindForm.Close()
+                   ' Polls of the minimized window leave it open, with no error.
+                   Dim window = records.FindForm, before = Ui.Dialogs.Count
+                   window.WindowState = FormWindowState.Minimized
+                   Ui.Wait(1500)
+                   Assert.Equal(before, Ui.Dialogs.Count)
+                   Assert.False(window.IsDisposed)
+                   window.Close()
                End Sub)
     End Sub
 
