@@ -113,7 +113,6 @@ Partial Public Class frmCH_Monitor
 
             Case 5008402
                 'Condor HP (M-Sys)
-                'TASK 1272
                 fraKey.Visible = True
                 fraCHButtons.Visible = False
                 fraMTrim.Visible = True
@@ -205,7 +204,6 @@ Partial Public Class frmCH_Monitor
             If Not IsArrayAllocated(vData) Then
                 Exit Function
             End If
-            'TASK 1827
             For j = 0 To 4
                 bParams(i * 5 + j) = vData(j)
             Next j
