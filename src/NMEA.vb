@@ -16,15 +16,12 @@ Module NMEA
 
     Function AddressClaim() As Boolean
         Dim tstAddr As ULong
-        Dim s2 As String
         Dim rv As Integer
         Dim rdata() As Byte
         Dim i As Integer
-        Dim Retries As Byte = 5
         Dim rstatus As Byte
         Dim Claim_Address As ULong
 
-        s2 = ""
         ' Every call restarts the search at address 00.
         g_strSource = Source
 
@@ -70,8 +67,6 @@ ADDRESS_CLAIM:
             rdata = ffrmConnect.oComm.NMEArecv(False, 2.0#)
             'If ADDRESS CLAIM TAKE PLACE.
             If Hex(g_lngCanId) = "18EEFF" & g_strSource Then
-                'gather up the address claim data bytes into a string
-                s2 = vbNullString
                 ' The received claim is read the same way, so both sides compare as 64-bit NAMEs.
                 tstAddr = 0
                 For i = (UBound(rdata)) To (LBound(rdata)) Step -1
@@ -621,8 +616,6 @@ ADDRESS_CLAIM:
                 Clear_Messages()
                 Exit Function
             End If
-            Dim xxx As Byte = recv_buff(0)
-            Dim yyy As Integer = recv_buff(1)
             For indx = (0) To (7)
                 ' Frame n fills return_buff(n*8) to n*8+7. So every index divisible by 8 holds a
                 ' fast-packet sequence byte, index 1 holds the total length, and field data starts

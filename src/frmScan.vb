@@ -6,7 +6,7 @@ Public Class frmScan
     Const SECOND_SCAN_STATE As Integer = 2
 
     Private Sub Form_QueryUnload(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
-        If (scanState <> 2) Then strSN = Nothing
+        If (scanState <> SECOND_SCAN_STATE) Then strSN = Nothing
     End Sub
 
     Private Sub frmScan_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
@@ -18,7 +18,7 @@ Public Class frmScan
         txtEntry.Focus()
 
         If e.KeyCode = Keys.Enter Then
-            If scanState = 0 Then
+            If scanState = idle_state Then
                 ' On a failed check the serial number is cleared and the dialog hides with no
                 ' retry.
                 If ParameterData(txtEntry.Text) Then
@@ -28,17 +28,17 @@ Public Class frmScan
                     txtEntry.Text = Nothing
                     txtEntry.Focus()
                     lblScan.Text = "Scan the label again for verification"
-                    scanState = 1
+                    scanState = FIRST_SCAN_STATE
                 Else ' invalid code
                     strSN = Nothing
                     Hide()
                 End If
-            ElseIf scanState = 1 Then
+            ElseIf scanState = FIRST_SCAN_STATE Then
                 ' Exact text comparison, so any differing character counts as a mismatch.
                 If txtResponse.Text = txtEntry.Text Then 'if they match
                     txtEntry.Text = Nothing
                     lblScan.Text = "Transferring data...please wait"
-                    scanState = 2
+                    scanState = SECOND_SCAN_STATE
                 Else
                     strSN = Nothing
                     txtEntry.Text = Nothing
