@@ -70,25 +70,20 @@ Public Class clsCRC
                 h16Table.Free()
 
             Case CRCAlgorithms.CRC32
-                Dim hAsmHandle As System.Runtime.InteropServices.GCHandle
                 Dim hValHandle As System.Runtime.InteropServices.GCHandle
                 Dim hDataHandle As System.Runtime.InteropServices.GCHandle
                 Dim TableHandle As System.Runtime.InteropServices.GCHandle
-                Dim pAsm As Integer
                 Dim pVal As Integer
                 Dim pData As Integer
                 Dim pTable As Integer
 
                 ' Each buffer is pinned so the garbage collector cannot move it while the native
                 ' code holds its address.
-                hAsmHandle = System.Runtime.InteropServices.GCHandle.Alloc(m_CRC32Asm, System.Runtime.InteropServices.GCHandleType.Pinned)
-                Dim add1 As System.IntPtr = hAsmHandle.AddrOfPinnedObject()
-                ' ToInt32 raises OverflowException when an address does not fit in 32 bits, so
-                ' this path needs addresses below that limit.
-                pAsm = add1.ToInt32()
                 Dim crcReg() As Long = {m_CRC32}
                 hValHandle = System.Runtime.InteropServices.GCHandle.Alloc(crcReg, System.Runtime.InteropServices.GCHandleType.Pinned)
-                add1 = hValHandle.AddrOfPinnedObject()
+                ' ToInt32 raises OverflowException when an address does not fit in 32 bits, so
+                ' this path needs addresses below that limit.
+                Dim add1 As System.IntPtr = hValHandle.AddrOfPinnedObject()
                 pVal = add1.ToInt32()
                 hDataHandle = System.Runtime.InteropServices.GCHandle.Alloc(ByteArray, System.Runtime.InteropServices.GCHandleType.Pinned)
                 add1 = hDataHandle.AddrOfPinnedObject()
@@ -99,7 +94,6 @@ Public Class clsCRC
 
                 RunAsm(m_CRC32Asm, pVal, pData, pTable, lngLength)
                 m_CRC32 = crcReg(0)
-                hAsmHandle.Free()
                 hValHandle.Free()
                 hDataHandle.Free()
                 TableHandle.Free()
