@@ -9,6 +9,7 @@ Public Class frmCH_Config
     Private Const d As String = "Dual"
     Private bytCalStatus As Byte
     Private lngCalIndex As Long
+    Private fntScaled As System.Drawing.Font
     Public txtParam As TextBox()
     Public lstParam As ComboBox()
     Public lblConfig() As Label
@@ -481,6 +482,7 @@ ErrorExit:
     Private Sub frmCH_Config_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         Dim AdjustedFontSize As Integer
         Dim Idx As Integer
+        Dim fntOld As System.Drawing.Font
         ' 715 x 291 is the designed outer size: client area 699 x 253 plus borders. The smaller
         ' ratio keeps the layout inside both dimensions. At 1430 x 436, ratioWidth is 2.0 and
         ' ratioHeight about 1.5, so everything scales by 1.5 and the font becomes 18.
@@ -503,7 +505,13 @@ ErrorExit:
         AdjustedFontSize = 12 * ratio
         ' Font rejects a size of zero or less, so a very small window is clamped to 1 point.
         If AdjustedFontSize < 1 Then AdjustedFontSize = 1
-        Me.Font = New Font("Tahoma", AdjustedFontSize)
+        ' A control given a font equal to the one it has keeps the old object, so the font is
+        ' only replaced (and the old one disposed) when the size changes.
+        If fntScaled Is Nothing OrElse fntScaled.Size <> AdjustedFontSize Then
+            fntOld = fntScaled
+            fntScaled = New Font("Tahoma", AdjustedFontSize)
+        End If
+        Me.Font = fntScaled
         ' Panel one - Set Conifugration
         fraConfig.Width = CInt(290 * ratio)
         fraConfig.Height = CInt(252 * ratio)
@@ -513,13 +521,13 @@ ErrorExit:
         fraCal.Height = fraConfig.Height
         fraCal.Left = CInt(296 * ratio)
         '  change the xy pos and size of cmdSet
-        cmdSet.Font = New Font("Tahoma", AdjustedFontSize)
+        cmdSet.Font = fntScaled
         cmdSet.Top = CInt(20 * ratio)
         cmdSet.Left = CInt(275 * ratio)
         cmdSet.Width = CInt(110 * ratio)
         cmdSet.Height = CInt(44 * ratio)
         '  change the xy pos and size of cmdInitCal
-        cmdInitCal.Font = New Font("Tahoma", AdjustedFontSize)
+        cmdInitCal.Font = fntScaled
         cmdInitCal.Top = CInt(20 * ratio)
         cmdInitCal.Left = CInt(119 * ratio)
         cmdInitCal.Width = CInt(150 * ratio)
@@ -527,19 +535,19 @@ ErrorExit:
         '  change the xy pos and size of txtInstruct
         txtInstruct.Left = CInt(4 * ratio)
         txtInstruct.Top = CInt(92 * ratio)
-        txtInstruct.Font = New Font("Tahoma", AdjustedFontSize)
+        txtInstruct.Font = fntScaled
         txtInstruct.Width = CInt(386 * ratio)
         txtInstruct.Height = CInt(150 * ratio)
         '  change the xy pos and font of lblLED0
-        lblLED0.Font = New Font("Tahoma", AdjustedFontSize)
+        lblLED0.Font = fntScaled
         lblLED0.Left = CInt(49 * ratio)
         lblLED0.Top = CInt(12 * ratio)
         '  change the xy pos and font of lblLED1
-        lblLED1.Font = New Font("Tahoma", AdjustedFontSize)
+        lblLED1.Font = fntScaled
         lblLED1.Left = CInt(49 * ratio)
         lblLED1.Top = CInt(37 * ratio)
         '  change the xy pos and font of lblLED2
-        lblLED2.Font = New Font("Tahoma", AdjustedFontSize)
+        lblLED2.Font = fntScaled
         lblLED2.Left = CInt(49 * ratio)
         lblLED2.Top = CInt(63 * ratio)
 
@@ -564,51 +572,52 @@ ErrorExit:
             For Idx = 0 To 5
                 ' Rows are 30 apart starting at 3, matching the designer tops 3, 33 through 153.
                 lblConfig(Idx).Top = CInt((Idx * 30 + 3) * ratio)
-                lblConfig(Idx).Font = New Font("Tahoma", AdjustedFontSize)
+                lblConfig(Idx).Font = fntScaled
             Next Idx
         End If
-        lblPrompt.Font = New Font("Tahoma", AdjustedFontSize)
+        lblPrompt.Font = fntScaled
         lblPrompt.Top = CInt(183 * ratio)
-        cmdCommit.Font = New Font("Tahoma", AdjustedFontSize)
+        cmdCommit.Font = fntScaled
 
         '  change the xy pos and size of txtParam
-        txtParam0.Font = New Font("Tahoma", AdjustedFontSize)
+        txtParam0.Font = fntScaled
         txtParam0.Width = CInt(120 * ratio)
         txtParam0.Left = CInt(165 * ratio)
 
-        txtParam1.Font = New Font("Tahoma", AdjustedFontSize)
+        txtParam1.Font = fntScaled
         txtParam1.Width = CInt(100 * ratio)
         txtParam1.Left = CInt(185 * ratio)
         txtParam1.Top = CInt(90 * ratio)
 
         lstParam0.Width = CInt(120 * ratio)
         lstParam0.Height = CInt(23 * ratio)
-        lstParam0.Font = New Font("Tahoma", AdjustedFontSize)
+        lstParam0.Font = fntScaled
         lstParam0.Top = CInt(33 * ratio)
         lstParam0.Left = CInt(165 * ratio)
 
         lstParam1.Width = CInt(120 * ratio)
         lstParam1.Height = CInt(23 * ratio)
-        lstParam1.Font = New Font("Tahoma", AdjustedFontSize)
+        lstParam1.Font = fntScaled
         lstParam1.Top = CInt(63 * ratio)
         lstParam1.Left = CInt(165 * ratio)
 
         lstParam2.Width = CInt(120 * ratio)
         lstParam2.Height = CInt(23 * ratio)
-        lstParam2.Font = New Font("Tahoma", AdjustedFontSize)
+        lstParam2.Font = fntScaled
         lstParam2.Top = CInt(123 * ratio)
         lstParam2.Left = CInt(165 * ratio)
 
         lstParam3.Width = CInt(120 * ratio)
         lstParam3.Height = CInt(23 * ratio)
-        lstParam3.Font = New Font("Tahoma", AdjustedFontSize)
+        lstParam3.Font = fntScaled
         lstParam3.Top = CInt(153 * ratio)
         lstParam3.Left = CInt(165 * ratio)
 
-        cmdCommit.Font = New Font("Tahoma", AdjustedFontSize)
+        cmdCommit.Font = fntScaled
         cmdCommit.Width = CInt(120 * ratio)
         cmdCommit.Height = CInt(59 * ratio)
         cmdCommit.Left = CInt(165 * ratio)
         cmdCommit.Top = CInt(183 * ratio)
+        If fntOld IsNot Nothing Then fntOld.Dispose()
     End Sub
 End Class

@@ -56,6 +56,7 @@ Public Class frmConnect
     Public strSerial_Number As String
     Private strHW_Type As String
     Private blnChannel As Boolean
+    Private fntScaled As System.Drawing.Font
 
     Dim blnBusOnline As Boolean
     Dim strTxtDevDesc As String
@@ -1580,15 +1581,22 @@ Exception:
         ' Keeps the font size at 1 or more on very small windows.
         If new_Font < 1 Then new_Font = 1
 
-        Me.Font = New System.Drawing.Font("Tahoma", new_Font)
+        ' A control given a font equal to the one it has keeps the old object, so the font is
+        ' only replaced (and the old one disposed) when the size changes.
+        Dim fntOld As System.Drawing.Font = Nothing
+        If fntScaled Is Nothing OrElse fntScaled.Size <> new_Font Then
+            fntOld = fntScaled
+            fntScaled = New System.Drawing.Font("Tahoma", new_Font)
+        End If
+        Me.Font = fntScaled
 
-        lblRequest.Font = New System.Drawing.Font("Tahoma", new_Font)
+        lblRequest.Font = fntScaled
         lblRequest.Top = CInt(312 * ratio)
 
-        lblResponse.Font = New System.Drawing.Font("Tahoma", new_Font)
+        lblResponse.Font = fntScaled
         lblResponse.Top = CInt(339 * ratio)
 
-        cmdConnectBus.Font = New System.Drawing.Font("Tahoma", new_Font)
+        cmdConnectBus.Font = fntScaled
         cmdConnectBus.Left = CInt(4 * ratio)
         cmdConnectBus.Top = CInt(12 * ratio)
         cmdConnectBus.Width = CInt(209 * ratio)
@@ -1598,9 +1606,9 @@ Exception:
         cmdDisconnectDevice.Top = CInt(12 * ratio)
         cmdDisconnectDevice.Width = CInt(209 * ratio)
         cmdDisconnectDevice.Height = CInt(38 * ratio)
-        cmdDisconnectDevice.Font = New System.Drawing.Font("Tahoma", new_Font)
+        cmdDisconnectDevice.Font = fntScaled
 
-        TreeDevices.Font = New System.Drawing.Font("Tahoma", new_Font)
+        TreeDevices.Font = fntScaled
         TreeDevices.Width = CInt(1000 * ratio)
         TreeDevices.Width = CInt(685 * ratio)
         TreeDevices.Height = CInt(245 * ratio)
@@ -1621,6 +1629,7 @@ Exception:
 
 
         Next ctlChild
+        If fntOld IsNot Nothing Then fntOld.Dispose()
 
 
     End Sub

@@ -15,6 +15,7 @@ Public Class frmEMMProf
     Private FirstTime As Boolean
     Private Immediate As Boolean
     Private h As Integer 'tick counter for processor intensive upload.
+    Private fntScaled As System.Drawing.Font
 
     Public Sub Poll(Optional ByVal RapidUpdate As Boolean = False)
         Dim i As Integer
@@ -354,25 +355,33 @@ Exit_It:
         ' A Font needs a positive size, so very small windows clamp to 1.
         If FntWdth < 1 Then FntWdth = 1
 
-        Me.Font = New Font("Tahoma", FntWdth)
+        ' A control given a font equal to the one it has keeps the old object, so the font is
+        ' only replaced (and the old one disposed) when the size changes.
+        Dim fntOld As Font = Nothing
+        If fntScaled Is Nothing OrElse fntScaled.Size <> FntWdth Then
+            fntOld = fntScaled
+            fntScaled = New Font("Tahoma", FntWdth)
+        End If
+        Me.Font = fntScaled
 
         chtProfile.Width = CInt(503 * Rat)
         txtProfile.Width = CInt(503 * Rat)
         chtProfile.Height = CInt(300 * Rat)
         txtProfile.Height = CInt(300 * Rat)
 
-        lblBinWarn.Font = New Font("Tahoma", FntWdth) : lblBinWarn.Top = 312
+        lblBinWarn.Font = fntScaled : lblBinWarn.Top = 312
 
-        lblTime_1.Font = New Font("Tahoma", FntWdth) : lblTime_1.Left = 520 * Rat : lblTime_1.Top = 15 * Rat
-        txtTime.Font = New Font("Tahoma", FntWdth) : txtTime.Left = 520 * Rat : txtTime.Width = 100 * Rat : txtTime.Top = 37 * Rat
-        cmdClrProf.Font = New Font("Tahoma", FntWdth) : cmdClrProf.Width = 100 * Rat : cmdClrProf.Height = 54 * Rat : cmdClrProf.Left = 520 * Rat : cmdClrProf.Top = 70 * Rat
+        lblTime_1.Font = fntScaled : lblTime_1.Left = 520 * Rat : lblTime_1.Top = 15 * Rat
+        txtTime.Font = fntScaled : txtTime.Left = 520 * Rat : txtTime.Width = 100 * Rat : txtTime.Top = 37 * Rat
+        cmdClrProf.Font = fntScaled : cmdClrProf.Width = 100 * Rat : cmdClrProf.Height = 54 * Rat : cmdClrProf.Left = 520 * Rat : cmdClrProf.Top = 70 * Rat
 
-        Label2.Font = New Font("Tahoma", FntWdth) : Label2.Left = 520 * Rat : Label2.Top = 134 * Rat
-        txtMax.Font = New Font("Tahoma", FntWdth) : txtMax.Left = 520 * Rat : txtMax.Top = 156 * Rat : txtMax.Width = 100 * Rat
+        Label2.Font = fntScaled : Label2.Left = 520 * Rat : Label2.Top = 134 * Rat
+        txtMax.Font = fntScaled : txtMax.Left = 520 * Rat : txtMax.Top = 156 * Rat : txtMax.Width = 100 * Rat
         Panel1.Left = 520 * Rat : Panel1.Top = 255 * Rat : Panel1.Width = 100 * Rat : Panel1.Height = 73 * Rat
 
-        Label1.Font = New Font("Tahoma", FntWdth)
-        OptDisplayMode_0.Font = New Font("Tahoma", FntWdth) : OptDisplayMode_0.Left = 4 * Rat : OptDisplayMode_0.Top = 22 * Rat
-        OptDisplayMode_1.Font = New Font("Tahoma", FntWdth) : OptDisplayMode_1.Left = 4 * Rat : OptDisplayMode_1.Top = 51 * Rat
+        Label1.Font = fntScaled
+        OptDisplayMode_0.Font = fntScaled : OptDisplayMode_0.Left = 4 * Rat : OptDisplayMode_0.Top = 22 * Rat
+        OptDisplayMode_1.Font = fntScaled : OptDisplayMode_1.Left = 4 * Rat : OptDisplayMode_1.Top = 51 * Rat
+        If fntOld IsNot Nothing Then fntOld.Dispose()
     End Sub
 End Class

@@ -8,6 +8,7 @@ Public Partial Class frmFuelTrim
     Private sldFuelTrim() As System.Windows.Forms.TrackBar
     Private lblFuelTrim() As System.Windows.Forms.Label
     Private txtFuelControl() As System.Windows.Forms.TextBox
+    Private fntScaled As System.Drawing.Font
     ''' <summary>
     ''' A form Tag of "1" means the form is closing. blnActive marks a poll in progress so
     ''' FormClosing can hold the close back.
@@ -619,6 +620,7 @@ Exit_Sub:
         Dim Rescale As Double
         Dim Scaling As Double
         Dim index As Integer
+        Dim fntOld As System.Drawing.Font
 
         ' SizeChanged can fire before New has built the control arrays; these Nothing checks skip
         ' the array work then.
@@ -637,7 +639,13 @@ Exit_Sub:
         Font_Size = CInt(12 * Multiplier)
         ' A very small window would give a zero point size, so 1 is the floor.
         If Font_Size < 1 Then Font_Size = 1
-        Me.Font = New System.Drawing.Font("Tahoma", Font_Size)
+        ' A control given a font equal to the one it has keeps the old object, so the font is
+        ' only replaced (and the old one disposed) when the size changes.
+        If fntScaled Is Nothing OrElse fntScaled.Size <> Font_Size Then
+            fntOld = fntScaled
+            fntScaled = New System.Drawing.Font("Tahoma", Font_Size)
+        End If
+        Me.Font = fntScaled
 
         ' Rescale and reposition the controls.
 
@@ -712,7 +720,7 @@ Exit_Sub:
             ' rescale the fonts
             For index = 0 To 12
                 ' The loop stops at 12 because lblFuelTrim 13 to 19 are Nothing.
-                lblFuelTrim(index).Font = New System.Drawing.Font("Tahoma", Font_Size)
+                lblFuelTrim(index).Font = fntScaled
             Next index
 
             ' Idle activity
@@ -726,7 +734,7 @@ Exit_Sub:
             For index = 0 To 1
 
                 ' adjust the fonts on the fuel trim text boxes
-                txtFuelControl(index).Font = New System.Drawing.Font("Tahoma", Font_Size)
+                txtFuelControl(index).Font = fntScaled
 
                 ' adjust the tops and lefts of the boxes
                 txtFuelControl(index).Top = CInt(22 * Multiplier)         ' restore original Top
@@ -739,14 +747,14 @@ Exit_Sub:
             Next index
 
             ' Fuel trim label for the cylinder & idle percents
-            lblFuelTrim_20.Font = New System.Drawing.Font("Tahoma", Font_Size)
+            lblFuelTrim_20.Font = fntScaled
             lblFuelTrim_20.Left = CInt(377 * Multiplier)
 
             ' Fuel trim labels & text boxes on the right side
             For index = 21 To 26
 
                 ' adjust the fonts on the fuel trim lables & text boxes
-                lblFuelTrim(index).Font = New System.Drawing.Font("Tahoma", Font_Size)
+                lblFuelTrim(index).Font = fntScaled
 
                 ' adjust the lefts of the labels
                 lblFuelTrim(index).Left = CInt(364 * Multiplier)
@@ -755,7 +763,7 @@ Exit_Sub:
                 lblFuelTrim(index).Top = CInt((25 + ((index - 21) * 33)) * Multiplier)
 
                 ' adjust the fonts on the text boxes
-                txtFuelControl(index).Font = New System.Drawing.Font("Tahoma", Font_Size)
+                txtFuelControl(index).Font = fntScaled
 
                 ' adjust the tops and lefts of the boxes
                 txtFuelControl(index).Left = CInt(422 * Multiplier)
@@ -765,13 +773,14 @@ Exit_Sub:
                 txtFuelControl(index).Width = CInt(53 * Multiplier)
 
             Next index
-            cmdGovCntl.Font = New System.Drawing.Font("Tahoma", Font_Size)
+            cmdGovCntl.Font = fntScaled
             cmdGovCntl.Width = CInt(86 * Multiplier)
             cmdGovCntl.Height = CInt(34 * Multiplier)
             cmdGovCntl.Left = CInt(375 * Multiplier)
             cmdGovCntl.Top = CInt(289 * Multiplier)
 
         End If
+        If fntOld IsNot Nothing Then fntOld.Dispose()
 
 
     End Sub

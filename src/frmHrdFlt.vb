@@ -8,6 +8,9 @@ Public Class frmHrdFlt
     Dim intArrayCount As Integer
     Dim blnActive As Boolean
     Dim bytRxData() As Byte
+    Private fntScaled As System.Drawing.Font
+    Private fntScaledBold As System.Drawing.Font
+    Private fntScaledSmall As System.Drawing.Font
     ''' <summary>
     ''' Holds eleven snapshot fields for each fault slot, indexed by the same slot as varStorFaults.
     ''' </summary>
@@ -392,6 +395,9 @@ Private Sub frmHrdFlt_SizeChanged(ByVal sender As Object, ByVal e As System.Even
     Dim dblFormScaleY As Double
     Dim dblFormScaleX As Double
     Dim dblFormScale As Double
+    Dim fntOld As System.Drawing.Font = Nothing
+    Dim fntOldBold As System.Drawing.Font = Nothing
+    Dim fntOldSmall As System.Drawing.Font = Nothing
 
     ' The scale is the smaller of the two ratios, so the layout keeps its proportions and fits in
     ' both directions. A size of 1041 x 801 gives 1.5, with fonts of 18 and 16.
@@ -409,35 +415,49 @@ Private Sub frmHrdFlt_SizeChanged(ByVal sender As Object, ByVal e As System.Even
     If intFontSize < 1 Then intFontSize = 1 ' don't let the font size go <1
     intFontSizeSmall = intFontSize - 2
     If intFontSizeSmall < 1 Then intFontSizeSmall = 1 ' don't let the font size go <1
+    ' A control given a font equal to the one it holds keeps the old object, so new fonts are
+    ' made only when the size changes; otherwise a font still in use would be disposed.
+    If fntScaled Is Nothing OrElse fntScaled.Size <> intFontSize Then
+        fntOld = fntScaled
+        fntScaled = New Font("Tahoma", intFontSize)
+    End If
+    If fntScaledBold Is Nothing OrElse fntScaledBold.Size <> intFontSize Then
+        fntOldBold = fntScaledBold
+        fntScaledBold = New Font("Tahoma", intFontSize, FontStyle.Bold)
+    End If
+    If fntScaledSmall Is Nothing OrElse fntScaledSmall.Size <> intFontSizeSmall Then
+        fntOldSmall = fntScaledSmall
+        fntScaledSmall = New Font("Tahoma", intFontSizeSmall)
+    End If
     ' Resize all controls dependant on it 
-    Me.Font = New Font("Tahoma", intFontSize) ' Set font for the form.
+    Me.Font = fntScaled ' Set font for the form.
     ' Make sure that child controls also have a resonable font size
     'toolbar controls
-    Me.Button1.Font = New Font("Tahoma", intFontSize, Button1.Font.Style)
+    Me.Button1.Font = If(Button1.Font.Style = FontStyle.Bold, fntScaledBold, fntScaled)
     Me.Button1.Left = dblFormScale * 45
     Me.Button1.Top = dblFormScale * 3
     Me.Button1.Width = dblFormScale * 106
     Me.Button1.Height = dblFormScale * 50
 
-    Me.Button2.Font = New Font("Tahoma", intFontSize, Button2.Font.Style)
+    Me.Button2.Font = If(Button2.Font.Style = FontStyle.Bold, fntScaledBold, fntScaled)
     Me.Button2.Left = dblFormScale * 157
     Me.Button2.Top = dblFormScale * 3
     Me.Button2.Width = dblFormScale * 106
     Me.Button2.Height = dblFormScale * 50
 
-    Me.Button3.Font = New Font("Tahoma", intFontSize, Button3.Font.Style)
+    Me.Button3.Font = If(Button3.Font.Style = FontStyle.Bold, fntScaledBold, fntScaled)
     Me.Button3.Left = dblFormScale * 269
     Me.Button3.Top = dblFormScale * 3
     Me.Button3.Width = dblFormScale * 106
     Me.Button3.Height = dblFormScale * 50
 
-    Me.btnClearFaults.Font = New Font("Tahoma", intFontSize, Button3.Font.Style)
+    Me.btnClearFaults.Font = If(Button3.Font.Style = FontStyle.Bold, fntScaledBold, fntScaled)
     Me.btnClearFaults.Left = dblFormScale * 381
     Me.btnClearFaults.Top = dblFormScale * 3
     Me.btnClearFaults.Width = dblFormScale * 140
     Me.btnClearFaults.Height = dblFormScale * 50
 
-    Me.Button5.Font = New Font("Tahoma", intFontSize)
+    Me.Button5.Font = fntScaled
     Me.Button5.Left = dblFormScale * 527
     Me.Button5.Top = dblFormScale * 3
     Me.Button5.Width = dblFormScale * 106
@@ -460,100 +480,100 @@ Private Sub frmHrdFlt_SizeChanged(ByVal sender As Object, ByVal e As System.Even
     HistoricFaultPanel.Left = 0
     HistoricFaultPanel.Top = dblFormScale * 55
 
-    txtHardFaultHeader.Font = New Font("Tahoma", intFontSize) ' Set font for the form.
+    txtHardFaultHeader.Font = fntScaled ' Set font for the form.
     txtHardFaultHeader.Left = dblFormScale * 152
 
-    Label2.Font = New Font("Tahoma", intFontSize, FontStyle.Bold)
-    Label1.Font = New Font("Tahoma", intFontSizeSmall)
+    Label2.Font = fntScaledBold
+    Label1.Font = fntScaledSmall
     Label1.Left = dblFormScale * 3
     Label1.Top = dblFormScale * 28
-    lbHardFaults.Font = New Font("Tahoma", intFontSize)
+    lbHardFaults.Font = fntScaled
     lbHardFaults.Left = dblFormScale * 3
     lbHardFaults.Top = dblFormScale * 86
     lbHardFaults.Width = dblFormScale * 669
     lbHardFaults.Height = dblFormScale * 118
-    Label3.Font = New Font("Tahoma", intFontSize, FontStyle.Bold)
+    Label3.Font = fntScaledBold
     Label3.Left = dblFormScale * 3
     Label3.Top = dblFormScale * 207
-    Label4.Font = New Font("Tahoma", intFontSize)
+    Label4.Font = fntScaled
     Label4.Left = dblFormScale * 3
     Label4.Top = dblFormScale * 226
-    HrdFaultCodeVal.Font = New Font("Tahoma", intFontSizeSmall)
+    HrdFaultCodeVal.Font = fntScaledSmall
     HrdFaultCodeVal.Left = dblFormScale * 135
     HrdFaultCodeVal.Top = dblFormScale * 226
 
-    HrdFaultDisp.Font = New Font("Tahoma", intFontSizeSmall)
+    HrdFaultDisp.Font = fntScaledSmall
     HrdFaultDisp.Left = dblFormScale * 135
     HrdFaultDisp.Top = dblFormScale * 248
-    HrdFaultTime.Font = New Font("Tahoma", intFontSizeSmall)
+    HrdFaultTime.Font = fntScaledSmall
     HrdFaultTime.Left = dblFormScale * 135
     HrdFaultTime.Top = dblFormScale * 267
 
-    ActiveInformationValue.Font = New Font("Tahoma", intFontSizeSmall)
+    ActiveInformationValue.Font = fntScaledSmall
     ActiveInformationValue.Left = dblFormScale * 108
     ActiveInformationValue.Top = dblFormScale * 288
     ActiveInformationValue.Width = dblFormScale * 564
     ActiveInformationValue.Height = dblFormScale * 76
-    Label5.Font = New Font("Tahoma", intFontSizeSmall)
+    Label5.Font = fntScaledSmall
     Label5.Left = dblFormScale * 3
     Label5.Top = dblFormScale * 245
-    Label6.Font = New Font("Tahoma", intFontSizeSmall)
+    Label6.Font = fntScaledSmall
     Label6.Left = dblFormScale * 3
     Label6.Top = dblFormScale * 264
-    Label7.Font = New Font("Tahoma", intFontSizeSmall)
+    Label7.Font = fntScaledSmall
     Label7.Left = dblFormScale * 3
     Label7.Top = dblFormScale * 283
-    Label15.Font = New Font("Tahoma", intFontSize, FontStyle.Bold)
-    Label14.Font = New Font("Tahoma", intFontSizeSmall)
+    Label15.Font = fntScaledBold
+    Label14.Font = fntScaledSmall
     Label14.Left = dblFormScale * 3
     Label14.Top = dblFormScale * 19
     Label14.Width = dblFormScale * 657
     Label14.Height = dblFormScale * 64
-    lbOccurredFaults.Font = New Font("Tahoma", intFontSize)
+    lbOccurredFaults.Font = fntScaled
     lbOccurredFaults.Left = dblFormScale * 4
     lbOccurredFaults.Top = dblFormScale * 86
     lbOccurredFaults.Width = dblFormScale * 668
     lbOccurredFaults.Height = dblFormScale * 118
-    Label13.Font = New Font("Tahoma", intFontSize, FontStyle.Bold)
+    Label13.Font = fntScaledBold
     Label13.Left = dblFormScale * 3
     Label13.Top = dblFormScale * 207
-    Label12.Font = New Font("Tahoma", intFontSize)
+    Label12.Font = fntScaled
     Label12.Left = dblFormScale * 3
     Label12.Top = dblFormScale * 226
-    OccurredFaultCodeVal.Font = New Font("Tahoma", intFontSizeSmall)
+    OccurredFaultCodeVal.Font = fntScaledSmall
     OccurredFaultCodeVal.Left = dblFormScale * 145
     OccurredFaultCodeVal.Top = dblFormScale * 226
 
-    OccurredFaultDisp.Font = New Font("Tahoma", intFontSizeSmall)
+    OccurredFaultDisp.Font = fntScaledSmall
     OccurredFaultDisp.Left = dblFormScale * 145
     OccurredFaultDisp.Top = dblFormScale * 245
-    OccurredFaultTime.Font = New Font("Tahoma", intFontSizeSmall)
+    OccurredFaultTime.Font = fntScaledSmall
     OccurredFaultTime.Left = dblFormScale * 145
     OccurredFaultTime.Top = dblFormScale * 264
 
-    Label11.Font = New Font("Tahoma", intFontSize)
+    Label11.Font = fntScaled
     Label11.Left = dblFormScale * 3
     Label11.Top = dblFormScale * 245
-    Label10.Font = New Font("Tahoma", intFontSize)
+    Label10.Font = fntScaled
     Label10.Left = dblFormScale * 3
     Label10.Top = dblFormScale * 264
-    Label9.Font = New Font("Tahoma", intFontSize)
+    Label9.Font = fntScaled
     Label9.Left = dblFormScale * 3
     Label9.Top = dblFormScale * 283
 
-    OccurredInformationValue.Font = New Font("Tahoma", intFontSizeSmall)
+    OccurredInformationValue.Font = fntScaledSmall
     OccurredInformationValue.Left = dblFormScale * 108
     OccurredInformationValue.Top = dblFormScale * 288
     OccurredInformationValue.Width = dblFormScale * 548
     OccurredInformationValue.Height = dblFormScale * 31
 
-    firstInstanceOccurredValue.Font = New Font("Tahoma", intFontSizeSmall)
+    firstInstanceOccurredValue.Font = fntScaledSmall
     firstInstanceOccurredValue.Left = dblFormScale * 5
     firstInstanceOccurredValue.Top = dblFormScale * 319
-    lastInstanceOccurredValue.Font = New Font("Tahoma", intFontSizeSmall)
+    lastInstanceOccurredValue.Font = fntScaledSmall
     lastInstanceOccurredValue.Left = dblFormScale * 235
     lastInstanceOccurredValue.Top = dblFormScale * 319
-    OccurredNumberValue.Font = New Font("Tahoma", intFontSizeSmall)
+    OccurredNumberValue.Font = fntScaledSmall
     OccurredNumberValue.Left = dblFormScale * 463
     OccurredNumberValue.Top = dblFormScale * 319
 
@@ -562,33 +582,36 @@ Private Sub frmHrdFlt_SizeChanged(ByVal sender As Object, ByVal e As System.Even
     msgDataOccurred.Width = dblFormScale * 668
     msgDataOccurred.Height = dblFormScale * 91
 
-    Label26.Font = New Font("Tahoma", intFontSize)
-    Label25.Font = New Font("Tahoma", intFontSize)
+    Label26.Font = fntScaled
+    Label25.Font = fntScaled
     Label25.Left = dblFormScale * 3
     Label25.Top = dblFormScale * 19
     Label25.Width = dblFormScale * 657
     Label25.Height = dblFormScale * 64
-    lbHistoricFaults.Font = New Font("Tahoma", intFontSize)
+    lbHistoricFaults.Font = fntScaled
     lbHistoricFaults.Left = dblFormScale * 4
     lbHistoricFaults.Top = dblFormScale * 86
     lbHistoricFaults.Width = dblFormScale * 666
     lbHistoricFaults.Height = dblFormScale * 118
-    Label24.Font = New Font("Tahoma", intFontSize, FontStyle.Bold)
+    Label24.Font = fntScaledBold
     Label24.Left = dblFormScale * 3
     Label24.Top = dblFormScale * 207
-    Label23.Font = New Font("Tahoma", intFontSize)
+    Label23.Font = fntScaled
     Label23.Left = dblFormScale * 3
     Label23.Top = dblFormScale * 226
-    HistoricalFaultCodeVal.Font = New Font("Tahoma", intFontSize)
+    HistoricalFaultCodeVal.Font = fntScaled
     HistoricalFaultCodeVal.Left = dblFormScale * 145
     HistoricalFaultCodeVal.Top = dblFormScale * 226
 
-    lastInstanceHistoric.Font = New Font("Tahoma", intFontSizeSmall)
+    lastInstanceHistoric.Font = fntScaledSmall
     lastInstanceHistoric.Left = dblFormScale * 4
     lastInstanceHistoric.Top = dblFormScale * 248
-    HistoricNumberValue.Font = New Font("Tahoma", intFontSizeSmall)
+    HistoricNumberValue.Font = fntScaledSmall
     HistoricNumberValue.Left = dblFormScale * 232
     HistoricNumberValue.Top = dblFormScale * 248
+    If fntOld IsNot Nothing Then fntOld.Dispose()
+    If fntOldBold IsNot Nothing Then fntOldBold.Dispose()
+    If fntOldSmall IsNot Nothing Then fntOldSmall.Dispose()
 
 End Sub
 

@@ -3,6 +3,8 @@ Imports System.IO
 Public Class frmLdSoft
     Public m_file As cInifile
     Public CmdBurn() As System.Windows.Forms.Button
+    Private fntScaled As System.Drawing.Font
+    Private fntInstruct As System.Drawing.Font
     ''' <summary>
     ''' Runs the operation for button Index. Every branch leaves through Stan, Errorpoint or the
     ''' Cancel exit at 555. Stan falls through into Errorpoint, and Errorpoint closes the form, so
@@ -770,12 +772,19 @@ krnlcoef_load:
         ' Integer assignment rounds, and the font is kept at 1 point or more.
         new_fontsize = 12 * new_fac
         If new_fontsize < 1 Then new_fontsize = 1
-        Me.Font = New System.Drawing.Font("Tahoma", new_fontsize)
+        ' A control given a font equal to the one it has keeps the old object, so the font is
+        ' only replaced (and the old one disposed) when the size changes.
+        Dim fntOld As System.Drawing.Font = Nothing
+        If fntScaled Is Nothing OrElse fntScaled.Size <> new_fontsize Then
+            fntOld = fntScaled
+            fntScaled = New System.Drawing.Font("Tahoma", new_fontsize)
+        End If
+        Me.Font = fntScaled
         ' CmdBurn is Nothing when New skipped its setup.
         If Not CmdBurn Is Nothing Then
             For i = 0 To UBound(CmdBurn)
                 If CmdBurn(i) IsNot Nothing Then
-                    CmdBurn(i).Font = New System.Drawing.Font("Tahoma", new_fontsize)
+                    CmdBurn(i).Font = fntScaled
                     CmdBurn(i).Width = 174 * new_fac
                     CmdBurn(i).Height = 49 * new_fac
                 End If
@@ -788,7 +797,7 @@ krnlcoef_load:
         CmdBurn_6.Top = 194 * new_fac
         CmdBurn_6.Left = 248 * new_fac
         cboEmmType.Top = 247 * new_fac
-        cboEmmType.Font = New System.Drawing.Font("Tahoma", new_fontsize)
+        cboEmmType.Font = fntScaled
 
         cboEmmType.Width = 320 * new_fac
         cboEmmType.Height = 27 * new_fac
@@ -796,9 +805,16 @@ krnlcoef_load:
         ' The instruction text is drawn one point smaller than the buttons.
         new_fontsize = new_fontsize - 1
         If new_fontsize < 1 Then new_fontsize = 1
-        rtfInstruct.Font = New System.Drawing.Font("Tahoma", new_fontsize)
+        Dim fntOldInstruct As System.Drawing.Font = Nothing
+        If fntInstruct Is Nothing OrElse fntInstruct.Size <> new_fontsize Then
+            fntOldInstruct = fntInstruct
+            fntInstruct = New System.Drawing.Font("Tahoma", new_fontsize)
+        End If
+        rtfInstruct.Font = fntInstruct
         rtfInstruct.Width = 422 * new_fac
         rtfInstruct.Height = 257 * new_fac
+        If fntOld IsNot Nothing Then fntOld.Dispose()
+        If fntOldInstruct IsNot Nothing Then fntOldInstruct.Dispose()
 
     End Sub
 

@@ -1,5 +1,7 @@
 Partial Public Class frmMonitor
     Inherits System.Windows.Forms.Form
+    Private fntScaled As System.Drawing.Font
+    Private fntScaledBold As System.Drawing.Font
 
     ''' <summary>
     ''' Builds the control arrays, hides every monitor box and label, and restores the unit choice.
@@ -155,6 +157,8 @@ Partial Public Class frmMonitor
         End If
 
         Dim newFont As Integer
+        Dim fntOld As System.Drawing.Font = Nothing
+        Dim fntOldBold As System.Drawing.Font = Nothing
         ' The font is 12 pt at design size. CInt rounds, so a factor of 0.5 gives 6 pt and 1.25
         ' gives 15 pt.
         newFont = CInt(12 * scaleFactor)
@@ -167,23 +171,34 @@ Partial Public Class frmMonitor
 
         ' This runs before the lblMon check, so it also applies when the event fires while the
         ' control arrays are still unset, such as during InitializeComponent.
-        Font = New System.Drawing.Font("Tahoma", newFont)
+        ' A control given a font equal to the one it holds keeps the old object, so new fonts are
+        ' made only when the size changes; otherwise a font still in use would be disposed.
+        If fntScaled Is Nothing OrElse fntScaled.Size <> newFont Then
+            fntOld = fntScaled
+            fntScaled = New System.Drawing.Font("Tahoma", newFont)
+        End If
+        Font = fntScaled
         ' Monitor screen labels and txtboxes
 
         ' when form is minimized the monitor screen variables are not instantiated
         ' we skip the rest of this sub
+        ' On this early exit the old font is not disposed, as controls may still hold it.
         If lblMon Is Nothing Then Exit Sub
+        If fntScaledBold Is Nothing OrElse fntScaledBold.Size <> newFont + 1 Then
+            fntOldBold = fntScaledBold
+            fntScaledBold = New System.Drawing.Font("Tahoma", newFont + 1, FontStyle.Bold)
+        End If
 
         ' The loops start at 1 because index 0 gets a bold font one point larger just below.
         For i As Integer = 1 To UBound(lblMon)
-            lblMon(i).Font = New Font("Tahoma", newFont)
+            lblMon(i).Font = fntScaled
         Next
-        lblMon(0).Font = New System.Drawing.Font("Tahoma", newFont + 1, FontStyle.Bold)
+        lblMon(0).Font = fntScaledBold
 
         For j As Integer = 1 To UBound(txtMon)
-            txtMon(j).Font = New Font("Tahoma", newFont)
+            txtMon(j).Font = fntScaled
         Next
-        txtMon(0).Font = New System.Drawing.Font("Tahoma", newFont + 1, FontStyle.Bold)
+        txtMon(0).Font = fntScaledBold
 
 
         ' scales monitor screen labels and text boxes
@@ -245,29 +260,29 @@ Partial Public Class frmMonitor
         ' Each unit label shares the Top of its row's label and a common Left of 216.
         LblMon_3_Unit.Top = scaleFactor * 136
         LblMon_3_Unit.Left = scaleFactor * 216
-        LblMon_3_Unit.Font = New Font("Tahoma", newFont)
+        LblMon_3_Unit.Font = fntScaled
         LblMon_4_Unit.Top = scaleFactor * 169
         LblMon_4_Unit.Left = scaleFactor * 216
-        LblMon_4_Unit.Font = New Font("Tahoma", newFont)
+        LblMon_4_Unit.Font = fntScaled
         LblMon_29_Unit.Top = scaleFactor * 202
         LblMon_29_Unit.Left = scaleFactor * 216
-        LblMon_29_Unit.Font = New Font("Tahoma", newFont)
+        LblMon_29_Unit.Font = fntScaled
         LblMon_46_Unit.Top = scaleFactor * 235
         LblMon_46_Unit.Left = scaleFactor * 216
-        LblMon_46_Unit.Font = New Font("Tahoma", newFont)
+        LblMon_46_Unit.Font = fntScaled
         LblMon_9_Unit.Top = scaleFactor * 267
         LblMon_9_Unit.Left = scaleFactor * 216
-        LblMon_9_Unit.Font = New Font("Tahoma", newFont)
+        LblMon_9_Unit.Font = fntScaled
 
-        Unitlbl.Font = New Font("Tahoma", newFont)
+        Unitlbl.Font = fntScaled
         Unitlbl.Top = scaleFactor * 372
         Unitlbl.Left = scaleFactor * 646
 
-        unitOpt0.Font = New Font("Tahoma", newFont)
+        unitOpt0.Font = fntScaled
         unitOpt0.Top = scaleFactor * 370
         unitOpt0.Left = scaleFactor * 703
 
-        unitOpt1.Font = New Font("Tahoma", newFont)
+        unitOpt1.Font = fntScaled
         unitOpt1.Top = scaleFactor * 370
         unitOpt1.Left = scaleFactor * 778
 
@@ -325,19 +340,19 @@ Partial Public Class frmMonitor
 
         LblMon_6_Unit.Top = scaleFactor * 71
         LblMon_6_Unit.Left = scaleFactor * 484
-        LblMon_6_Unit.Font = New Font("Tahoma", newFont)
+        LblMon_6_Unit.Font = fntScaled
         LblMon_5_Unit.Top = scaleFactor * 103
         LblMon_5_Unit.Left = scaleFactor * 484
-        LblMon_5_Unit.Font = New Font("Tahoma", newFont)
+        LblMon_5_Unit.Font = fntScaled
         LblMon_32_Unit.Top = scaleFactor * 236
         LblMon_32_Unit.Left = scaleFactor * 484
-        LblMon_32_Unit.Font = New Font("Tahoma", newFont)
+        LblMon_32_Unit.Font = fntScaled
         LblMon_63_Unit.Top = scaleFactor * 434
         LblMon_63_Unit.Left = scaleFactor * 484
-        LblMon_63_Unit.Font = New Font("Tahoma", newFont)
+        LblMon_63_Unit.Font = fntScaled
 
         ' Exit button
-        KillBTN.Font = New Font("Tahoma", newFont)
+        KillBTN.Font = fntScaled
         KillBTN.Width = CInt(95 * scaleFactor)
         KillBTN.Height = CInt(60 * scaleFactor)
         KillBTN.Left = CInt(852 * scaleFactor)
@@ -398,7 +413,7 @@ Partial Public Class frmMonitor
         Panel2.Left = CInt(952 * scaleFactor)
         Panel2.Width = CInt(272 * scaleFactor)
         Panel2.Height = CInt(452 * scaleFactor)
-        CombustionModeLbl.Font = New Font("Tahoma", newFont)
+        CombustionModeLbl.Font = fntScaled
         CombustionModeLbl.Left = scaleFactor * 7
         CombustionModeLbl.Top = scaleFactor * 17
         ' Labels step 32 design pixels from 7. Each box below sits 4 pixels right of its label,
@@ -412,9 +427,9 @@ Partial Public Class frmMonitor
         ' 0 to 5 covers the six entries of lblCombMode and txtCombMode built in the constructor.
         For i As Integer = 0 To 5
             lblCombMode(i).Top = CInt(64 * scaleFactor)
-            lblCombMode(i).Font = New Font("Tahoma", newFont)
+            lblCombMode(i).Font = fntScaled
             txtCombMode(i).Top = CInt(87 * scaleFactor)
-            txtCombMode(i).Font = New Font("Tahoma", newFont)
+            txtCombMode(i).Font = fntScaled
             txtCombMode(i).Width = CInt(20 * scaleFactor)
         Next
         txtCombMode_0.Left = scaleFactor * 11
@@ -473,6 +488,8 @@ Partial Public Class frmMonitor
         lblMon(60).Top = CInt(6 * scaleFactor)
         lblMon(60).Left = CInt(1010 * scaleFactor)
         scaleTextBox(60, 1102, 0, scaleFactor)
+        If fntOld IsNot Nothing Then fntOld.Dispose()
+        If fntOldBold IsNot Nothing Then fntOldBold.Dispose()
 
     End Sub
 

@@ -7,6 +7,7 @@ Public Class frmOBKnock
     Dim ARProgBar() As ProgressBar
     Dim txtRefLvl() As TextBox
     Dim lblCylnum() As Label
+    Private fntScaled As System.Drawing.Font
 
     Public Sub Setupform()
         Dim x As Integer
@@ -120,6 +121,7 @@ Public Class frmOBKnock
         Dim scaler As Double
         Dim sw As Double
         Dim sh As Double
+        Dim fntOld As System.Drawing.Font
         ' Base size is 725x349. The smaller ratio keeps the layout in proportion, so 1450x349
         ' gives a scaler of 1 and a font of 12.
         sw = (Me.Width / 725)
@@ -128,8 +130,14 @@ Public Class frmOBKnock
         newfontsize = CInt(12 * scaler)
         ' A font size of 0 would make the Font constructor throw.
         If newfontsize < 1 Then newfontsize = 1
-        Me.Font = New System.Drawing.Font("Tahoma", newfontsize)
-        Label1.Font = New System.Drawing.Font("Tahoma", newfontsize)
+        ' A control given a font equal to the one it has keeps the old object, so the font is
+        ' only replaced (and the old one disposed) when the size changes.
+        If fntScaled Is Nothing OrElse fntScaled.Size <> newfontsize Then
+            fntOld = fntScaled
+            fntScaled = New System.Drawing.Font("Tahoma", newfontsize)
+        End If
+        Me.Font = fntScaled
+        Label1.Font = fntScaled
         Label1.Left = CInt(scaler * 12)
         Label1.Top = CInt(scaler * 258)
         Label1.Width = CInt(scaler * 685)
@@ -141,10 +149,10 @@ Public Class frmOBKnock
             ' Even indexes (Cyl #1, #3, #5) go in the right column and odd indexes in the left.
             ' Rows are 74 units apart.
             For x = 0 To 2
-                lblCylnum(x * 2).Font = New System.Drawing.Font("Tahoma", newfontsize)
+                lblCylnum(x * 2).Font = fntScaled
                 lblCylnum(x * 2).Left = CInt(620 * scaler)
                 lblCylnum(x * 2).Top = CInt((74 * x + 12) * scaler)
-                txtRefLvl(x * 2).Font = New System.Drawing.Font("Tahoma", newfontsize)
+                txtRefLvl(x * 2).Font = fntScaled
                 txtRefLvl(x * 2).Left = CInt(514 * scaler)
                 txtRefLvl(x * 2).Top = CInt((74 * x + 41) * scaler)
                 txtRefLvl(x * 2).Width = CInt(100 * scaler)
@@ -153,11 +161,11 @@ Public Class frmOBKnock
                 ARProgBar(x * 2).Width = CInt(100 * scaler)
                 ARProgBar(x * 2).Height = CInt(23 * scaler)
 
-                lblCylnum(x * 2 + 1).Font = New System.Drawing.Font("Tahoma", newfontsize)
+                lblCylnum(x * 2 + 1).Font = fntScaled
                 lblCylnum(x * 2 + 1).Left = CInt(28 * scaler)
                 lblCylnum(x * 2 + 1).Top = CInt((74 * x + 49) * scaler)
 
-                txtRefLvl(x * 2 + 1).Font = New System.Drawing.Font("Tahoma", newfontsize)
+                txtRefLvl(x * 2 + 1).Font = fntScaled
                 txtRefLvl(x * 2 + 1).Left = CInt(91 * scaler)
                 txtRefLvl(x * 2 + 1).Top = CInt((74 * x + 77) * scaler)
                 txtRefLvl(x * 2 + 1).Width = CInt(100 * scaler)
@@ -168,5 +176,6 @@ Public Class frmOBKnock
 
             Next x
         End If
+        If fntOld IsNot Nothing Then fntOld.Dispose()
     End Sub
 End Class

@@ -21,6 +21,7 @@ Partial Public Class frmShift_Throt
     Dim bytPoll_Loops As Byte
     Dim laststring As String
     Dim ttpShtPos As ToolTip
+    Private fntScaled As System.Drawing.Font
 
     ''' <summary>
     ''' Upload id that CalPoll reads for calibration progress.
@@ -724,6 +725,7 @@ There:
         Dim sngHorRatio As Double
         Dim sngVertRatio As Double
         Dim sngZoomRatio As Double
+        Dim fntOld As System.Drawing.Font = Nothing
 
         ' Zoom is the smaller of the two ratios against the 1072 x 502 outer size, so the layout
         ' fits both ways. For example, 804 x 502 gives 0.75 and a 9 point font.
@@ -739,55 +741,61 @@ There:
         ' from getting zero.
         lngFontSize = 12 * sngZoomRatio          'original font size = 12
         If lngFontSize < 1 Then lngFontSize = 1
-        Me.Font = New Font("Tahoma", lngFontSize)
+        ' A control given a font equal to the one it holds keeps the old object, so a new font is
+        ' made only when the size changes; otherwise a font still in use would be disposed.
+        If fntScaled Is Nothing OrElse fntScaled.Size <> lngFontSize Then
+            fntOld = fntScaled
+            fntScaled = New Font("Tahoma", lngFontSize)
+        End If
+        Me.Font = fntScaled
         fraShift.Width = 312 * sngZoomRatio      'original width
         fraShift.Height = 422 * sngZoomRatio     'original height
-        Label1.Font = New Font("Tahoma", lngFontSize)
+        Label1.Font = fntScaled
         Label1.Left = 10 * sngZoomRatio
         Label1.Top = 13 * sngZoomRatio
-        txtReqShtPos.Font = New Font("Tahoma", lngFontSize)
+        txtReqShtPos.Font = fntScaled
         txtReqShtPos.Left = 200 * sngZoomRatio
         txtReqShtPos.Top = 10 * sngZoomRatio
         txtReqShtPos.Width = 100 * sngZoomRatio
-        Label2.Font = New Font("Tahoma", lngFontSize)
+        Label2.Font = fntScaled
         Label2.Left = 10 * sngZoomRatio
         Label2.Top = 46 * sngZoomRatio
-        txtShtAD.Font = New Font("Tahoma", lngFontSize)
+        txtShtAD.Font = fntScaled
         txtShtAD.Left = 200 * sngZoomRatio
         txtShtAD.Top = 43 * sngZoomRatio
         txtShtAD.Width = 100 * sngZoomRatio
-        Label3.Font = New Font("Tahoma", lngFontSize)
+        Label3.Font = fntScaled
         Label3.Left = 10 * sngZoomRatio
         Label3.Top = 79 * sngZoomRatio
-        txtShtPos.Font = New Font("Tahoma", lngFontSize)
+        txtShtPos.Font = fntScaled
         txtShtPos.Left = 200 * sngZoomRatio
         txtShtPos.Top = 76 * sngZoomRatio
         txtShtPos.Width = 100 * sngZoomRatio
-        Label4.Font = New Font("Tahoma", lngFontSize)
+        Label4.Font = fntScaled
         Label4.Left = 10 * sngZoomRatio
         Label4.Top = 112 * sngZoomRatio
-        txtDutyCycle.Font = New Font("Tahoma", lngFontSize)
+        txtDutyCycle.Font = fntScaled
         txtDutyCycle.Left = 200 * sngZoomRatio
         txtDutyCycle.Top = 109 * sngZoomRatio
         txtDutyCycle.Width = 100 * sngZoomRatio
-        Label5.Font = New Font("Tahoma", lngFontSize)
+        Label5.Font = fntScaled
         Label5.Left = 10 * sngZoomRatio
         Label5.Top = 145 * sngZoomRatio
-        txtShtCntlStat.Font = New Font("Tahoma", lngFontSize)
+        txtShtCntlStat.Font = fntScaled
         txtShtCntlStat.Left = 200 * sngZoomRatio
         txtShtCntlStat.Top = 142 * sngZoomRatio
         txtShtCntlStat.Width = 100 * sngZoomRatio
-        Label6.Font = New Font("Tahoma", lngFontSize)
+        Label6.Font = fntScaled
         Label6.Left = 10 * sngZoomRatio
         Label6.Top = 172 * sngZoomRatio
-        txtFwdLimit.Font = New Font("Tahoma", lngFontSize)
+        txtFwdLimit.Font = fntScaled
         txtFwdLimit.Left = 14 * sngZoomRatio
         txtFwdLimit.Top = 194 * sngZoomRatio
         txtFwdLimit.Width = 100 * sngZoomRatio
-        Label7.Font = New Font("Tahoma", lngFontSize)
+        Label7.Font = fntScaled
         Label7.Left = 196 * sngZoomRatio
         Label7.Top = 172 * sngZoomRatio
-        txtRevLimit.Font = New Font("Tahoma", lngFontSize)
+        txtRevLimit.Font = fntScaled
         txtRevLimit.Left = 200 * sngZoomRatio
         txtRevLimit.Top = 194 * sngZoomRatio
         txtRevLimit.Width = 100 * sngZoomRatio
@@ -795,67 +803,67 @@ There:
         Panel2.Height = 129 * sngZoomRatio
         Panel2.Left = 23 * sngZoomRatio
         Panel2.Top = 227 * sngZoomRatio
-        Label24.Font = New Font("Tahoma", lngFontSize)
+        Label24.Font = fntScaled
         Label24.Left = 40 * sngZoomRatio
-        Label9.Font = New Font("Tahoma", lngFontSize)
+        Label9.Font = fntScaled
         Label9.Left = 18 * sngZoomRatio
         Label9.Top = 24 * sngZoomRatio
-        txtAtransition.Font = New Font("Tahoma", lngFontSize)
+        txtAtransition.Font = fntScaled
         txtAtransition.Left = 22 * sngZoomRatio
         txtAtransition.Top = 46 * sngZoomRatio
         txtAtransition.Width = 60 * sngZoomRatio
-        Label8.Font = New Font("Tahoma", lngFontSize)
+        Label8.Font = fntScaled
         Label8.Left = 120 * sngZoomRatio
         Label8.Top = 24 * sngZoomRatio
-        txtCtransition.Font = New Font("Tahoma", lngFontSize)
+        txtCtransition.Font = fntScaled
         txtCtransition.Left = 124 * sngZoomRatio
         txtCtransition.Top = 46 * sngZoomRatio
         txtCtransition.Width = 60 * sngZoomRatio
-        Label11.Font = New Font("Tahoma", lngFontSize)
+        Label11.Font = fntScaled
         Label11.Left = 18 * sngZoomRatio
         Label11.Top = 76 * sngZoomRatio
-        txtBtransition.Font = New Font("Tahoma", lngFontSize)
+        txtBtransition.Font = fntScaled
         txtBtransition.Left = 22 * sngZoomRatio
         txtBtransition.Top = 98 * sngZoomRatio
         txtBtransition.Width = 60 * sngZoomRatio
-        Label10.Font = New Font("Tahoma", lngFontSize)
+        Label10.Font = fntScaled
         Label10.Left = 120 * sngZoomRatio
         Label10.Top = 76 * sngZoomRatio
-        txtDtransition.Font = New Font("Tahoma", lngFontSize)
+        txtDtransition.Font = fntScaled
         txtDtransition.Left = 124 * sngZoomRatio
         txtDtransition.Top = 98 * sngZoomRatio
         txtDtransition.Width = 60 * sngZoomRatio
-        lblFeedback.Font = New Font("Tahoma", lngFontSize)
+        lblFeedback.Font = fntScaled
         lblFeedback.Left = 19 * sngZoomRatio
         lblFeedback.Top = 359 * sngZoomRatio
         lblFeedback.Width = 247 * sngZoomRatio
         lblFeedback.Height = 24 * sngZoomRatio
-        Label12.Font = New Font("Tahoma", lngFontSize)
+        Label12.Font = fntScaled
         Label12.Left = 19 * sngZoomRatio
         Label12.Top = 389 * sngZoomRatio
-        txtNfaultCount.Font = New Font("Tahoma", lngFontSize)
+        txtNfaultCount.Font = fntScaled
         txtNfaultCount.Left = 176 * sngZoomRatio
         txtNfaultCount.Top = 386 * sngZoomRatio
         txtNfaultCount.Width = 100 * sngZoomRatio
-        cmdCalibrate.Font = New Font("Tahoma", lngFontSize)
+        cmdCalibrate.Font = fntScaled
         cmdCalibrate.Left = 399 * sngZoomRatio
         cmdCalibrate.Top = 240 * sngZoomRatio
         cmdCalibrate.Width = 238 * sngZoomRatio
         cmdCalibrate.Height = 34 * sngZoomRatio
-        cmdClear_Faults.Font = New Font("Tahoma", lngFontSize)
+        cmdClear_Faults.Font = fntScaled
         cmdClear_Faults.Left = 399 * sngZoomRatio
         cmdClear_Faults.Top = 427 * sngZoomRatio
         cmdClear_Faults.Width = 238 * sngZoomRatio
         cmdClear_Faults.Height = 34 * sngZoomRatio
-        Label25.Font = New Font("Tahoma", lngFontSize)
+        Label25.Font = fntScaled
         Label25.Left = sngZoomRatio * 6
         Label25.Top = sngZoomRatio * 435
-        Label26.Font = New Font("Tahoma", lngFontSize)
+        Label26.Font = fntScaled
         Label26.Left = sngZoomRatio * 318
         Label26.Top = sngZoomRatio * 277
         Label26.Width = sngZoomRatio * 404          'original width
         Label26.Height = sngZoomRatio * 145         'original height
-        cmdSetRotation.Font = New Font("Tahoma", lngFontSize)
+        cmdSetRotation.Font = fntScaled
         cmdSetRotation.Left = 163 * sngZoomRatio
         cmdSetRotation.Top = 428 * sngZoomRatio
         cmdSetRotation.Width = 118 * sngZoomRatio
@@ -863,38 +871,38 @@ There:
         fraThrot.Left = 318 * sngZoomRatio
         fraThrot.Width = 404 * sngZoomRatio      'original width
         fraThrot.Height = 234 * sngZoomRatio     'original height
-        Label13.Font = New Font("Tahoma", lngFontSize)
+        Label13.Font = fntScaled
         Label13.Left = 7 * sngZoomRatio
         Label13.Top = 9 * sngZoomRatio
-        txtReqThrotPos.Font = New Font("Tahoma", lngFontSize)
+        txtReqThrotPos.Font = fntScaled
         txtReqThrotPos.Left = 188 * sngZoomRatio
         txtReqThrotPos.Top = 6 * sngZoomRatio
         txtReqThrotPos.Width = 50 * sngZoomRatio
-        Label16.Font = New Font("Tahoma", lngFontSize)
+        Label16.Font = fntScaled
         Label16.Left = 7 * sngZoomRatio
         Label16.Top = 42 * sngZoomRatio
-        txtSetpoint.Font = New Font("Tahoma", lngFontSize)
+        txtSetpoint.Font = fntScaled
         txtSetpoint.Left = 188 * sngZoomRatio
         txtSetpoint.Top = 39 * sngZoomRatio
         txtSetpoint.Width = 50 * sngZoomRatio
-        Label18.Font = New Font("Tahoma", lngFontSize)
+        Label18.Font = fntScaled
         Label18.Left = 7 * sngZoomRatio
         Label18.Top = 76 * sngZoomRatio
-        txtThrPos.Font = New Font("Tahoma", lngFontSize)
+        txtThrPos.Font = fntScaled
         txtThrPos.Left = 188 * sngZoomRatio
         txtThrPos.Top = 73 * sngZoomRatio
         txtThrPos.Width = 50 * sngZoomRatio
-        Label15.Font = New Font("Tahoma", lngFontSize)
+        Label15.Font = fntScaled
         Label15.Left = 244 * sngZoomRatio
         Label15.Top = 9 * sngZoomRatio
-        txtEngLoad.Font = New Font("Tahoma", lngFontSize)
+        txtEngLoad.Font = fntScaled
         txtEngLoad.Left = 346 * sngZoomRatio
         txtEngLoad.Top = 5 * sngZoomRatio
         txtEngLoad.Width = 50 * sngZoomRatio
-        Label17.Font = New Font("Tahoma", lngFontSize)
+        Label17.Font = fntScaled
         Label17.Left = 244 * sngZoomRatio
         Label17.Top = 42 * sngZoomRatio
-        txtDriveCurrent.Font = New Font("Tahoma", lngFontSize)
+        txtDriveCurrent.Font = fntScaled
         txtDriveCurrent.Left = 346 * sngZoomRatio
         txtDriveCurrent.Top = 39 * sngZoomRatio
         txtDriveCurrent.Width = 50 * sngZoomRatio
@@ -902,47 +910,48 @@ There:
         Panel1.Height = 122 * sngZoomRatio
         Panel1.Left = 56 * sngZoomRatio
         Panel1.Top = 106 * sngZoomRatio
-        Label23.Font = New Font("Tahoma", lngFontSize)
+        Label23.Font = fntScaled
         Label23.Left = 40 * sngZoomRatio
-        Label20.Font = New Font("Tahoma", lngFontSize)
+        Label20.Font = fntScaled
         Label20.Left = 3 * sngZoomRatio
         Label20.Top = 27 * sngZoomRatio
-        txtETCaRef.Font = New Font("Tahoma", lngFontSize)
+        txtETCaRef.Font = fntScaled
         txtETCaRef.Left = 94 * sngZoomRatio
         txtETCaRef.Top = 24 * sngZoomRatio
         txtETCaRef.Width = 50 * sngZoomRatio
-        Label22.Font = New Font("Tahoma", lngFontSize)
+        Label22.Font = fntScaled
         Label22.Left = 3 * sngZoomRatio
         Label22.Top = 60 * sngZoomRatio
-        txtETCbRef.Font = New Font("Tahoma", lngFontSize)
+        txtETCbRef.Font = fntScaled
         txtETCbRef.Left = 94 * sngZoomRatio
         txtETCbRef.Top = 57 * sngZoomRatio
         txtETCbRef.Width = 50 * sngZoomRatio
-        Label14.Font = New Font("Tahoma", lngFontSize)
+        Label14.Font = fntScaled
         Label14.Left = 3 * sngZoomRatio
         Label14.Top = 94 * sngZoomRatio
-        txtChecked.Font = New Font("Tahoma", lngFontSize)
+        txtChecked.Font = fntScaled
         txtChecked.Left = 94 * sngZoomRatio
         txtChecked.Top = 90 * sngZoomRatio
         txtChecked.Width = 50 * sngZoomRatio
-        Label19.Font = New Font("Tahoma", lngFontSize)
+        Label19.Font = fntScaled
         Label19.Left = 163 * sngZoomRatio
         Label19.Top = 27 * sngZoomRatio
-        txtETCAVal.Font = New Font("Tahoma", lngFontSize)
+        txtETCAVal.Font = fntScaled
         txtETCAVal.Left = 217 * sngZoomRatio
         txtETCAVal.Top = 24 * sngZoomRatio
         txtETCAVal.Width = 50 * sngZoomRatio
-        Label21.Font = New Font("Tahoma", lngFontSize)
+        Label21.Font = fntScaled
         Label21.Left = 163 * sngZoomRatio
         Label21.Top = 60 * sngZoomRatio
-        txtETCBVal.Font = New Font("Tahoma", lngFontSize)
+        txtETCBVal.Font = fntScaled
         txtETCBVal.Left = 217 * sngZoomRatio
         txtETCBVal.Top = 57 * sngZoomRatio
         txtETCBVal.Width = 50 * sngZoomRatio
-        flxFaults.Font = New Font("Tahoma", lngFontSize)
+        flxFaults.Font = fntScaled
         flxFaults.Left = 728 * sngZoomRatio
         flxFaults.Width = 323 * sngZoomRatio
         flxFaults.Height = 461 * sngZoomRatio
+        If fntOld IsNot Nothing Then fntOld.Dispose()
 
     End Sub
 

@@ -13,6 +13,7 @@ Public Class frmStorFlt2
     Dim bytRxData() As Byte
     Dim bytFaults() As Byte
     Dim intCurCycle As Integer
+    Dim fntScaled As System.Drawing.Font
     ''' <summary>
     ''' A poll counter used to space out refreshes.
     ''' </summary>
@@ -744,30 +745,38 @@ Public Class frmStorFlt2
         Dim TheSize As Integer = CInt(12 * FontScale)
         ' Keeps the font size at least 1 when the form is shrunk far.
         If TheSize < 1 Then TheSize = 1
-        Me.Font = New Font("Tahoma", CSng(TheSize))
+        ' A control given a font equal to the one it has keeps the old object, so the font is
+        ' only replaced (and the old one disposed) when the size changes.
+        Dim fntOld As Font = Nothing
+        If fntScaled Is Nothing OrElse fntScaled.Size <> TheSize Then
+            fntOld = fntScaled
+            fntScaled = New Font("Tahoma", CSng(TheSize))
+        End If
+        Me.Font = fntScaled
 
-        imgcboFaults.Font = New Font("Tahoma", CSng(TheSize))
+        imgcboFaults.Font = fntScaled
         imgcboFaults.Width = CInt(FontScale * 413)
 
-        msgFaults.Font = New Font("Tahoma", CSng(TheSize))
+        msgFaults.Font = fntScaled
         msgFaults.Width = CInt(492 * FontScale)
         msgFaults.Height = CInt(88 * FontScale)
         msgFaults.Top = CInt(33 * FontScale)
 
-        msgData.Font = New Font("Tahoma", CSng(TheSize))
+        msgData.Font = fntScaled
         msgData.Width = CInt(857 * FontScale)
         msgData.Height = CInt(88 * FontScale)
         msgData.Top = CInt(127 * FontScale)
 
-        cmdClrStored.Font = New Font("Tahoma", CSng(TheSize))
+        cmdClrStored.Font = fntScaled
         cmdClrStored.Width = CInt(129 * FontScale)
         cmdClrStored.Height = CInt(57 * FontScale)
         cmdClrStored.Left = CInt(633 * FontScale)
         cmdClrStored.Top = CInt(12 * FontScale)
 
-        chkHidden.Font = New Font("Tahoma", CSng(TheSize))
+        chkHidden.Font = fntScaled
         chkHidden.Left = CInt(504 * FontScale)
         chkHidden.Top = CInt(80 * FontScale)
+        If fntOld IsNot Nothing Then fntOld.Dispose()
 
     End Sub
 

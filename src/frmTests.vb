@@ -19,6 +19,8 @@ Public Class frmTests
     Dim txtTest() As TextBox
     Dim fraTest() As Panel
     Dim cmdTest_Ind() As Button
+    Private fntScaled As System.Drawing.Font
+    Private fntScaledSmall As System.Drawing.Font
 
     ''' <summary>
     ''' One polling pass. It runs pending button actions, refreshes the readouts, switches the
@@ -686,6 +688,8 @@ Public Class frmTests
         Dim smallerFontSize As Integer
         Dim mfactor As Double
         Dim i As Integer
+        Dim fntOld As System.Drawing.Font = Nothing
+        Dim fntOldSmall As System.Drawing.Font = Nothing
         scalex = Me.Width / 681
         ScaleY = Me.Height / 646
         If scalex < ScaleY Then mfactor = scalex Else mfactor = ScaleY
@@ -695,10 +699,20 @@ Public Class frmTests
         If bodyFontSize < 1 Then bodyFontSize = 1
         smallerFontSize = bodyFontSize - 4
         If smallerFontSize < 1 Then smallerFontSize = 1
-        Me.Font = New System.Drawing.Font("Tahoma", bodyFontSize)
-        fraTest_0_Label.Font = New System.Drawing.Font("Tahoma", bodyFontSize)
-        fraTest_1_Label.Font = New System.Drawing.Font("Tahoma", bodyFontSize)
-        Label1.Font = New System.Drawing.Font("Tahoma", smallerFontSize)
+        ' A control given a font equal to the one it holds keeps the old object, so new fonts are
+        ' made only when the size changes; otherwise a font still in use would be disposed.
+        If fntScaled Is Nothing OrElse fntScaled.Size <> bodyFontSize Then
+            fntOld = fntScaled
+            fntScaled = New System.Drawing.Font("Tahoma", bodyFontSize)
+        End If
+        If fntScaledSmall Is Nothing OrElse fntScaledSmall.Size <> smallerFontSize Then
+            fntOldSmall = fntScaledSmall
+            fntScaledSmall = New System.Drawing.Font("Tahoma", smallerFontSize)
+        End If
+        Me.Font = fntScaled
+        fraTest_0_Label.Font = fntScaled
+        fraTest_1_Label.Font = fntScaled
+        Label1.Font = fntScaledSmall
         Label1.Top = 196 * mfactor
         LineShape1.X1 = 9 * mfactor
         LineShape1.X2 = 445 * mfactor
@@ -712,27 +726,27 @@ Public Class frmTests
         LineShape3.X2 = 445 * mfactor
         LineShape3.Y1 = 190 * mfactor
         LineShape3.Y2 = 190 * mfactor
-        Label9.Font = New System.Drawing.Font("Tahoma", smallerFontSize)
+        Label9.Font = fntScaledSmall
         Label9.Top = 33 * mfactor
         Label9.Width = mfactor * 449
         Label9.Height = 66 * mfactor
-        Label10.Font = New System.Drawing.Font("Tahoma", bodyFontSize)
+        Label10.Font = fntScaled
         Label10.Top = 165 * mfactor
-        Label2.Font = New System.Drawing.Font("Tahoma", bodyFontSize)
-        Label3.Font = New System.Drawing.Font("Tahoma", bodyFontSize)
+        Label2.Font = fntScaled
+        Label3.Font = fntScaled
         Label3.Top = 19 * mfactor
-        Label4.Font = New System.Drawing.Font("Tahoma", bodyFontSize)
-        Label5.Font = New System.Drawing.Font("Tahoma", bodyFontSize)
+        Label4.Font = fntScaled
+        Label5.Font = fntScaled
         Label5.Top = 15 * mfactor
-        Label6.Font = New System.Drawing.Font("Tahoma", bodyFontSize)
-        txtTest_2.Font = New System.Drawing.Font("Tahoma", bodyFontSize)
+        Label6.Font = fntScaled
+        txtTest_2.Font = fntScaled
         txtTest_2.Left = 10 * mfactor
         txtTest_2.Top = 128 * mfactor
         txtTest_2.Width = 67 * mfactor
-        Label7.Font = New System.Drawing.Font("Tahoma", bodyFontSize)
-        Label8.Font = New System.Drawing.Font("Tahoma", bodyFontSize)
+        Label7.Font = fntScaled
+        Label8.Font = fntScaled
         Label8.Top = 19 * mfactor
-        ftrim.Font = New System.Drawing.Font("Tahoma", bodyFontSize)
+        ftrim.Font = fntScaled
         ftrim.Width = 134 * mfactor
         ftrim.Height = 52 * mfactor
         fraTest_2.Width = 261 * mfactor
@@ -750,17 +764,17 @@ Public Class frmTests
         fraTest_6.Height = 143 * mfactor
         fraTest_6.Left = 165 * mfactor
         fraTest_6.Top = 481 * mfactor
-        cmdTest_Ind_0.Font = New System.Drawing.Font("Tahoma", bodyFontSize)
+        cmdTest_Ind_0.Font = fntScaled
         cmdTest_Ind_0.Width = 95 * mfactor
         cmdTest_Ind_0.Height = 55 * mfactor
         cmdTest_Ind_0.Left = 567 * mfactor
         cmdTest_Ind_0.Top = 409 * mfactor
-        KillBTN.Font = New System.Drawing.Font("Tahoma", bodyFontSize)
+        KillBTN.Font = fntScaled
         KillBTN.Width = 95 * mfactor
         KillBTN.Height = 60 * mfactor
         KillBTN.Left = 567 * mfactor
         KillBTN.Top = 343 * mfactor
-        cmdTest_Ind_1.Font = New System.Drawing.Font("Tahoma", bodyFontSize)
+        cmdTest_Ind_1.Font = fntScaled
         cmdTest_Ind_1.Width = 95 * mfactor
         cmdTest_Ind_1.Height = 49 * mfactor
         cmdTest_Ind_1.Left = 7 * mfactor
@@ -850,7 +864,7 @@ Public Class frmTests
                 ' Panel 0 sits at the left edge and panel 1 at design x 567.
                 fraTest(i).Left = 567 * i * mfactor
                 fraTest(i).Top = 58 * mfactor
-                txtTest(i).Font = New System.Drawing.Font("Tahoma", bodyFontSize)
+                txtTest(i).Font = fntScaled
                 txtTest(i).Left = 20 * mfactor
                 txtTest(i).Width = 67 * mfactor
                 txtTest(i).Top = (22 + i * 33) * mfactor
@@ -869,7 +883,7 @@ Public Class frmTests
             Next i
             For i = 0 To UBound(cmdTest)
                 If Not cmdTest(i) Is Nothing Then
-                    cmdTest(i).Font = New System.Drawing.Font("Tahoma", bodyFontSize)
+                    cmdTest(i).Font = fntScaled
                 End If
             Next i
             For i = 12 To 15
@@ -901,6 +915,10 @@ Public Class frmTests
                 cmdTest(i).Top = (20 + (i - 37) * (55)) * mfactor
             Next i
         End If
+        ' The array controls are only skipped before New fills fraTest, when none of them has
+        ' been given one of these fonts yet, so the old fonts are no longer in use here.
+        If fntOld IsNot Nothing Then fntOld.Dispose()
+        If fntOldSmall IsNot Nothing Then fntOldSmall.Dispose()
     End Sub
 
    

@@ -21,6 +21,7 @@ Public Class frmVCLU
     Public txtB() As TextBox
     Private cmdExecute() As Button
     Private lblVCLU() As Label
+    Private fntScaled As System.Drawing.Font
     '=================================
 
     Private Sub Form_QueryUnload(ByVal Cancel As Integer, _
@@ -884,6 +885,7 @@ ErrExit:
         Dim y_Ratio As Double
         Dim SmallestRatio As Double
         Dim newFontSize As Integer
+        Dim fntOld As System.Drawing.Font
         x_Ratio = Me.Width / (533 + 16)
         y_Ratio = Me.Height / (473 + 38)
         'use the smaller of x_Ratio, y_Ratio as the smallestRatio
@@ -894,19 +896,25 @@ ErrExit:
         End If
         newFontSize = 12 * SmallestRatio
         If newFontSize < 1 Then newFontSize = 1
-        Me.Font = New Font("Tahoma", newFontSize)
+        ' A control given a font equal to the one it has keeps the old object, so the font is
+        ' only replaced (and the old one disposed) when the size changes.
+        If fntScaled Is Nothing OrElse fntScaled.Size <> newFontSize Then
+            fntOld = fntScaled
+            fntScaled = New Font("Tahoma", newFontSize)
+        End If
+        Me.Font = fntScaled
         With Me
             If Not lblVCLU Is Nothing Then
                 Dim X As Integer
                 For X = 0 To 15
-                    lblVCLU(X).Font = New Font("Tahoma", newFontSize)
+                    lblVCLU(X).Font = fntScaled
                 Next
                 For X = 0 To 11
-                    txtCubic(X).Font = New Font("Tahoma", newFontSize)
+                    txtCubic(X).Font = fntScaled
                     txtCubic(X).Left = 3 * SmallestRatio
                     txtCubic(X).Top = (22 + 33 * X) * SmallestRatio
                     txtCubic(X).Width = 66 * SmallestRatio
-                    txtCoeff1(X).Font = New Font("Tahoma", newFontSize)
+                    txtCoeff1(X).Font = fntScaled
                     txtCoeff1(X).Left = 95 * SmallestRatio
                     txtCoeff1(X).Top = (22 + 33 * X) * SmallestRatio
                     txtCoeff1(X).Width = 66 * SmallestRatio
@@ -931,21 +939,21 @@ ErrExit:
             If Not txtPW Is Nothing Then
                 Dim X As Integer
                 For X = 0 To 3
-                    txtPW(X).Font = New Font("Tahoma", newFontSize)
+                    txtPW(X).Font = fntScaled
                     txtPW(X).Left = 8 * SmallestRatio
                     txtPW(X).Top = (22 + 33 * X) * SmallestRatio
                     txtPW(X).Width = 66 * SmallestRatio
-                    txtD2(X).Font = New Font("Tahoma", newFontSize)
+                    txtD2(X).Font = fntScaled
                     txtD2(X).Left = 80 * SmallestRatio
                     txtD2(X).Top = (22 + 33 * X) * SmallestRatio
                     txtD2(X).Width = 66 * SmallestRatio
                 Next
                 For X = 0 To 2
-                    txtA(X).Font = New Font("Tahoma", newFontSize)
+                    txtA(X).Font = fntScaled
                     txtA(X).Left = 9 * SmallestRatio
                     txtA(X).Top = (22 + 52 * X) * SmallestRatio
                     txtA(X).Width = 66 * SmallestRatio
-                    txtB(X).Font = New Font("Tahoma", newFontSize)
+                    txtB(X).Font = fntScaled
                     txtB(X).Left = 81 * SmallestRatio
                     txtB(X).Top = (22 + 52 * X) * SmallestRatio
                     txtB(X).Width = 66 * SmallestRatio
@@ -960,11 +968,11 @@ ErrExit:
                 lblVCLU_8.Top = 52 * SmallestRatio
                 lblVCLU_10.Left = 105 * SmallestRatio
                 lblVCLU_10.Top = 104 * SmallestRatio
-                chk2.Font = New Font("Tahoma", newFontSize)
+                chk2.Font = fntScaled
                 chk2.Left = 181 * SmallestRatio
                 chk2.Top = 386 * SmallestRatio
                 For X = 0 To 1
-                    cmdExecute(X).Font = New Font("Tahoma", newFontSize)
+                    cmdExecute(X).Font = fntScaled
                     cmdExecute(X).Top = 415 * SmallestRatio
                     cmdExecute(X).Width = 80 * SmallestRatio
                     cmdExecute(X).Height = 40 * SmallestRatio
@@ -976,19 +984,19 @@ ErrExit:
             lblVCLU_11.Top = 33 * SmallestRatio
             lstCylSelect.Left = 357 * SmallestRatio
             lstCylSelect.Top = 55 * SmallestRatio
-            lstCylSelect.Font = New Font("Tahoma", newFontSize)
+            lstCylSelect.Font = fntScaled
             lstCylSelect.Width = 99 * SmallestRatio
             lstCylSelect.Height = 118 * SmallestRatio
             lblVCLU_15.Left = 349 * SmallestRatio
             lblVCLU_15.Top = 187 * SmallestRatio
-            txtSN.Font = New Font("Tahoma", newFontSize)
+            txtSN.Font = fntScaled
             txtSN.Width = 162 * SmallestRatio
             txtSN.Left = 352 * SmallestRatio
             txtSN.Top = 209 * SmallestRatio
-            lblValid.Font = New Font("Tahoma", newFontSize)
+            lblValid.Font = fntScaled
             lblValid.Left = 349 * SmallestRatio
             lblValid.Top = 240 * SmallestRatio
-            Check1.Font = New Font("Tahoma", newFontSize)
+            Check1.Font = fntScaled
             Check1.Left = 352 * SmallestRatio
             Check1.Top = 262 * SmallestRatio
             lblVCLU_12.Left = 348 * SmallestRatio
@@ -997,19 +1005,20 @@ ErrExit:
             lblVCLU_13.Top = 326 * SmallestRatio
             lblVCLU_14.Left = 348 * SmallestRatio
             lblVCLU_14.Top = 359 * SmallestRatio
-            txtCoeffHP.Font = New Font("Tahoma", newFontSize)
+            txtCoeffHP.Font = fntScaled
             txtCoeffHP.Left = 448 * SmallestRatio
             txtCoeffHP.Width = 66 * SmallestRatio
             txtCoeffHP.Top = 290 * SmallestRatio
-            txtCoeffDelay.Font = New Font("Tahoma", newFontSize)
+            txtCoeffDelay.Font = fntScaled
             txtCoeffDelay.Left = 448 * SmallestRatio
             txtCoeffDelay.Width = 66 * SmallestRatio
             txtCoeffDelay.Top = 323 * SmallestRatio
-            txtCoeffCyCount.Font = New Font("Tahoma", newFontSize)
+            txtCoeffCyCount.Font = fntScaled
             txtCoeffCyCount.Left = 448 * SmallestRatio
             txtCoeffCyCount.Width = 66 * SmallestRatio
             txtCoeffCyCount.Top = 356 * SmallestRatio
         End With
+        If fntOld IsNot Nothing Then fntOld.Dispose()
     End Sub
 
 End Class
