@@ -32,18 +32,19 @@ Public Class FilesTests
 
     ' Runs action while its message boxes are answered in turn, as a user does; returns their texts.
     Private Shared Function Answering(answers As DialogResult(), action As Action) As String
-        Dim seen As New List(Of String)
-        Dim answer As EventHandler = Sub(s, e)
-                                         For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.GetType.Name = "MessageBoxForm" AndAlso seen.Count < answers.Length).ToList
-                                             seen.Add(Field(Of String)(f, f.GetType, "msgbox_text"))
-                                             f.DialogResult = answers(seen.Count - 1)
-                                         Next
-                                     End Sub
-        AddHandler Application.Idle, answer
+        Dim seen As New List(Of String), taken As New HashSet(Of Form)
+        Ui.Answerer = Function(f)
+                          If taken.Contains(f) Then Return True
+                          If f.GetType.Name <> "MessageBoxForm" OrElse seen.Count >= answers.Length Then Return False
+                          taken.Add(f)
+                          seen.Add(Field(Of String)(f, f.GetType, "msgbox_text"))
+                          f.DialogResult = answers(seen.Count - 1)
+                          Return True
+                      End Function
         Try
             action()
         Finally
-            RemoveHandler Application.Idle, answer
+            Ui.Answerer = Nothing
         End Try
         Return String.Join(" // ", seen)
     End Function

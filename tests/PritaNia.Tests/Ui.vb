@@ -9,6 +9,8 @@ Public Module Ui
     Private host As Control
     Private ReadOnly started As New ManualResetEvent(False)
     Public ReadOnly Dialogs As New List(Of String)
+    ''' <summary>While set, a modal dialog goes first to this answerer, which tells whether it took it.</summary>
+    Public Answerer As Func(Of Form, Boolean)
 
     Private Sub Loop_()
         host = New Control
@@ -22,7 +24,7 @@ Public Module Ui
 
     Private Sub CloseDialogs(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-            If f.Modal Then
+            If f.Modal AndAlso Not (Answerer IsNot Nothing AndAlso Answerer(f)) Then
                 Dim text As String = f.Text
                 For Each field In f.GetType.GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                     If field.FieldType Is GetType(String) AndAlso field.Name.ToLower.Contains("text") Then text &= " | " & CStr(field.GetValue(f))
