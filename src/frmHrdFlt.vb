@@ -64,17 +64,15 @@ Public Sub Poll(Optional ByVal screen As Integer = 0)
             Dim bytCount As Integer
             Dim bitCount As Byte
             Dim intBytOnCount As Byte = 0
-            Dim intLBCount As Integer = 0
             Dim strNewList As String = ""
             Dim strShownList As String = ""
 
-            ' This first pass counts set bits and builds the text of each entry. The list is
+            ' This first pass builds the text of each set bit's entry. The list is
             ' rebuilt only when that text differs from the entries already shown.
             For bytCount = 0 To intSector - 1
                 If Not bytRxData(bytCount) = 0 Then
                     For bitCount = 0 To 7
                         If (bytRxData(bytCount) And (2 ^ bitCount)) = 2 ^ bitCount Then
-                            intLBCount += 1
                             strNewList &= Str(((bytCount * 8) + bitCount + 1)) & " - " & FaultCode(((bytCount * 8) + bitCount + 1)) & vbLf
                         End If
                     Next
@@ -84,7 +82,7 @@ Public Sub Poll(Optional ByVal screen As Integer = 0)
                 strShownList &= objItem.ToString & vbLf
             Next
 
-            If (intLBCount <> lbHardFaults.Items.Count) Or strNewList <> strShownList Then
+            If strNewList <> strShownList Then
                 ' Pumps messages only when input is waiting, so the window stays responsive
                 ' without calling DoEvents on every poll.
                 If GetInputState() <> 0 Then Application.DoEvents()
@@ -148,16 +146,7 @@ Public Sub Poll(Optional ByVal screen As Integer = 0)
             intArrayCount += 1
         End While
 
-        Dim intROFaultCount As Integer = lbOccurredFaults.Items.Count
-        Dim strNewCodes As String = ""
-        Dim strShownCodes As String = ""
-        For intSlot As Integer = 0 To intArrayCount - 1
-            strNewCodes &= varStorFaults(0, intSlot) & vbLf
-        Next
-        For Each objItem As Object In lbOccurredFaults.Items
-            strShownCodes &= objItem.ToString.Substring(0, objItem.ToString.IndexOf(" -")) & vbLf
-        Next
-        If Not (intArrayCount = intROFaultCount) Or strNewCodes <> strShownCodes Then
+        If CodesChanged(lbOccurredFaults) Then
             lbOccurredFaults.Items.Clear()
             Dim bytCount As Integer = 0
             On Error Resume Next
@@ -281,8 +270,7 @@ Public Sub Poll(Optional ByVal screen As Integer = 0)
             intArrayCount += 1
         End While
 
-        Dim intROFaultCount As Integer = lbHistoricFaults.Items.Count
-        If Not (intArrayCount = intROFaultCount) Then
+        If CodesChanged(lbHistoricFaults) Then
             lbHistoricFaults.Items.Clear()
             Dim bytCount As Integer = 0
             On Error Resume Next
@@ -367,6 +355,22 @@ End Sub
 Private Sub frmHrdFlt_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Enter
 
 End Sub
+
+''' <summary>
+''' Tells whether the codes in the first intArrayCount slots of varStorFaults differ from the codes
+''' the list shows before each " -", so a different set of the same size is shown too.
+''' </summary>
+Private Function CodesChanged(ByVal list As ListBox) As Boolean
+    Dim strNewCodes As String = ""
+    Dim strShownCodes As String = ""
+    For intSlot As Integer = 0 To intArrayCount - 1
+        strNewCodes &= varStorFaults(0, intSlot) & vbLf
+    Next
+    For Each objItem As Object In list.Items
+        strShownCodes &= objItem.ToString.Substring(0, objItem.ToString.IndexOf(" -")) & vbLf
+    Next
+    Return strNewCodes <> strShownCodes
+End Function
 
 Private Sub frmHrdFlt_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     ' Setting Tag to 1 tells Poll not to start another active read.
