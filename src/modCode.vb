@@ -130,7 +130,6 @@ Module modCode
         Public szCSDVersion As String
     End Structure
 
-    Private Declare Sub CopyMemory Lib "kernel32" Alias "RtlMoveMemory" (ByVal dest As Object, ByVal Source As Object, ByVal numbytes As Long)
 
     Private Declare Function InternetGetConnectedState Lib "wininet" (ByRef dwflags As Long, ByVal dwReserved As Long) As Long
 
@@ -554,7 +553,6 @@ Module modCode
             Case REG_SZ, REG_EXPAND_SZ
                 ' Registry string data ends in a null. Dropping one byte removes it, and
                 ' REG_MULTI_SZ drops two for its double terminator.
-                strVLValue = Space(CInt(lngDataLen - 1))
                 strVLValue = System.Text.Encoding.Default.GetString(bytVLValue, 0, CInt(lngDataLen - 1)) 'Omit trailing null character.
                 GetRegistryValue = strVLValue
             Case REG_BINARY
@@ -566,7 +564,6 @@ Module modCode
                 GetRegistryValue = bytVLValue
             Case REG_MULTI_SZ
                 'Remove obvious double null at end of value data returned.
-                strVLValue = Space(lngDataLen - 2)
                 strVLValue = System.Text.Encoding.Default.GetString(bytVLValue, 0, CInt(lngDataLen - 2))
                 GetRegistryValue = strVLValue
             Case Else
