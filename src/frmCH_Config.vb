@@ -505,12 +505,7 @@ ErrorExit:
         AdjustedFontSize = 12 * ratio
         ' Font rejects a size of zero or less, so a very small window is clamped to 1 point.
         If AdjustedFontSize < 1 Then AdjustedFontSize = 1
-        ' A control given a font equal to the one it has keeps the old object, so the font is
-        ' only replaced (and the old one disposed) when the size changes.
-        If fntScaled Is Nothing OrElse fntScaled.Size <> AdjustedFontSize Then
-            fntOld = fntScaled
-            fntScaled = New Font("Tahoma", AdjustedFontSize)
-        End If
+        fntScaled = ScaledFont(fntScaled, AdjustedFontSize, fntOld)
         Me.Font = fntScaled
         ' Panel one - Set Conifugration
         fraConfig.Width = CInt(290 * ratio)

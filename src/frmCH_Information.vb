@@ -135,13 +135,8 @@ Public Class frmCH_Information
 
         ' The floor of 1 keeps a very small window from asking for a zero-size font.
         fh = CInt(12 * scale) : If fh < 1 Then fh = 1
-        ' A control given a font equal to the one it has keeps the old object, so the font is
-        ' only replaced (and the old one disposed) when the size changes.
         Dim fntOld As System.Drawing.Font = Nothing
-        If fntScaled Is Nothing OrElse fntScaled.Size <> fh Then
-            fntOld = fntScaled
-            fntScaled = New System.Drawing.Font("Tahoma", fh)
-        End If
+        fntScaled = ScaledFont(fntScaled, fh, fntOld)
         Font = fntScaled
 
         ' The numbers below repeat the designer positions and sizes; a layout change in the

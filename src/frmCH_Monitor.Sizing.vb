@@ -62,13 +62,8 @@ Partial Public Class frmCH_Monitor
         ' rejects.
         If intSch < 1 Then intSch = 1
 
-        ' A control given a font equal to the one it has keeps the old object, so the font is
-        ' only replaced (and the old one disposed) when the size changes.
         Dim fntOld As Font = Nothing
-        If fntScaled Is Nothing OrElse fntScaled.Size <> intSch Then
-            fntOld = fntScaled
-            fntScaled = New Font("Tahoma", intSch)
-        End If
+        fntScaled = ScaledFont(fntScaled, intSch, fntOld)
         Me.Font = fntScaled
 
         fraKey.Width = 163 * dFaktor

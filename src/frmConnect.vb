@@ -1581,13 +1581,8 @@ Exception:
         ' Keeps the font size at 1 or more on very small windows.
         If new_Font < 1 Then new_Font = 1
 
-        ' A control given a font equal to the one it has keeps the old object, so the font is
-        ' only replaced (and the old one disposed) when the size changes.
         Dim fntOld As System.Drawing.Font = Nothing
-        If fntScaled Is Nothing OrElse fntScaled.Size <> new_Font Then
-            fntOld = fntScaled
-            fntScaled = New System.Drawing.Font("Tahoma", new_Font)
-        End If
+        fntScaled = ScaledFont(fntScaled, new_Font, fntOld)
         Me.Font = fntScaled
 
         lblRequest.Font = fntScaled

@@ -355,13 +355,8 @@ Exit_It:
         ' A Font needs a positive size, so very small windows clamp to 1.
         If FntWdth < 1 Then FntWdth = 1
 
-        ' A control given a font equal to the one it has keeps the old object, so the font is
-        ' only replaced (and the old one disposed) when the size changes.
         Dim fntOld As Font = Nothing
-        If fntScaled Is Nothing OrElse fntScaled.Size <> FntWdth Then
-            fntOld = fntScaled
-            fntScaled = New Font("Tahoma", FntWdth)
-        End If
+        fntScaled = ScaledFont(fntScaled, FntWdth, fntOld)
         Me.Font = fntScaled
 
         chtProfile.Width = CInt(503 * Rat)

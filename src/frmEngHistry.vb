@@ -357,13 +357,8 @@ L1:
         intFontSize = CInt(12 * dblRatio)
         ' Font sizes must be positive, so very small windows are clamped to 1.
         If intFontSize < 1 Then intFontSize = 1
-        ' A control given a font equal to the one it has keeps the old object, so the font is
-        ' only replaced (and the old one disposed) when the size changes.
         Dim fntOld As System.Drawing.Font = Nothing
-        If fntScaled Is Nothing OrElse fntScaled.Size <> intFontSize Then
-            fntOld = fntScaled
-            fntScaled = New System.Drawing.Font("Tahoma", intFontSize)
-        End If
+        fntScaled = ScaledFont(fntScaled, intFontSize, fntOld)
         Me.Font = fntScaled
 
         'specific element changes

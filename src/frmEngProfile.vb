@@ -502,12 +502,7 @@ PollDone:
         nupoint = 12 * scalefactor
         ' A font size of zero is not allowed, so very small windows keep 1 pt.
         If nupoint < 1 Then nupoint = 1
-        ' A control given a font equal to the one it has keeps the old object, so the font is
-        ' only replaced (and the old one disposed) when the size changes.
-        If fntScaled Is Nothing OrElse fntScaled.Size <> nupoint Then
-            oldFont = fntScaled
-            fntScaled = New System.Drawing.Font("Tahoma", nupoint)
-        End If
+        fntScaled = ScaledFont(fntScaled, nupoint, oldFont)
         Me.Font = fntScaled
 
         chtProf.Width = 472 * scalefactor

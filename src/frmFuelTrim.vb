@@ -639,12 +639,7 @@ Exit_Sub:
         Font_Size = CInt(12 * Multiplier)
         ' A very small window would give a zero point size, so 1 is the floor.
         If Font_Size < 1 Then Font_Size = 1
-        ' A control given a font equal to the one it has keeps the old object, so the font is
-        ' only replaced (and the old one disposed) when the size changes.
-        If fntScaled Is Nothing OrElse fntScaled.Size <> Font_Size Then
-            fntOld = fntScaled
-            fntScaled = New System.Drawing.Font("Tahoma", Font_Size)
-        End If
+        fntScaled = ScaledFont(fntScaled, Font_Size, fntOld)
         Me.Font = fntScaled
 
         ' Rescale and reposition the controls.

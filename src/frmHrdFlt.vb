@@ -419,20 +419,9 @@ Private Sub frmHrdFlt_SizeChanged(ByVal sender As Object, ByVal e As System.Even
     If intFontSize < 1 Then intFontSize = 1 ' don't let the font size go <1
     intFontSizeSmall = intFontSize - 2
     If intFontSizeSmall < 1 Then intFontSizeSmall = 1 ' don't let the font size go <1
-    ' A control given a font equal to the one it holds keeps the old object, so new fonts are
-    ' made only when the size changes; otherwise a font still in use would be disposed.
-    If fntScaled Is Nothing OrElse fntScaled.Size <> intFontSize Then
-        fntOld = fntScaled
-        fntScaled = New Font("Tahoma", intFontSize)
-    End If
-    If fntScaledBold Is Nothing OrElse fntScaledBold.Size <> intFontSize Then
-        fntOldBold = fntScaledBold
-        fntScaledBold = New Font("Tahoma", intFontSize, FontStyle.Bold)
-    End If
-    If fntScaledSmall Is Nothing OrElse fntScaledSmall.Size <> intFontSizeSmall Then
-        fntOldSmall = fntScaledSmall
-        fntScaledSmall = New Font("Tahoma", intFontSizeSmall)
-    End If
+    fntScaled = ScaledFont(fntScaled, intFontSize, fntOld)
+    fntScaledBold = ScaledFont(fntScaledBold, intFontSize, fntOldBold, FontStyle.Bold)
+    fntScaledSmall = ScaledFont(fntScaledSmall, intFontSizeSmall, fntOldSmall)
     ' Resize all controls dependant on it 
     Me.Font = fntScaled ' Set font for the form.
     ' Make sure that child controls also have a resonable font size

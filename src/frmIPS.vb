@@ -140,14 +140,10 @@ Public Class frmIPS
         newFontSize = CInt(12 * newMult) 'single = base point size of font in design
         If newFontSize < 1 Then newFontSize = 1
 
-        ' A control given a font equal to the one it has keeps the old object, so the font is only
-        ' replaced (and the old one disposed) when the size changes. Before the constructor fills
-        ' the arrays only the form uses paramFont, so the early exit below just skips the dispose.
         Dim oldFont As System.Drawing.Font = Nothing
-        If paramFont Is Nothing OrElse paramFont.Size <> newFontSize Then
-            oldFont = paramFont
-            paramFont = New System.Drawing.Font("Tahoma", newFontSize)
-        End If
+        ' Before the constructor fills the arrays only the form uses paramFont, so the early exit
+        ' below just skips the dispose.
+        paramFont = ScaledFont(paramFont, newFontSize, oldFont)
         Me.Font = paramFont ' Set the global font for new created controls
 
         txtParam_0.Left = CInt(4 * newMult)

@@ -772,13 +772,8 @@ krnlcoef_load:
         ' Integer assignment rounds, and the font is kept at 1 point or more.
         new_fontsize = 12 * new_fac
         If new_fontsize < 1 Then new_fontsize = 1
-        ' A control given a font equal to the one it has keeps the old object, so the font is
-        ' only replaced (and the old one disposed) when the size changes.
         Dim fntOld As System.Drawing.Font = Nothing
-        If fntScaled Is Nothing OrElse fntScaled.Size <> new_fontsize Then
-            fntOld = fntScaled
-            fntScaled = New System.Drawing.Font("Tahoma", new_fontsize)
-        End If
+        fntScaled = ScaledFont(fntScaled, new_fontsize, fntOld)
         Me.Font = fntScaled
         ' CmdBurn is Nothing when New skipped its setup.
         If Not CmdBurn Is Nothing Then
@@ -806,10 +801,7 @@ krnlcoef_load:
         new_fontsize = new_fontsize - 1
         If new_fontsize < 1 Then new_fontsize = 1
         Dim fntOldInstruct As System.Drawing.Font = Nothing
-        If fntInstruct Is Nothing OrElse fntInstruct.Size <> new_fontsize Then
-            fntOldInstruct = fntInstruct
-            fntInstruct = New System.Drawing.Font("Tahoma", new_fontsize)
-        End If
+        fntInstruct = ScaledFont(fntInstruct, new_fontsize, fntOldInstruct)
         rtfInstruct.Font = fntInstruct
         rtfInstruct.Width = 422 * new_fac
         rtfInstruct.Height = 257 * new_fac

@@ -171,12 +171,7 @@ Partial Public Class frmMonitor
 
         ' This runs before the lblMon check, so it also applies when the event fires while the
         ' control arrays are still unset, such as during InitializeComponent.
-        ' A control given a font equal to the one it holds keeps the old object, so new fonts are
-        ' made only when the size changes; otherwise a font still in use would be disposed.
-        If fntScaled Is Nothing OrElse fntScaled.Size <> newFont Then
-            fntOld = fntScaled
-            fntScaled = New System.Drawing.Font("Tahoma", newFont)
-        End If
+        fntScaled = ScaledFont(fntScaled, newFont, fntOld)
         Font = fntScaled
         ' Monitor screen labels and txtboxes
 
@@ -184,10 +179,7 @@ Partial Public Class frmMonitor
         ' we skip the rest of this sub
         ' On this early exit the old font is not disposed, as controls may still hold it.
         If lblMon Is Nothing Then Exit Sub
-        If fntScaledBold Is Nothing OrElse fntScaledBold.Size <> newFont + 1 Then
-            fntOldBold = fntScaledBold
-            fntScaledBold = New System.Drawing.Font("Tahoma", newFont + 1, FontStyle.Bold)
-        End If
+        fntScaledBold = ScaledFont(fntScaledBold, newFont + 1, fntOldBold, FontStyle.Bold)
 
         ' The loops start at 1 because index 0 gets a bold font one point larger just below.
         For i As Integer = 1 To UBound(lblMon)

@@ -130,12 +130,7 @@ Public Class frmOBKnock
         newfontsize = CInt(12 * scaler)
         ' A font size of 0 would make the Font constructor throw.
         If newfontsize < 1 Then newfontsize = 1
-        ' A control given a font equal to the one it has keeps the old object, so the font is
-        ' only replaced (and the old one disposed) when the size changes.
-        If fntScaled Is Nothing OrElse fntScaled.Size <> newfontsize Then
-            fntOld = fntScaled
-            fntScaled = New System.Drawing.Font("Tahoma", newfontsize)
-        End If
+        fntScaled = ScaledFont(fntScaled, newfontsize, fntOld)
         Me.Font = fntScaled
         Label1.Font = fntScaled
         Label1.Left = CInt(scaler * 12)

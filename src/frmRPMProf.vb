@@ -12,7 +12,7 @@ Public Class frmRPMProf
     Private RunTimeSeconds, RunTimeSecondsJp As Double
     Private dblRevs As Double
     Private strBinData As String
-    Private ScaledFont As System.Drawing.Font
+    Private fntScaled As System.Drawing.Font
 
 
     Private blnActive As Boolean
@@ -355,46 +355,41 @@ L0:
         End If
         FontSize = CInt(12 * ScaleFactor) - 0
         If FontSize <= 0 Then FontSize = 1
-        ' A control given a font equal to the one it has keeps the old object, so the font is
-        ' only replaced (and the old one disposed) when the size changes.
         Dim OldFont As System.Drawing.Font = Nothing
-        If ScaledFont Is Nothing OrElse ScaledFont.Size <> FontSize Then
-            OldFont = ScaledFont
-            ScaledFont = New System.Drawing.Font("Tahoma", FontSize)
-        End If
-        Me.Font = ScaledFont
+        fntScaled = ScaledFont(fntScaled, FontSize, OldFont)
+        Me.Font = fntScaled
 
         chtProfile.Width = CInt(576 * ScaleFactor)
         txtProfile.Width = CInt(576 * ScaleFactor) - 0
         chtProfile.Height = CInt(322 * ScaleFactor)
         txtProfile.Height = CInt(322 * ScaleFactor) - 0
 
-        lblBinWarn.Font = ScaledFont
-        lblBinWarnJp5.Font = ScaledFont
+        lblBinWarn.Font = fntScaled
+        lblBinWarnJp5.Font = fntScaled
 
-        lblTime_1.Font = ScaledFont
+        lblTime_1.Font = fntScaled
         lblTime_1.Left = CInt(590 * ScaleFactor)
-        txtTime.Font = ScaledFont
+        txtTime.Font = fntScaled
         txtTime.Left = CInt(595 * ScaleFactor)
         txtTime.Top = CInt(21 * ScaleFactor)
         txtTime.Width = CInt(100 * ScaleFactor)
 
-        txtTimeJP.Font = ScaledFont
+        txtTimeJP.Font = fntScaled
         txtTimeJP.Left = CInt(595 * ScaleFactor)
         txtTimeJP.Top = CInt(54 * ScaleFactor)
         txtTimeJP.Width = CInt(100 * ScaleFactor)
 
-        cmdClrProf.Font = ScaledFont
+        cmdClrProf.Font = fntScaled
         cmdClrProf.Left = CInt(595 * ScaleFactor)
         cmdClrProf.Top = CInt(87 * ScaleFactor)
         cmdClrProf.Width = CInt(100 * ScaleFactor)
         cmdClrProf.Height = CInt(52 * ScaleFactor)
 
-        Label2.Font = ScaledFont
+        Label2.Font = fntScaled
         Label2.Left = CInt(594 * ScaleFactor)
         Label2.Top = CInt(146 * ScaleFactor)
 
-        txtMax.Font = ScaledFont
+        txtMax.Font = fntScaled
         txtMax.Left = CInt(595 * ScaleFactor)
         txtMax.Top = CInt(168 * ScaleFactor)
         txtMax.Width = CInt(100 * ScaleFactor)
@@ -403,20 +398,20 @@ L0:
         Panel1.Top = CInt(266 * ScaleFactor)
         Panel1.Width = CInt(118 * ScaleFactor)
         Panel1.Height = CInt(78 * ScaleFactor)
-        Label3.Font = ScaledFont
-        OptDisplayMode_0.Font = ScaledFont
+        Label3.Font = fntScaled
+        OptDisplayMode_0.Font = fntScaled
         OptDisplayMode_0.Left = CInt(15 * ScaleFactor)
         OptDisplayMode_0.Top = CInt((51 - 6) * ScaleFactor)
-        OptDisplayMode_1.Font = ScaledFont
+        OptDisplayMode_1.Font = fntScaled
         OptDisplayMode_1.Left = CInt(15 * ScaleFactor)
         OptDisplayMode_1.Top = CInt((22 * 1) * ScaleFactor)
 
-        Label1.Font = ScaledFont
+        Label1.Font = fntScaled
         Label1.Left = CInt(572 * ScaleFactor)
         Label1.Top = CInt(347 * ScaleFactor)
         Label1.Width = CInt(159 * ScaleFactor)
         Label1.Height = CInt(41 * ScaleFactor)
-        txtEngineRevs.Font = ScaledFont
+        txtEngineRevs.Font = fntScaled
         txtEngineRevs.Left = CInt(595 * ScaleFactor)
         txtEngineRevs.Top = CInt(391 * ScaleFactor)
         txtEngineRevs.Width = CInt(100 * ScaleFactor)

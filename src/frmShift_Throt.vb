@@ -741,12 +741,7 @@ There:
         ' from getting zero.
         lngFontSize = 12 * sngZoomRatio          'original font size = 12
         If lngFontSize < 1 Then lngFontSize = 1
-        ' A control given a font equal to the one it holds keeps the old object, so a new font is
-        ' made only when the size changes; otherwise a font still in use would be disposed.
-        If fntScaled Is Nothing OrElse fntScaled.Size <> lngFontSize Then
-            fntOld = fntScaled
-            fntScaled = New Font("Tahoma", lngFontSize)
-        End If
+        fntScaled = ScaledFont(fntScaled, lngFontSize, fntOld)
         Me.Font = fntScaled
         fraShift.Width = 312 * sngZoomRatio      'original width
         fraShift.Height = 422 * sngZoomRatio     'original height

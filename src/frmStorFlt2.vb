@@ -745,13 +745,8 @@ Public Class frmStorFlt2
         Dim TheSize As Integer = CInt(12 * FontScale)
         ' Keeps the font size at least 1 when the form is shrunk far.
         If TheSize < 1 Then TheSize = 1
-        ' A control given a font equal to the one it has keeps the old object, so the font is
-        ' only replaced (and the old one disposed) when the size changes.
         Dim fntOld As Font = Nothing
-        If fntScaled Is Nothing OrElse fntScaled.Size <> TheSize Then
-            fntOld = fntScaled
-            fntScaled = New Font("Tahoma", CSng(TheSize))
-        End If
+        fntScaled = ScaledFont(fntScaled, CSng(TheSize), fntOld)
         Me.Font = fntScaled
 
         imgcboFaults.Font = fntScaled

@@ -699,16 +699,8 @@ Public Class frmTests
         If bodyFontSize < 1 Then bodyFontSize = 1
         smallerFontSize = bodyFontSize - 4
         If smallerFontSize < 1 Then smallerFontSize = 1
-        ' A control given a font equal to the one it holds keeps the old object, so new fonts are
-        ' made only when the size changes; otherwise a font still in use would be disposed.
-        If fntScaled Is Nothing OrElse fntScaled.Size <> bodyFontSize Then
-            fntOld = fntScaled
-            fntScaled = New System.Drawing.Font("Tahoma", bodyFontSize)
-        End If
-        If fntScaledSmall Is Nothing OrElse fntScaledSmall.Size <> smallerFontSize Then
-            fntOldSmall = fntScaledSmall
-            fntScaledSmall = New System.Drawing.Font("Tahoma", smallerFontSize)
-        End If
+        fntScaled = ScaledFont(fntScaled, bodyFontSize, fntOld)
+        fntScaledSmall = ScaledFont(fntScaledSmall, smallerFontSize, fntOldSmall)
         Me.Font = fntScaled
         fraTest_0_Label.Font = fntScaled
         fraTest_1_Label.Font = fntScaled

@@ -896,12 +896,7 @@ ErrExit:
         End If
         newFontSize = 12 * SmallestRatio
         If newFontSize < 1 Then newFontSize = 1
-        ' A control given a font equal to the one it has keeps the old object, so the font is
-        ' only replaced (and the old one disposed) when the size changes.
-        If fntScaled Is Nothing OrElse fntScaled.Size <> newFontSize Then
-            fntOld = fntScaled
-            fntScaled = New Font("Tahoma", newFontSize)
-        End If
+        fntScaled = ScaledFont(fntScaled, newFontSize, fntOld)
         Me.Font = fntScaled
         With Me
             If Not lblVCLU Is Nothing Then
