@@ -99,7 +99,17 @@ Module TimedMsgBox
 
         ' Cleared before showing the box so that a timeout from an earlier call is not reported.
         bTimedOut = False
+        ' After dwWait seconds the timer closes the box, the open modal window with this title.
+        Dim closer As New System.Windows.Forms.Timer With {.Interval = CInt(Math.Max(1, dwWait * 1000))}
+        AddHandler closer.Tick, Sub()
+                                    closer.Stop()
+                                    For Each box As Form In Application.OpenForms
+                                        If box.Modal AndAlso box.Text = sTitle Then bTimedOut = True : box.Close() : Exit For
+                                    Next
+                                End Sub
+        closer.Start()
         MsgBoxEx = MsgBox(sMsgText, Buttons, sTitle)
+        closer.Dispose()
 
         sMsgText = Nothing
         lCount = 0

@@ -359,6 +359,14 @@ Public Class EmmScreensATests
                    Assert.True(Until(Function() c.cmdTrim3.Enabled))
                    Assert.Equal(cals.Take(4).Concat(New Byte() {255, 255}).ToArray, Obj(89, 6))
                    SetObj(89, cals)
+                   ' the confirmation closes itself after its second, before the closer may take it
+                   Dim held = Now.AddSeconds(4)
+                   Ui.Dialogs.Clear()
+                   Ui.Answerer = Function(f) f.Text = "Trim Position Setting" AndAlso Now < held
+                   c.cmdTrim0.PerformClick()
+                   Assert.True(Until(Function() c.cmdTrim0.Enabled))
+                   Ui.Answerer = Nothing
+                   Assert.Empty(Ui.Dialogs)
                    Close(c)
                End Sub)
     End Sub
