@@ -59,6 +59,7 @@ Module Module1
             Dim filestream As New IO.FileStream(updateFile, IO.FileMode.Create)
             filestream.Write(ms.ToArray, 0, ms.ToArray.Length)
             filestream.Close()
+            DownloadUpdate = True
         Catch ex As Exception
             MessageBox.Show("Unable to connect to update server")
         End Try
@@ -114,14 +115,13 @@ Module Module1
                 MessageBox.Show("Unable to connect to update server")
                 serverReply(0) = ""
             End Try
-            If serverReply(0) > My.Application.Info.Version.ToString And serverReply(0) <> "" Then
+            If serverReply(0) <> "" AndAlso New Version(serverReply(0)) > My.Application.Info.Version Then
                 Dim response As Integer = MessageBox.Show("A new update is available. Would you like to update?", "New Update Available", MessageBoxButtons.YesNo)
                 If response = DialogResult.Yes Then
-                    UpdateCheck = True
                     Dim updateFile As String = UpdateFilePath(serverReply(1))
                     If updateFile IsNot Nothing Then
-                        DownloadUpdate(serverReply(1), serverReply(2), serverReply(0))
-                        Process.Start(updateFile)
+                        UpdateCheck = DownloadUpdate(serverReply(1), serverReply(2), serverReply(0))
+                        If UpdateCheck Then Process.Start(updateFile)
                     Else
                         MessageBox.Show("Unable to download Update")
                     End If

@@ -110,8 +110,20 @@ Public Class MainWindowTests
                    IO.File.WriteAllText(IO.Path.Combine(updates, "99.0.0.0.exe"), "package")
                    Try
                        Assert.Contains("A new update is available", Dialog(main.mnuUpdater))
+                       ' accepted, but the package is gone from the server: the program goes on
+                       Dim taken As Form = Nothing
+                       Ui.Answerer = Function(f)
+                                         If f Is taken Then Return True
+                                         If Not f.Text.StartsWith("New Update") Then Return False
+                                         taken = f
+                                         IO.Directory.Delete(updates, True)
+                                         f.DialogResult = DialogResult.Yes
+                                         Return True
+                                     End Function
+                       Assert.Contains("Unable to connect to update server", Dialog(main.mnuUpdater))
                    Finally
-                       IO.Directory.Delete(updates, True)
+                       Ui.Answerer = Nothing
+                       If IO.Directory.Exists(updates) Then IO.Directory.Delete(updates, True)
                    End Try
                    Assert.DoesNotContain("A new update is available", Dialog(main.mnuUpdater))
                End Sub)
