@@ -393,8 +393,9 @@ Err_Init:
 
 
         ' Position is the running offset stored in location() and used for stream lengths, so all
-        ' PDF output has to go through this routine to keep it in step.
-        Position = Position + Len(stre)
+        ' PDF output has to go through this routine to keep it in step. It counts the carriage
+        ' return that ends each line.
+        Position = Position + Len(stre) + 1
         cache = cache & stre & vbCr
 
         ' Output is held in memory and appended to the file only when the buffer passes 32000
@@ -775,6 +776,7 @@ Err_Init:
         ' Write the crossreference table
         ' OK write this into Text2PDF
         myline = Position     ' Position of the Crossreference table
+        writepdf("xref")
         ' The cross-reference subsection starts at object 0 and has obj + 1 entries. Entry 0 is
         ' the required free-list head.
         writepdf("0 " & obj + 1)
