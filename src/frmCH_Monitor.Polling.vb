@@ -21,9 +21,9 @@ Partial Public Class frmCH_Monitor
             Case 5009378, 5008400 'Senna dual CH 5/12/10 - 1/22/14
                 ' read # of instances and get ready to roll
                 vData = ffrmConnect.oComm.CCP_DIAG_SVC_UPLOAD(0, 6, 0, 0, 2, 13, False)
-                ' The engine instance count is the third byte of the reply, so the reply must hold
-                ' at least 3 bytes.
-                bytInstances = vData(2)
+                ' The engine instance count is the third byte of the reply. A failed upload returns
+                ' no reply and leaves the count as it was.
+                If IsArrayAllocated(vData) Then bytInstances = vData(2)
                 fraKey.Visible = True
                 fraCHButtons.Visible = True
                 fraPower.Visible = True
@@ -215,7 +215,7 @@ Partial Public Class frmCH_Monitor
             If Not IsArrayAllocated(vData) Then
                 Exit Function
             End If
-            i = i + 1
+            ' The loop has left i at the next chunk's slot.
             For j = 0 To CInt(end0 Mod 5) - 1
                 bParams(i * 5 + j) = vData(j)
             Next j
