@@ -204,8 +204,8 @@ Public Class cParameters
         HMS_Sec = hrs * 3600L + mins * 60 + secs
 
     End Function
-    Public Function item(ByVal Index As Object, ByVal entry As Int32) As cParameters
-        item = CType(Me.m_Pcollect.Item(Index(entry)), cParameters)
+    Public Function item(ByVal Index As Object, ByVal entry As Int32) As Object
+        item = Me.m_Pcollect.Item(Index(entry))
     End Function
 
     ''' <summary>
