@@ -186,7 +186,7 @@ Public Class frmCAN
             End If
 
             If ffrmConnect.oPARAMS.Trim_Assist_Status Then
-                fraTrim.Enabled = True
+                fraTrmAssist.Enabled = True
                 optTrim(1).BackColor = ffrmConnect.oPARAMS.Trim_Assist_Armed_bcolor
             End If
 
