@@ -563,7 +563,7 @@ ErrExit:
                     Else
                         txtCubic(Y + 1).BackColor = SystemColors.Window
                     End If
-                Case 122 ' optional tbxCubic(0)
+                Case 12 ' optional tbxCubic(0)
                     If Val(txtCubic(Y + 1).Text) < Val(txtCubic(Y).Text) Then
                         txtCubic(Y + 1).BackColor = Color.Yellow
                         Exit Function
