@@ -1384,7 +1384,7 @@ RETURN_IT:
         lngRetVal = oComm.CCP_TEST(2, &HFF, &HFF)
         If lngRetVal <> 1 Then
             If Not TreeDevices.SelectedNode Is Nothing Then
-                TreeDevices.SelectedNode.NodeFont = New System.Drawing.Font(TreeDevices.SelectedNode.NodeFont.FontFamily, TreeDevices.SelectedNode.NodeFont.Size, FontStyle.Regular)
+                TreeDevices.SelectedNode.NodeFont = New System.Drawing.Font(If(TreeDevices.SelectedNode.NodeFont, TreeDevices.Font), FontStyle.Regular)
                 MePost_Messages("", TreeDevices.SelectedNode.Tag & " does not support CCP", 1)
             End If
 
@@ -1514,8 +1514,9 @@ RETURN_IT:
         cmdDisconnectDevice.Enabled = True
         Exit Sub
 Exception:
-        ' Keeps the node's font family and size and drops only the bold style.
-        TreeDevices.SelectedNode.NodeFont = New System.Drawing.Font(TreeDevices.SelectedNode.NodeFont.FontFamily, TreeDevices.SelectedNode.NodeFont.Size, FontStyle.Regular)
+        ' Keeps the node's font family and size (the tree's for a node without its own) and drops
+        ' only the bold style.
+        TreeDevices.SelectedNode.NodeFont = New System.Drawing.Font(If(TreeDevices.SelectedNode.NodeFont, TreeDevices.Font), FontStyle.Regular)
         TreeDevices.SelectedNode = Nothing
         TreeDevices.Enabled = True
     End Sub
