@@ -50,6 +50,18 @@ Module modECTupdate
                 Case "COLDTEST"
                     If blnAuthLevel(3) Then 'technician or above level
                         blnLookForCompatibility = True
+                        ' Nothing is matched, but the header is counted as ECXMatch counts it, so that
+                        ' it is still stripped: the horsepower block, the blocks up to the part
+                        ' number, then the PCN blocks up to one that ends in a zero PCN.
+                        Dim aryHeaders(0 To 15) As Byte
+                        Do
+                            For intHeaderByte = 0 To 15 : FileGet(FileNum, aryHeaders(intHeaderByte)) : Next
+                            lngTempCount = lngTempCount + 1
+                        Loop Until lngTempCount > 1 And aryHeaders(0) >= Asc("0") And aryHeaders(0) <= Asc("9")
+                        Do
+                            For intHeaderByte = 0 To 15 : FileGet(FileNum, aryHeaders(intHeaderByte)) : Next
+                            lngTempCount = lngTempCount + 1
+                        Loop Until aryHeaders(12) = 0 And aryHeaders(13) = 0 And aryHeaders(14) = 0 And aryHeaders(15) = 0
                     Else
                         blnLookForCompatibility = ECXMatch(False)
                     End If
@@ -82,7 +94,7 @@ Module modECTupdate
             FileGet(FileNum, DecodedSoftwareFileBuffer(intHeaderByte)) ' remove the header of the file
         Next intHeaderByte
 
-        ReDim DecodedSoftwareFileBuffer(0 To 512000) ' clear out the header
+        ReDim DecodedSoftwareFileBuffer(0 To LOF(FileNum)) ' clear out the header
 
         i = 0
         Do Until EOF(FileNum)
