@@ -496,7 +496,7 @@ jumptoend:
     ' recieve the data
         If rv = 1 Then 'TX Success
             received = NMEArecv(False, 2) 'New with J1939
-            rv = Verify_CCPRxMsg(ffrmConnect.TreeDevices.SelectedNode.Tag, bSendData(1), received)
+            rv = Verify_CCPRxMsg(ffrmConnect.TreeDevices.SelectedNode?.Tag, bSendData(1), received)
             If rv = 0 Then
                 CCP_DISCONNECT = 1 'return true
             End If
@@ -873,9 +873,11 @@ CCP_DNLOAD_EXIT:
         If rv = 1 Then 'TX Success
             bytData = NMEArecv(False, 2) 'New with J1939
             rv = Verify_CCPRxMsg(ffrmConnect.TreeDevices.SelectedNode.Tag, bSendData(1), bytData)
-            bTmp = bytData(3)
-            aTmp = bytData(4) * &H1000000& + bytData(5) * &H10000 + bytData(6) * &H100& + bytData(7)
-            CCP_PROGRAM_6 = 1
+            If rv = 0 Then
+                bTmp = bytData(3)
+                aTmp = bytData(4) * &H1000000& + bytData(5) * &H10000 + bytData(6) * &H100& + bytData(7)
+                CCP_PROGRAM_6 = 1
+            End If
         End If
     End Function
 
