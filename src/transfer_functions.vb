@@ -598,6 +598,7 @@ ErrHandler:
       For i = 1 To CInt(Val(ffrmConnect.oFam.varNumCyl))
         INJECTOR(i) = Nothing
       Next
+      On Error GoTo ErrHandler
 
       ' read the engine parameters
       Extracted(idx) = ffrmConnect.oPARAMS.CPS_Offset
